@@ -42,7 +42,12 @@ Namespace ShopManager.PririNia
 
         Public Shared Sub GoMyHome()
             If (My.Computer.Network.IsAvailable) Then
-                System.Diagnostics.Process.Start("http://www.shopvendor.example")
+                Try
+                    System.Diagnostics.Process.Start("http://www.shopvendor.example")
+                Catch ex As System.ComponentModel.Win32Exception
+                    ' Mono on Linux does not open a web address itself; the desktop's opener does.
+                    System.Diagnostics.Process.Start("xdg-open", "http://www.shopvendor.example")
+                End Try
             Else
                 MsgBox("请检查您的电脑是否已正确连接到互联网")
             End If
