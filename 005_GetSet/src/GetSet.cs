@@ -1264,10 +1264,10 @@ namespace GetSet
         }
 
 
-        //BorderStype为自定义枚举，用来指定界面风格的
+        //BorderStype为自定义结构（上下左右边框大小），用来指定界面风格的
         private static BorderStype Nxborderstype;
         /// <summary>
-        /// An unset value reads as the enum's zero member.
+        /// An unset value reads as all borders 0.
         /// </summary>
         public static BorderStype NxBorderStype
         {
@@ -1285,7 +1285,7 @@ namespace GetSet
         //用来指定主窗体界面风格
         private static NxMainBorderStype NxMainborderstype;
         /// <summary>
-        /// An unset value reads as the enum's zero member, like NxBorderStype.
+        /// An unset value reads as all borders 0, like NxBorderStype.
         /// </summary>
         public static NxMainBorderStype NxMainBorderStype
         {

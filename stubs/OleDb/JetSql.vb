@@ -235,6 +235,7 @@ Namespace Global.System.Data.OleDb
                 AlterDatabase(Nx(first + 1))
                 Return
             End If
+            NameColumns()
             If Is_(first, "CREATE") AndAlso Is_(Nx(first + 1), "TABLE") Then
                 Dim open As Integer = Nx(Nx(Nx(first + 1) + 1) + 1)
                 Dim defs As List(Of Integer()) = Items(open)
@@ -253,6 +254,41 @@ Namespace Global.System.Data.OleDb
                 Targets(first)
             End If
             Sql = Emit(0, toks.Count)
+        End Sub
+
+        ''' <summary>
+        ''' A select item written table.column is named as Jet names it: column, or table.column where two items share the
+        ''' name. SQLite would call it column:1 when its table sits in a parenthesised join on the right of a RIGHT JOIN.
+        ''' </summary>
+        Private Sub NameColumns()
+            For i As Integer = toks.Count - 1 To 0 Step -1
+                If Not Is_(i, "SELECT") Then Continue For
+                Dim j As Integer = Nx(i + 1)
+                If Is_(j, "DISTINCT") OrElse Is_(j, "DISTINCTROW") OrElse Is_(j, "ALL") Then j = Nx(j + 1)
+                If Is_(j, "TOP") Then j = Nx(Nx(j + 1) + 1)
+                Dim start As Integer = j
+                Dim cols As New List(Of Integer())
+                Do
+                    If j >= toks.Count OrElse Is_(j, ",") OrElse Is_(j, "FROM") OrElse Is_(j, ")") Then
+                        Dim a As Integer = Nx(start), c As Integer = Nx(Nx(a + 1) + 1)
+                        If c < j AndAlso Nx(c + 1) >= j AndAlso Is_(Nx(a + 1), ".") AndAlso
+                                (toks(a).Kind = K.Word OrElse toks(a).Kind = K.Bracket) AndAlso (toks(c).Kind = K.Word OrElse toks(c).Kind = K.Bracket) Then
+                            cols.Add(New Integer() {a, c})
+                        End If
+                        If Not Is_(j, ",") Then Exit Do
+                        start = j + 1
+                    ElseIf Is_(j, "(") Then
+                        j = Close(j)
+                    End If
+                    j += 1
+                Loop
+                Dim names As List(Of String) = cols.ConvertAll(Function(x) Name(x(1)).ToUpperInvariant())
+                For n As Integer = cols.Count - 1 To 0 Step -1
+                    Dim tc As Integer() = cols(n)
+                    Dim same As Boolean = names.IndexOf(names(n)) <> names.LastIndexOf(names(n))
+                    toks.Insert(tc(1) + 1, New Tok(K.Word, " AS [" & If(same, Name(tc(0)) & ".", "") & Name(tc(1)) & "]"))
+                Next
+            Next
         End Sub
 
         ''' <summary>

@@ -49,5 +49,52 @@ namespace shopmanager.Tests
             Assert.Equal(new object[] { "a", "b", "c" }, new object[] { com.Items[0], com.Items[1], com.Items[2] });
             Assert.Equal(3, com.Items.Count);
         }
+
+        [Fact]
+        public void ConvertGetFrist_gives_pinyin_initials_and_keeps_other_characters()
+        {
+            Assert.Equal("ZSFTea2H，鑫", Chinese.Chinese.ConvertGetFrist("张三丰Tea2号，鑫"));
+            var dt = new System.Data.DataTable();
+            dt.Columns.Add("Chinese");
+            dt.Columns.Add("Pinyin");
+            dt.Rows.Add("重", "chong");
+            Chinese.Chinese.NxDt = dt;
+            try
+            {
+                Assert.Equal("cQ", Chinese.Chinese.ConvertGetFrist("重庆"));
+            }
+            finally
+            {
+                Chinese.Chinese.NxDt = null;
+            }
+        }
+
+        [Fact]
+        public void Pos_preset_sets_the_receipt_widths()
+        {
+            GetSet.GetSet._NxPosComboBox = " 宽：76mm尺寸 ";
+            Assert.Equal(new[] { 44m, 0.6m, 0.17m, 0.17m, 0.17m }, PosSizes());
+            GetSet.GetSet._NxPosComboBox = "自定义尺寸";
+            Assert.Equal(new[] { 44m, 0.6m, 0.17m, 0.17m, 0.17m }, PosSizes());
+            GetSet.GetSet._NxPosComboBox = "宽：80mm";
+            Assert.Equal(new[] { 33m, 0.55m, 0.17m, 0.20m, 0.17m }, PosSizes());
+            GetSet.GetSet._NxPosWidth = 50;
+            GetSet.GetSet._NxPosComboBox = "宽：58mm尺寸";
+            Assert.Equal(new[] { 33m, 0.55m, 0.17m, 0.20m, 0.17m }, PosSizes());
+        }
+
+        static decimal[] PosSizes()
+        {
+            return new[] { GetSet.GetSet._NxPosWidth, GetSet.GetSet._NxMCPercent, GetSet.GetSet._NxSLPercent,
+                GetSet.GetSet._NxZKPercent, GetSet.GetSet._NxHJPercent };
+        }
+
+        [Fact]
+        public void NxGetColor_reads_R_G_B_and_gives_Empty_for_bad_text()
+        {
+            Assert.Equal(System.Drawing.Color.FromArgb(147, 96, 92), LoadQX.LoadQX.NxGetColor("147,96,92"));
+            foreach (string bad in new[] { "147,96", "a,b,c", "300,1,1", null })
+                Assert.Equal(System.Drawing.Color.Empty, LoadQX.LoadQX.NxGetColor(bad));
+        }
     }
 }

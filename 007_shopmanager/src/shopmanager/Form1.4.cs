@@ -3,9 +3,6 @@
 namespace shopmanager
 {
     using BSE.Windows.Forms;
-    using ComboBoxforTree;
-    using DataBase;
-    using DataGridViewPrint;
     using Encrypt;
     using shopmanager.NxFrom;
     using System;
@@ -93,13 +90,11 @@ namespace shopmanager
         private void toolStripStatusLabel11_Click(object sender, EventArgs e)
         {
 
-            // The browser object only receives the address and is never shown or disposed. A bad
-            // Uri is logged under the current user.
+            // The address opens in the default browser; a failure is logged under the current user.
             try
             {
 
-                WebBrowser WebBrowser = new WebBrowser();
-                WebBrowser.Url= new Uri("http://wpa.qq.com/msgrd?V=0&Uin=" + GetSet.GetSet.Setxiaoshou);
+                NxFrom.GetShopUrl.NxOpen("http://wpa.qq.com/msgrd?V=0&Uin=" + GetSet.GetSet.Setxiaoshou);
 
             }
             catch (Exception ex)
@@ -114,8 +109,7 @@ namespace shopmanager
             try
             {
 
-                WebBrowser WebBrowser = new WebBrowser();
-                WebBrowser.Url = new Uri("http://wpa.qq.com/msgrd?V=0&Uin=" + GetSet.GetSet.Setjishu);
+                NxFrom.GetShopUrl.NxOpen("http://wpa.qq.com/msgrd?V=0&Uin=" + GetSet.GetSet.Setjishu);
                 
             }
             catch (Exception ex)
@@ -244,7 +238,7 @@ namespace shopmanager
         {
             try
             {
-                Process.Start(GetSet.GetSet.SetCompayUrl);
+                NxFrom.GetShopUrl.NxOpen(GetSet.GetSet.SetCompayUrl);
             }
             catch
             {
@@ -516,7 +510,7 @@ namespace shopmanager
         {
             try
             {
-                Process.Start(GetSet.GetSet.SetCompayUrl);
+                NxFrom.GetShopUrl.NxOpen(GetSet.GetSet.SetCompayUrl);
             }
             catch
             {

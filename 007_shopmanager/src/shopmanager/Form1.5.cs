@@ -9,15 +9,11 @@ using Encrypt;
 using System.Drawing;
 using print;
 using System.Data.SqlClient;
-using Safety;
-using RoundFormPainter;
 using NxGetResources;
 using GetSet;
 using LoadQX;
 using GetData;
 using journal;
-using ComboBoxforTree;
-using System.Windows.Input;
 using System.ComponentModel;
 namespace shopmanager
 {
@@ -430,7 +426,7 @@ namespace shopmanager
         {
 
 
-            DataBase.operateDatabase.CellPainting(sender, e);
+            operateDatabase.CellPainting(sender, e);
         }
 
         private void 打印主表ToolStripMenuItem1_Click(object sender, EventArgs e)

@@ -10,10 +10,7 @@ using System.Security.Principal;
 using NxGetResources;//访问系统软件配置配置详情的类 
 using LoadQX;//权限加载相关的类 
 using System.Resources;
-using Safety;
 using System.Net.NetworkInformation;
-using RoundFormPainter;
-using PrintFrom;
 using shopmanager.NxFrom;
 using ADODB;
 using Encrypt;
@@ -23,7 +20,7 @@ namespace shopmanager
     {
         public static string NxSelectVale;
         public static bool NxPaint = false;
-        PrintFrom.PrintFrom NxPrintFrom = new PrintFrom.PrintFrom();
+        PrintFrom NxPrintFrom = new PrintFrom();
 
         #region 表格内右键菜单事件
         private void dataGridView1_CellMouseDown(object sender, DataGridViewCellMouseEventArgs e)

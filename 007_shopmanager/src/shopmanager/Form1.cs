@@ -129,7 +129,7 @@ namespace shopmanager
                     {
                     }
                     GC.Collect();
-                    Load load = new Load();
+                    shopmanager.Load load = new shopmanager.Load();
                     load.setform();
                     // After Dispose nothing else on this form may be touched, which is why break
                     // follows directly.

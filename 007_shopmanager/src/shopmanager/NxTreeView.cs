@@ -173,20 +173,15 @@ namespace shopmanager
     /// </summary>  
     public class NxGetRect
     {
-        [System.Runtime.InteropServices.DllImport("user32.dll", EntryPoint = "GetWindowRect")]
-        public static extern int GetWindowRect(IntPtr hWnd, out RECT lpRect);
-
-        [System.Runtime.InteropServices.DllImport("user32.dll", EntryPoint = "GetClientRect")]
-        public static extern int GetClientRect(IntPtr hWnd, out RECT lpRect);
-
         public static RECT NxRect(IntPtr NxHand)
         {
 
             RECT lpRect;
 
-            // The result is given in screen coordinates, including the non-client border. The
-            // success flag is not checked.
-            int NxBackInt = GetWindowRect(NxHand, out lpRect);
+            // The result is given in screen coordinates, including the non-client border.
+            Control NxC = Control.FromHandle(NxHand);
+            Rectangle NxR = NxC.Parent == null ? NxC.Bounds : NxC.Parent.RectangleToScreen(NxC.Bounds);
+            lpRect.Left = NxR.Left; lpRect.Top = NxR.Top; lpRect.Right = NxR.Right; lpRect.Bottom = NxR.Bottom;
 
             return lpRect;
         }

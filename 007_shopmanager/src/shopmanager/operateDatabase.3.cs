@@ -74,13 +74,7 @@ namespace shopmanager
             }
             return DataBase.DataBase.SelectDataTable(nxsql);
         }
-        private static string SqlText(string value)
-        {
-            // Doubles single quotes so the value stays inside a quoted Access string literal. A
-            // null input gives null, which concatenates as an empty string.
-            return value == null ? null : value.Replace("'", "''");
-        }
-        private static string SqlNumber(string value)
+        private static string SqlInteger(string value)
         {
             // Only a plain integer is passed through, rewritten in invariant form; anything else
             // becomes the SQL keyword NULL.
@@ -166,7 +160,7 @@ namespace shopmanager
             // DataBrak is shared and cleared first, so it holds only the attribute rows for this
             // category.
             DataBrak.Rows.Clear();
-            DataTable dt1 = DataBase.DataBase.SelectDataTable("select * from T_JCZL_GOODPP where SPLB_ID = " + SqlNumber(str.NxTag.ToString()));
+            DataTable dt1 = DataBase.DataBase.SelectDataTable("select * from T_JCZL_GOODPP where SPLB_ID = " + SqlInteger(str.NxTag.ToString()));
             //根据关联信息查找 关联表信息
             foreach (DataRow dr1 in dt1.Rows)
             {
@@ -183,7 +177,7 @@ namespace shopmanager
         public static void SetData(string str)
         {
             DataBrak.Rows.Clear();
-            DataTable dt1 = DataBase.DataBase.SelectDataTable("select * from T_JCZL_GOODPP where SPLB_ID = " + SqlNumber(str));
+            DataTable dt1 = DataBase.DataBase.SelectDataTable("select * from T_JCZL_GOODPP where SPLB_ID = " + SqlInteger(str));
             //根据关联信息查找 关联表信息
             foreach (DataRow dr1 in dt1.Rows)
             {
@@ -202,14 +196,14 @@ namespace shopmanager
         public static void SetData1(string str)
         {
             DataBrak.Rows.Clear();
-            DataTable dt1 = DataBase.DataBase.SelectDataTable("select * from T_JCZL_GOODPP where parentID = " + SqlNumber(str));
+            DataTable dt1 = DataBase.DataBase.SelectDataTable("select * from T_JCZL_GOODPP where parentID = " + SqlInteger(str));
             //根据关联信息查找 关联表信息
             foreach (DataRow dr1 in dt1.Rows)
             {
                 DataRow dr = DataBrak.NewRow();
                 dr["Title"] = dr1["Title"];
                 dr["MC"] = dr1["MC"];
-                DataTable dt = DataBase.DataBase.SelectDataTable("SELECT T_JCZL_GOODPP.MC FROM T_JCZL_GOODPP LEFT JOIN T_JCZL_Goods ON T_JCZL_GOODPP.SPLB_ID = T_JCZL_Goods.GoodLB WHERE (((T_JCZL_GOODPP.Title)='" + SqlText(dr1["Title"].ToString()) + "') AND ((T_JCZL_Goods.id)=" + SqlNumber(str) + "));");
+                DataTable dt = DataBase.DataBase.SelectDataTable("SELECT T_JCZL_GOODPP.MC FROM T_JCZL_GOODPP LEFT JOIN T_JCZL_Goods ON T_JCZL_GOODPP.SPLB_ID = T_JCZL_Goods.GoodLB WHERE (((T_JCZL_GOODPP.Title)='" + SqlText(dr1["Title"].ToString()) + "') AND ((T_JCZL_Goods.id)=" + SqlInteger(str) + "));");
 
                 // Column3 prefers the MC of the same-titled attribute in the good's own category,
                 // and falls back to the row's own MC when none is found.

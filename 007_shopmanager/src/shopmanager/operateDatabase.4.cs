@@ -268,15 +268,6 @@ namespace shopmanager
         
         }
         /// <summary>
-        /// 转义SQL文本中的单引号
-        /// </summary>
-        /// <param name="str"></param>
-        /// <returns></returns>
-        private static string SqlText(string str)
-        {
-            return str == null ? str : str.Replace("'", "''");
-        }
-        /// <summary>
         /// 插入退货商品销售数量
         /// </summary>
         /// <param name="sl"></param>

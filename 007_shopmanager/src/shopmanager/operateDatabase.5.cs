@@ -685,13 +685,5 @@ namespace shopmanager
             sb.Append("'");
             return DataBase.DataBase.SelectDataTable(sb.ToString());
         }
-
-        /// <summary>
-        /// 字符串常量中的单引号加倍
-        /// </summary>
-        private static string SqlText(string value)
-        {
-            return value == null ? "" : value.Replace("'", "''");
-        }
     }
 }
