@@ -968,5 +968,69 @@ namespace shopmanager
 			this.textBox38.Text = num3.ToString();
 			this.textBox76.Text = num4.ToString();
 		}
+		/// <summary>
+		/// 月/年销售统计：每行（月份、年份、日期）的销售数量、销售金额、成本金额和毛利润，同日销售统计按小数位取舍；
+		/// 有 tb 时合计写入（行数、销售数量、销售金额、毛利润）
+		/// </summary>
+		private System.Data.DataTable NxTongJi(System.Data.DataTable dt, string key, string title, params TextBox[] tb)
+		{
+			System.Data.DataTable tj = new System.Data.DataTable();
+			tj.Columns.Add(title);
+			foreach (string c in new string[] { "销售数量", "销售金额", "成本金额", "毛利润" })
+			{
+				tj.Columns.Add(c, typeof(decimal));
+			}
+			decimal sl = 0M, je = 0M, ml = 0M;
+			foreach (System.Data.DataRow row in dt.Rows)
+			{
+				try
+				{
+					decimal s = Math.Round(Convert.ToDecimal(row["myPrice之总计"]), Convert.ToInt32(GetSet._XSW));
+					decimal c = Math.Round(Convert.ToDecimal(row["CostPrice之总计"]), Convert.ToInt32(GetSet._XSW));
+					tj.Rows.Add(row[key] is DateTime ? ((DateTime)row[key]).ToShortDateString() : row[key], row["Sl之总计"], s, c, s - c);
+					sl += Convert.ToDecimal(row["Sl之总计"]);
+					je += s;
+					ml += s - c;
+				}
+				catch (System.Exception _Exception)
+				{
+					journal.journal._journal(_Exception.Message.ToString(), GetSet.UserName);
+				}
+			}
+			if (tb.Length > 0)
+			{
+				tb[0].Text = tj.Rows.Count.ToString();
+				tb[1].Text = sl.ToString();
+				tb[2].Text = je.ToString();
+				tb[3].Text = ml.ToString();
+			}
+			return tj;
+		}
+		private void button111_Click(object sender, System.EventArgs e)
+		{
+			operateDatabase.FristTime = this.dateTimePicker33.Value;
+			operateDatabase.NextTime = this.dateTimePicker32.Value;
+			this.dataGridView31.DataSource = this.NxTongJi(operateDatabase.GetDataVerverMouth(), "MyDate", "月份", this.textBox111, this.textBox112, this.textBox113, this.textBox114);
+		}
+		private void dataGridView31_CellClick(object sender, DataGridViewCellEventArgs e)
+		{
+			if (this.dataGridView31.SelectedRows.Count > 0)
+			{
+				this.dataGridView32.DataSource = this.NxTongJi(operateDatabase.GetMTJMouth(Convert.ToDateTime(this.dataGridView31.SelectedRows[0].Cells[0].Value + "-01")), "OpDate", "日期");
+			}
+		}
+		private void button112_Click(object sender, System.EventArgs e)
+		{
+			operateDatabase.FristTime = this.dateTimePicker35.Value;
+			operateDatabase.NextTime = this.dateTimePicker34.Value;
+			this.dataGridView33.DataSource = this.NxTongJi(operateDatabase.GetDataVerverNian(), "MyDate", "年份", this.textBox115, this.textBox116, this.textBox117, this.textBox118);
+		}
+		private void dataGridView33_CellClick(object sender, DataGridViewCellEventArgs e)
+		{
+			if (this.dataGridView33.SelectedRows.Count > 0)
+			{
+				this.dataGridView34.DataSource = this.NxTongJi(operateDatabase.GetMTJNian(new DateTime(Convert.ToInt32(this.dataGridView33.SelectedRows[0].Cells[0].Value), 1, 1)), "MyDate", "月份");
+			}
+		}
 	}
 }

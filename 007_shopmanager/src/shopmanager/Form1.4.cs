@@ -342,7 +342,9 @@ namespace shopmanager
                 }
                 if (dvrsb != null)
                 {
-                    this.dataGridView2.Rows.Remove(dvrsb);
+                    // The grid is bound, so the row goes from its DataView (Mono's Rows.Remove on a bound grid drops
+                    // a different grid row and leaves the data as it was).
+                    ((DataRowView)dvrsb.DataBoundItem).Delete();
                 }
             }
         }

@@ -86,11 +86,13 @@ namespace shopmanager
         private void imageButton10_Click_1(object sender, EventArgs e)
         {
             // The main window handle is published before Pos opens, so other forms can reach this
-            // window. The detail worker starts after the modal checkout dialog closes.
+            // window. After the modal checkout dialog closes, the totals are worked out again (Pos
+            // empties the cart) and the detail worker starts.
             GetSet.GetSet.MainHwnd = this.Handle;
             Pos pos = new Pos(label5, textBox1, label2, label3,label58,this.BackColor, checkBox1, dateTimePicker1, comboBox14);
 
             pos.ShowDialog();
+            xiaoshu();
             NxBackMingX.RunWorkerAsync();
         }
 
@@ -125,8 +127,7 @@ namespace shopmanager
             GetSet.GetSet.MainHwnd = this.Handle;
             Pos pos = new Pos(label5, textBox1, label2, label3, label58, this.BackColor, checkBox1, dateTimePicker1, comboBox14);
             pos.ShowDialog();
-            // Unlike imageButton10, this path works out the totals again before it starts the
-            // worker.
+            // As with imageButton10, the totals are worked out again before the worker starts.
             xiaoshu();
             NxBackMingX.RunWorkerAsync();
         }
@@ -606,6 +607,12 @@ namespace shopmanager
             CaiGouJinHuoid = 1;
             CaiGouJinHuo(CaiGouJinHuoid);
         }
+
+        private void comboBox6_SelectedIndexChanged(object sender, EventArgs e)
+        {
+            CaiGouJinHuoid = 0;
+            CaiGouJinHuo(CaiGouJinHuoid);
+        }
         /// <summary>
         /// The mode picks the query. 0 uses the comboBox6 date preset, 1 searches by the typed text
         /// with type 3, and 2 searches by the selected tree node's tag with type 1. Any other value
@@ -864,6 +871,19 @@ namespace shopmanager
             catch { }
         }
       
+        /// <summary>
+        /// 在销售单上选的营业员写回那一行（Selectindex）
+        /// </summary>
+        private void comboBox17_SelectedIndexChanged(object sender, EventArgs e)
+        {
+            if (comboBox17.Visible && comboBox17.SelectedIndex != -1 && Selectindex < dataGridView1.Rows.Count)
+            {
+                DataRowView worker = (DataRowView)comboBox17.SelectedItem;
+                dataGridView1.Rows[Selectindex].Cells["销售人员"].Value = worker["WorkerName"].ToString();
+                dataGridView1.Rows[Selectindex].Cells["销售人员ID"].Value = worker["WorkerID"].ToString();
+            }
+        }
+
         private void dataGridView1_CellMouseClick(object sender, DataGridViewCellMouseEventArgs e)
         {
 

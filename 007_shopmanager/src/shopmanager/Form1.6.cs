@@ -255,7 +255,8 @@ namespace shopmanager
                 {
                     foreach (DataGridViewRow nx in this.dataGridView1.SelectedRows)
                     {
-                        dataGridView1.Rows.Remove(nx);
+                        // The line is taken out of the cart table the grid is bound to (Mono's grid would drop only its own row).
+                        operateDatabase.XiaoDataTable.Rows.Remove(((DataRowView)nx.DataBoundItem).Row);
                         // Totals are recomputed after each removed row.
                         xiaoshu();
                     }

@@ -186,7 +186,7 @@ namespace shopmanager
         /// </summary>
         private void backgroundWorker3_DoWork(object sender, DoWorkEventArgs e)
         {
-            VerSion = VendorServer.VendorServer.Get("版本");
+            VerSion = GetSet.GetSet.Software = VendorServer.VendorServer.Get("版本");
             GetSet.GetSet.SetCompayUrl = VendorServer.VendorServer.Get("官网");
             GetSet.GetSet.Setxiaoshou = VendorServer.VendorServer.Get("销售");
             GetSet.GetSet.Setjishu = VendorServer.VendorServer.Get("技术");
@@ -208,6 +208,18 @@ namespace shopmanager
         {
             dataGridView2.DataSource = operateDatabase.SetMeiRiXiaoShouView(Date);
             dataGridView2_Sorted(dataGridView2, EventArgs.Empty);
+        }
+
+        /// <summary>
+        /// 每日明细：点中的销售单的明细
+        /// </summary>
+        private void dataGridView2_CellClick(object sender, DataGridViewCellEventArgs e)
+        {
+            if (dataGridView2.SelectedRows.Count > 0)
+            {
+                str123 = dataGridView2.SelectedRows[0].Cells["mIDDataGridViewTextBoxColumn"].Value.ToString();
+                dataGridView3.DataSource = (dt123 = operateDatabase.SetSHuJU(str123));
+            }
         }
 
         /// <summary>

@@ -150,6 +150,11 @@ namespace shopmanager
             this.库存数量 = new System.Windows.Forms.DataGridViewTextBoxColumn();
             this.赠送商品 = new System.Windows.Forms.DataGridViewTextBoxColumn();
             this.goodBarCodeDataGridViewTextBoxColumn = new System.Windows.Forms.DataGridViewTextBoxColumn();
+            this.goodIDDataGridViewTextBoxColumn21 = new System.Windows.Forms.DataGridViewTextBoxColumn();
+            this.goodNameDataGridViewTextBoxColumn21 = new System.Windows.Forms.DataGridViewTextBoxColumn();
+            this.outPriceDataGridViewTextBoxColumn21 = new System.Windows.Forms.DataGridViewTextBoxColumn();
+            this.xSSLDataGridViewTextBoxColumn21 = new System.Windows.Forms.DataGridViewTextBoxColumn();
+            this.myRemarkDataGridViewTextBoxColumn21 = new System.Windows.Forms.DataGridViewTextBoxColumn();
             this.label9 = new System.Windows.Forms.Label();
             this.label10 = new System.Windows.Forms.Label();
             this.label8 = new System.Windows.Forms.Label();
@@ -217,6 +222,12 @@ namespace shopmanager
             this.treeView1 = new System.Windows.Forms.TreeView();
             this.dataGridView4 = new System.Windows.Forms.DataGridView();
             this.dataGridViewTextBoxColumn1 = new System.Windows.Forms.DataGridViewTextBoxColumn();
+            this.spzlGoodName = new System.Windows.Forms.DataGridViewTextBoxColumn();
+            this.spzlBarCode = new System.Windows.Forms.DataGridViewTextBoxColumn();
+            this.spzlMC = new System.Windows.Forms.DataGridViewTextBoxColumn();
+            this.spzlInPrice = new System.Windows.Forms.DataGridViewTextBoxColumn();
+            this.spzlPinYin = new System.Windows.Forms.DataGridViewTextBoxColumn();
+            this.spzlRemark = new System.Windows.Forms.DataGridViewTextBoxColumn();
             this.dataGridViewTextBoxColumn6 = new System.Windows.Forms.DataGridViewTextBoxColumn();
             this.dataGridViewTextBoxColumn24 = new System.Windows.Forms.DataGridViewTextBoxColumn();
             this.dataGridViewTextBoxColumn23 = new System.Windows.Forms.DataGridViewTextBoxColumn();
@@ -233,6 +244,14 @@ namespace shopmanager
             this.imageButton70 = new LT.WinForm.ImageButton.ImageButton();
             this.dataGridView8 = new System.Windows.Forms.DataGridView();
             this.Column26 = new System.Windows.Forms.DataGridViewTextBoxColumn();
+            this.cgjhPCBH = new System.Windows.Forms.DataGridViewTextBoxColumn();
+            this.cgjhRq = new System.Windows.Forms.DataGridViewTextBoxColumn();
+            this.cgjhGoodID = new System.Windows.Forms.DataGridViewTextBoxColumn();
+            this.cgjhGoodName = new System.Windows.Forms.DataGridViewTextBoxColumn();
+            this.cgjhSPLBMC = new System.Windows.Forms.DataGridViewTextBoxColumn();
+            this.cgjhGHS = new System.Windows.Forms.DataGridViewTextBoxColumn();
+            this.cgjhShouJia = new System.Windows.Forms.DataGridViewTextBoxColumn();
+            this.cgjhRemark = new System.Windows.Forms.DataGridViewTextBoxColumn();
             this.Column28 = new System.Windows.Forms.DataGridViewTextBoxColumn();
             this.label35 = new System.Windows.Forms.Label();
             this.textBox22 = new System.Windows.Forms.TextBox();
@@ -249,6 +268,9 @@ namespace shopmanager
             this.imageButton69 = new LT.WinForm.ImageButton.ImageButton();
             this.dataGridView19 = new System.Windows.Forms.DataGridView();
             this.mIDDataGridViewTextBoxColumn4 = new System.Windows.Forms.DataGridViewTextBoxColumn();
+            this.ghsmRq = new System.Windows.Forms.DataGridViewTextBoxColumn();
+            this.ghsmOpWorker = new System.Windows.Forms.DataGridViewTextBoxColumn();
+            this.ghsmRamark = new System.Windows.Forms.DataGridViewTextBoxColumn();
             this.sLDataGridViewTextBoxColumn5 = new System.Windows.Forms.DataGridViewTextBoxColumn();
             this.moneyDataGridViewTextBoxColumn = new System.Windows.Forms.DataGridViewTextBoxColumn();
             this.label40 = new System.Windows.Forms.Label();
@@ -259,6 +281,10 @@ namespace shopmanager
             this.textBox85 = new System.Windows.Forms.TextBox();
             this.gHS_DDataGridView = new System.Windows.Forms.DataGridView();
             this.tHSLDataGridViewTextBoxColumn = new System.Windows.Forms.DataGridViewTextBoxColumn();
+            this.ghsdGoodID = new System.Windows.Forms.DataGridViewTextBoxColumn();
+            this.ghsdGoodName = new System.Windows.Forms.DataGridViewTextBoxColumn();
+            this.ghsdInPrice = new System.Windows.Forms.DataGridViewTextBoxColumn();
+            this.ghsdGHC = new System.Windows.Forms.DataGridViewTextBoxColumn();
             this.sumPriceDataGridViewTextBoxColumn = new System.Windows.Forms.DataGridViewTextBoxColumn();
             this.label43 = new System.Windows.Forms.Label();
             this.textBox79 = new System.Windows.Forms.TextBox();
@@ -278,6 +304,9 @@ namespace shopmanager
             this.button56 = new System.Windows.Forms.Button();
             this.dataGridView9 = new System.Windows.Forms.DataGridView();
             this.goodNameDataGridViewTextBoxColumn = new System.Windows.Forms.DataGridViewTextBoxColumn();
+            this.kcydBDLX = new System.Windows.Forms.DataGridViewTextBoxColumn();
+            this.kcydRq = new System.Windows.Forms.DataGridViewTextBoxColumn();
+            this.kcydRemark = new System.Windows.Forms.DataGridViewTextBoxColumn();
             this.dataGridViewTextBoxColumn54 = new System.Windows.Forms.DataGridViewTextBoxColumn();
             this.dataGridViewTextBoxColumn62 = new System.Windows.Forms.DataGridViewTextBoxColumn();
             this.SL = new System.Windows.Forms.DataGridViewTextBoxColumn();
@@ -289,6 +318,12 @@ namespace shopmanager
             this.label52 = new System.Windows.Forms.Label();
             this.dataGridView10 = new System.Windows.Forms.DataGridView();
             this.dataGridViewTextBoxColumn82 = new System.Windows.Forms.DataGridViewTextBoxColumn();
+            this.dqkcGoodID = new System.Windows.Forms.DataGridViewTextBoxColumn();
+            this.dqkcGoodName = new System.Windows.Forms.DataGridViewTextBoxColumn();
+            this.dqkcBarCode = new System.Windows.Forms.DataGridViewTextBoxColumn();
+            this.dqkcMC = new System.Windows.Forms.DataGridViewTextBoxColumn();
+            this.dqkcOutPrice = new System.Windows.Forms.DataGridViewTextBoxColumn();
+            this.dqkcOutMen = new System.Windows.Forms.DataGridViewTextBoxColumn();
             this.XSSL = new System.Windows.Forms.DataGridViewTextBoxColumn();
             this.label53 = new System.Windows.Forms.Label();
             this.comboBox3 = new System.Windows.Forms.ComboBox();
@@ -388,6 +423,38 @@ namespace shopmanager
             this.dataGridView24 = new System.Windows.Forms.DataGridView();
             this.label95 = new System.Windows.Forms.Label();
             this.label96 = new System.Windows.Forms.Label();
+            this.label111 = new System.Windows.Forms.Label();
+            this.dateTimePicker33 = new System.Windows.Forms.DateTimePicker();
+            this.label112 = new System.Windows.Forms.Label();
+            this.dateTimePicker32 = new System.Windows.Forms.DateTimePicker();
+            this.button111 = new System.Windows.Forms.Button();
+            this.dataGridView31 = new System.Windows.Forms.DataGridView();
+            this.label113 = new System.Windows.Forms.Label();
+            this.dataGridView32 = new System.Windows.Forms.DataGridView();
+            this.label114 = new System.Windows.Forms.Label();
+            this.textBox111 = new System.Windows.Forms.TextBox();
+            this.label115 = new System.Windows.Forms.Label();
+            this.textBox112 = new System.Windows.Forms.TextBox();
+            this.label116 = new System.Windows.Forms.Label();
+            this.textBox113 = new System.Windows.Forms.TextBox();
+            this.label117 = new System.Windows.Forms.Label();
+            this.textBox114 = new System.Windows.Forms.TextBox();
+            this.label121 = new System.Windows.Forms.Label();
+            this.dateTimePicker35 = new System.Windows.Forms.DateTimePicker();
+            this.label122 = new System.Windows.Forms.Label();
+            this.dateTimePicker34 = new System.Windows.Forms.DateTimePicker();
+            this.button112 = new System.Windows.Forms.Button();
+            this.dataGridView33 = new System.Windows.Forms.DataGridView();
+            this.label123 = new System.Windows.Forms.Label();
+            this.dataGridView34 = new System.Windows.Forms.DataGridView();
+            this.label124 = new System.Windows.Forms.Label();
+            this.textBox115 = new System.Windows.Forms.TextBox();
+            this.label125 = new System.Windows.Forms.Label();
+            this.textBox116 = new System.Windows.Forms.TextBox();
+            this.label126 = new System.Windows.Forms.Label();
+            this.textBox117 = new System.Windows.Forms.TextBox();
+            this.label127 = new System.Windows.Forms.Label();
+            this.textBox118 = new System.Windows.Forms.TextBox();
             this.label97 = new System.Windows.Forms.Label();
             this.contextMenuStrip1 = new System.Windows.Forms.ContextMenuStrip(this.components);
             this.toolStripMenuItem19 = new System.Windows.Forms.ToolStripMenuItem();
@@ -531,6 +598,10 @@ namespace shopmanager
             ((System.ComponentModel.ISupportInitialize)(this.dataGridView14)).BeginInit();
             ((System.ComponentModel.ISupportInitialize)(this.dataGridView20)).BeginInit();
             ((System.ComponentModel.ISupportInitialize)(this.dataGridView15)).BeginInit();
+            ((System.ComponentModel.ISupportInitialize)(this.dataGridView31)).BeginInit();
+            ((System.ComponentModel.ISupportInitialize)(this.dataGridView32)).BeginInit();
+            ((System.ComponentModel.ISupportInitialize)(this.dataGridView33)).BeginInit();
+            ((System.ComponentModel.ISupportInitialize)(this.dataGridView34)).BeginInit();
             ((System.ComponentModel.ISupportInitialize)(this.dataGridView22)).BeginInit();
             ((System.ComponentModel.ISupportInitialize)(this.dataGridView24)).BeginInit();
             this.contextMenuStrip1.SuspendLayout();
@@ -1537,6 +1608,7 @@ namespace shopmanager
             this.comboBox17.Size = new System.Drawing.Size(90, 20);
             this.comboBox17.TabIndex = 21;
             this.comboBox17.Visible = false;
+            this.comboBox17.SelectedIndexChanged += new System.EventHandler(this.comboBox17_SelectedIndexChanged);
             // 
             // tableLayoutPanel12
             // 
@@ -1693,7 +1765,13 @@ namespace shopmanager
             this.dataGridView21.BackgroundColor = System.Drawing.SystemColors.Window;
             this.dataGridView21.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize;
             this.dataGridView21.Columns.AddRange(new System.Windows.Forms.DataGridViewColumn[] {
-                        this.goodBarCodeDataGridViewTextBoxColumn});
+                        this.goodIDDataGridViewTextBoxColumn21,
+                        this.goodNameDataGridViewTextBoxColumn21,
+                        this.goodBarCodeDataGridViewTextBoxColumn,
+                        this.outPriceDataGridViewTextBoxColumn21,
+                        this.xSSLDataGridViewTextBoxColumn21,
+                        this.myRemarkDataGridViewTextBoxColumn21});
+            this.dataGridView21.AutoGenerateColumns = false;
             this.dataGridView21.Dock = System.Windows.Forms.DockStyle.Fill;
             this.dataGridView21.Name = "dataGridView21";
             this.dataGridView21.ReadOnly = true;
@@ -1711,6 +1789,36 @@ namespace shopmanager
             this.goodBarCodeDataGridViewTextBoxColumn.DataPropertyName = "GoodBarCode";
             this.goodBarCodeDataGridViewTextBoxColumn.HeaderText = "条码";
             this.goodBarCodeDataGridViewTextBoxColumn.Name = "goodBarCodeDataGridViewTextBoxColumn";
+            // 
+            // goodIDDataGridViewTextBoxColumn21
+            // 
+            this.goodIDDataGridViewTextBoxColumn21.DataPropertyName = "GoodID";
+            this.goodIDDataGridViewTextBoxColumn21.HeaderText = "商品编号";
+            this.goodIDDataGridViewTextBoxColumn21.Name = "goodIDDataGridViewTextBoxColumn21";
+            // 
+            // goodNameDataGridViewTextBoxColumn21
+            // 
+            this.goodNameDataGridViewTextBoxColumn21.DataPropertyName = "GoodName";
+            this.goodNameDataGridViewTextBoxColumn21.HeaderText = "名称";
+            this.goodNameDataGridViewTextBoxColumn21.Name = "goodNameDataGridViewTextBoxColumn21";
+            // 
+            // outPriceDataGridViewTextBoxColumn21
+            // 
+            this.outPriceDataGridViewTextBoxColumn21.DataPropertyName = "OutPrice";
+            this.outPriceDataGridViewTextBoxColumn21.HeaderText = "售价";
+            this.outPriceDataGridViewTextBoxColumn21.Name = "outPriceDataGridViewTextBoxColumn21";
+            // 
+            // xSSLDataGridViewTextBoxColumn21
+            // 
+            this.xSSLDataGridViewTextBoxColumn21.DataPropertyName = "XSSL";
+            this.xSSLDataGridViewTextBoxColumn21.HeaderText = "库存";
+            this.xSSLDataGridViewTextBoxColumn21.Name = "xSSLDataGridViewTextBoxColumn21";
+            // 
+            // myRemarkDataGridViewTextBoxColumn21
+            // 
+            this.myRemarkDataGridViewTextBoxColumn21.DataPropertyName = "MyRemark";
+            this.myRemarkDataGridViewTextBoxColumn21.HeaderText = "规格";
+            this.myRemarkDataGridViewTextBoxColumn21.Name = "myRemarkDataGridViewTextBoxColumn21";
             // 
             // label9
             // 
@@ -1879,6 +1987,7 @@ namespace shopmanager
             this.dataGridView2.Size = new System.Drawing.Size(814, 270);
             this.dataGridView2.TabIndex = 2;
             this.dataGridView2.Sorted += new System.EventHandler(this.dataGridView2_Sorted);
+            this.dataGridView2.CellClick += new System.Windows.Forms.DataGridViewCellEventHandler(this.dataGridView2_CellClick);
             // 
             // mIDDataGridViewTextBoxColumn
             // 
@@ -2425,10 +2534,17 @@ namespace shopmanager
             this.dataGridView4.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize;
             this.dataGridView4.Columns.AddRange(new System.Windows.Forms.DataGridViewColumn[] {
                         this.dataGridViewTextBoxColumn1,
+                        this.spzlGoodName,
+                        this.spzlBarCode,
+                        this.spzlMC,
+                        this.spzlInPrice,
                         this.dataGridViewTextBoxColumn6,
                         this.dataGridViewTextBoxColumn24,
                         this.dataGridViewTextBoxColumn23,
+                        this.spzlPinYin,
+                        this.spzlRemark,
                         this.GoodsID});
+            this.dataGridView4.AutoGenerateColumns = false;
             this.dataGridView4.ContextMenuStrip = this.contextMenuStrip2;
             this.dataGridView4.Anchor = ((System.Windows.Forms.AnchorStyles)((((System.Windows.Forms.AnchorStyles.Top | System.Windows.Forms.AnchorStyles.Left) | System.Windows.Forms.AnchorStyles.Bottom) | System.Windows.Forms.AnchorStyles.Right)));
             this.dataGridView4.Location = new System.Drawing.Point(196, 84);
@@ -2440,6 +2556,42 @@ namespace shopmanager
             this.dataGridView4.TabIndex = 3;
             this.dataGridView4.CellMouseDown += new System.Windows.Forms.DataGridViewCellMouseEventHandler(this.dataGridView4_CellMouseDown);
             this.dataGridView4.Sorted += new System.EventHandler(this.dataGridView4_Sorted);
+            // 
+            // spzlGoodName
+            // 
+            this.spzlGoodName.DataPropertyName = "GoodName";
+            this.spzlGoodName.HeaderText = "名称";
+            this.spzlGoodName.Name = "spzlGoodName";
+            // 
+            // spzlBarCode
+            // 
+            this.spzlBarCode.DataPropertyName = "GoodBarCode";
+            this.spzlBarCode.HeaderText = "条形码";
+            this.spzlBarCode.Name = "spzlBarCode";
+            // 
+            // spzlMC
+            // 
+            this.spzlMC.DataPropertyName = "MC";
+            this.spzlMC.HeaderText = "类别";
+            this.spzlMC.Name = "spzlMC";
+            // 
+            // spzlInPrice
+            // 
+            this.spzlInPrice.DataPropertyName = "InPrice";
+            this.spzlInPrice.HeaderText = "进价";
+            this.spzlInPrice.Name = "spzlInPrice";
+            // 
+            // spzlPinYin
+            // 
+            this.spzlPinYin.DataPropertyName = "PinYin";
+            this.spzlPinYin.HeaderText = "拼音";
+            this.spzlPinYin.Name = "spzlPinYin";
+            // 
+            // spzlRemark
+            // 
+            this.spzlRemark.DataPropertyName = "MyRemark";
+            this.spzlRemark.HeaderText = "备注";
+            this.spzlRemark.Name = "spzlRemark";
             // 
             // dataGridViewTextBoxColumn1
             // 
@@ -2521,6 +2673,7 @@ namespace shopmanager
             this.comboBox6.Name = "comboBox6";
             this.comboBox6.Size = new System.Drawing.Size(100, 20);
             this.comboBox6.TabIndex = 1;
+            this.comboBox6.SelectedIndexChanged += new System.EventHandler(this.comboBox6_SelectedIndexChanged);
             // 
             // label32
             // 
@@ -2602,8 +2755,17 @@ namespace shopmanager
             this.dataGridView8.BackgroundColor = System.Drawing.SystemColors.Window;
             this.dataGridView8.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize;
             this.dataGridView8.Columns.AddRange(new System.Windows.Forms.DataGridViewColumn[] {
+                        this.cgjhPCBH,
+                        this.cgjhRq,
+                        this.cgjhGoodID,
+                        this.cgjhGoodName,
+                        this.cgjhSPLBMC,
+                        this.cgjhGHS,
+                        this.Column28,
+                        this.cgjhShouJia,
                         this.Column26,
-                        this.Column28});
+                        this.cgjhRemark});
+            this.dataGridView8.AutoGenerateColumns = false;
             this.dataGridView8.Anchor = ((System.Windows.Forms.AnchorStyles)((((System.Windows.Forms.AnchorStyles.Top | System.Windows.Forms.AnchorStyles.Left) | System.Windows.Forms.AnchorStyles.Bottom) | System.Windows.Forms.AnchorStyles.Right)));
             this.dataGridView8.Location = new System.Drawing.Point(10, 84);
             this.dataGridView8.Name = "dataGridView8";
@@ -2612,6 +2774,54 @@ namespace shopmanager
             this.dataGridView8.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect;
             this.dataGridView8.Size = new System.Drawing.Size(814, 521);
             this.dataGridView8.TabIndex = 10;
+            // 
+            // cgjhPCBH
+            // 
+            this.cgjhPCBH.DataPropertyName = "PCBH";
+            this.cgjhPCBH.HeaderText = "批次";
+            this.cgjhPCBH.Name = "cgjhPCBH";
+            // 
+            // cgjhRq
+            // 
+            this.cgjhRq.DataPropertyName = "rq";
+            this.cgjhRq.HeaderText = "日期";
+            this.cgjhRq.Name = "cgjhRq";
+            // 
+            // cgjhGoodID
+            // 
+            this.cgjhGoodID.DataPropertyName = "GoodID";
+            this.cgjhGoodID.HeaderText = "商品编号";
+            this.cgjhGoodID.Name = "cgjhGoodID";
+            // 
+            // cgjhGoodName
+            // 
+            this.cgjhGoodName.DataPropertyName = "GoodName";
+            this.cgjhGoodName.HeaderText = "名称";
+            this.cgjhGoodName.Name = "cgjhGoodName";
+            // 
+            // cgjhSPLBMC
+            // 
+            this.cgjhSPLBMC.DataPropertyName = "SPLBMC";
+            this.cgjhSPLBMC.HeaderText = "类别";
+            this.cgjhSPLBMC.Name = "cgjhSPLBMC";
+            // 
+            // cgjhGHS
+            // 
+            this.cgjhGHS.DataPropertyName = "MC";
+            this.cgjhGHS.HeaderText = "供应商";
+            this.cgjhGHS.Name = "cgjhGHS";
+            // 
+            // cgjhShouJia
+            // 
+            this.cgjhShouJia.DataPropertyName = "ShouJia";
+            this.cgjhShouJia.HeaderText = "售价";
+            this.cgjhShouJia.Name = "cgjhShouJia";
+            // 
+            // cgjhRemark
+            // 
+            this.cgjhRemark.DataPropertyName = "MyRemark";
+            this.cgjhRemark.HeaderText = "备注";
+            this.cgjhRemark.Name = "cgjhRemark";
             // 
             // Column26
             // 
@@ -2797,8 +3007,12 @@ namespace shopmanager
             this.dataGridView19.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize;
             this.dataGridView19.Columns.AddRange(new System.Windows.Forms.DataGridViewColumn[] {
                         this.mIDDataGridViewTextBoxColumn4,
+                        this.ghsmRq,
                         this.sLDataGridViewTextBoxColumn5,
-                        this.moneyDataGridViewTextBoxColumn});
+                        this.moneyDataGridViewTextBoxColumn,
+                        this.ghsmOpWorker,
+                        this.ghsmRamark});
+            this.dataGridView19.AutoGenerateColumns = false;
             this.dataGridView19.ContextMenuStrip = this.contextMenuStrip14;
             this.dataGridView19.Anchor = ((System.Windows.Forms.AnchorStyles)(((System.Windows.Forms.AnchorStyles.Top | System.Windows.Forms.AnchorStyles.Left) | System.Windows.Forms.AnchorStyles.Right)));
             this.dataGridView19.Location = new System.Drawing.Point(10, 84);
@@ -2809,6 +3023,24 @@ namespace shopmanager
             this.dataGridView19.Size = new System.Drawing.Size(814, 230);
             this.dataGridView19.TabIndex = 9;
             this.dataGridView19.CellClick += new System.Windows.Forms.DataGridViewCellEventHandler(this.dataGridView19_CellClick);
+            // 
+            // ghsmRq
+            // 
+            this.ghsmRq.DataPropertyName = "rq";
+            this.ghsmRq.HeaderText = "日期";
+            this.ghsmRq.Name = "ghsmRq";
+            // 
+            // ghsmOpWorker
+            // 
+            this.ghsmOpWorker.DataPropertyName = "OpWorker";
+            this.ghsmOpWorker.HeaderText = "经手人";
+            this.ghsmOpWorker.Name = "ghsmOpWorker";
+            // 
+            // ghsmRamark
+            // 
+            this.ghsmRamark.DataPropertyName = "Ramark";
+            this.ghsmRamark.HeaderText = "备注";
+            this.ghsmRamark.Name = "ghsmRamark";
             // 
             // mIDDataGridViewTextBoxColumn4
             // 
@@ -2886,8 +3118,13 @@ namespace shopmanager
             this.gHS_DDataGridView.BackgroundColor = System.Drawing.SystemColors.Window;
             this.gHS_DDataGridView.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize;
             this.gHS_DDataGridView.Columns.AddRange(new System.Windows.Forms.DataGridViewColumn[] {
+                        this.ghsdGoodID,
+                        this.ghsdGoodName,
+                        this.ghsdInPrice,
                         this.tHSLDataGridViewTextBoxColumn,
-                        this.sumPriceDataGridViewTextBoxColumn});
+                        this.sumPriceDataGridViewTextBoxColumn,
+                        this.ghsdGHC});
+            this.gHS_DDataGridView.AutoGenerateColumns = false;
             this.gHS_DDataGridView.ContextMenuStrip = this.contextMenuStrip14;
             this.gHS_DDataGridView.Anchor = ((System.Windows.Forms.AnchorStyles)((((System.Windows.Forms.AnchorStyles.Top | System.Windows.Forms.AnchorStyles.Left) | System.Windows.Forms.AnchorStyles.Bottom) | System.Windows.Forms.AnchorStyles.Right)));
             this.gHS_DDataGridView.Location = new System.Drawing.Point(10, 348);
@@ -2897,6 +3134,30 @@ namespace shopmanager
             this.gHS_DDataGridView.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect;
             this.gHS_DDataGridView.Size = new System.Drawing.Size(814, 257);
             this.gHS_DDataGridView.TabIndex = 16;
+            // 
+            // ghsdGoodID
+            // 
+            this.ghsdGoodID.DataPropertyName = "GoodID";
+            this.ghsdGoodID.HeaderText = "商品编号";
+            this.ghsdGoodID.Name = "ghsdGoodID";
+            // 
+            // ghsdGoodName
+            // 
+            this.ghsdGoodName.DataPropertyName = "GoodName";
+            this.ghsdGoodName.HeaderText = "名称";
+            this.ghsdGoodName.Name = "ghsdGoodName";
+            // 
+            // ghsdInPrice
+            // 
+            this.ghsdInPrice.DataPropertyName = "InPrice";
+            this.ghsdInPrice.HeaderText = "进价";
+            this.ghsdInPrice.Name = "ghsdInPrice";
+            // 
+            // ghsdGHC
+            // 
+            this.ghsdGHC.DataPropertyName = "GHC";
+            this.ghsdGHC.HeaderText = "供应商";
+            this.ghsdGHC.Name = "ghsdGHC";
             // 
             // tHSLDataGridViewTextBoxColumn
             // 
@@ -3099,7 +3360,11 @@ namespace shopmanager
                         this.dataGridViewTextBoxColumn54,
                         this.dataGridViewTextBoxColumn62,
                         this.SL,
-                        this.GoodID});
+                        this.GoodID,
+                        this.kcydBDLX,
+                        this.kcydRq,
+                        this.kcydRemark});
+            this.dataGridView9.AutoGenerateColumns = false;
             this.dataGridView9.Anchor = ((System.Windows.Forms.AnchorStyles)((((System.Windows.Forms.AnchorStyles.Top | System.Windows.Forms.AnchorStyles.Left) | System.Windows.Forms.AnchorStyles.Bottom) | System.Windows.Forms.AnchorStyles.Right)));
             this.dataGridView9.Location = new System.Drawing.Point(10, 84);
             this.dataGridView9.Name = "dataGridView9";
@@ -3110,6 +3375,24 @@ namespace shopmanager
             this.dataGridView9.TabIndex = 10;
             this.dataGridView9.CellClick += new System.Windows.Forms.DataGridViewCellEventHandler(this.dataGridView9_CellClick);
             this.dataGridView9.CellPainting += new System.Windows.Forms.DataGridViewCellPaintingEventHandler(this.dataGridView9_CellPainting);
+            // 
+            // kcydBDLX
+            // 
+            this.kcydBDLX.DataPropertyName = "BDLX";
+            this.kcydBDLX.HeaderText = "异动类别";
+            this.kcydBDLX.Name = "kcydBDLX";
+            // 
+            // kcydRq
+            // 
+            this.kcydRq.DataPropertyName = "rq";
+            this.kcydRq.HeaderText = "日期";
+            this.kcydRq.Name = "kcydRq";
+            // 
+            // kcydRemark
+            // 
+            this.kcydRemark.DataPropertyName = "MyRemark";
+            this.kcydRemark.HeaderText = "备注";
+            this.kcydRemark.Name = "kcydRemark";
             // 
             // goodNameDataGridViewTextBoxColumn
             // 
@@ -3208,8 +3491,15 @@ namespace shopmanager
             this.dataGridView10.BackgroundColor = System.Drawing.SystemColors.Window;
             this.dataGridView10.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize;
             this.dataGridView10.Columns.AddRange(new System.Windows.Forms.DataGridViewColumn[] {
+                        this.dqkcGoodID,
+                        this.dqkcGoodName,
+                        this.dqkcBarCode,
+                        this.dqkcMC,
+                        this.dqkcOutPrice,
                         this.dataGridViewTextBoxColumn82,
-                        this.XSSL});
+                        this.XSSL,
+                        this.dqkcOutMen});
+            this.dataGridView10.AutoGenerateColumns = false;
             this.dataGridView10.Anchor = ((System.Windows.Forms.AnchorStyles)((((System.Windows.Forms.AnchorStyles.Top | System.Windows.Forms.AnchorStyles.Left) | System.Windows.Forms.AnchorStyles.Bottom) | System.Windows.Forms.AnchorStyles.Right)));
             this.dataGridView10.Location = new System.Drawing.Point(10, 52);
             this.dataGridView10.Name = "dataGridView10";
@@ -3220,6 +3510,42 @@ namespace shopmanager
             this.dataGridView10.TabIndex = 1;
             this.dataGridView10.CellPainting += new System.Windows.Forms.DataGridViewCellPaintingEventHandler(this.dataGridView10_CellPainting);
             this.dataGridView10.Sorted += new System.EventHandler(this.dataGridView10_Sorted);
+            // 
+            // dqkcGoodID
+            // 
+            this.dqkcGoodID.DataPropertyName = "GoodID";
+            this.dqkcGoodID.HeaderText = "商品编号";
+            this.dqkcGoodID.Name = "dqkcGoodID";
+            // 
+            // dqkcGoodName
+            // 
+            this.dqkcGoodName.DataPropertyName = "GoodName";
+            this.dqkcGoodName.HeaderText = "名称";
+            this.dqkcGoodName.Name = "dqkcGoodName";
+            // 
+            // dqkcBarCode
+            // 
+            this.dqkcBarCode.DataPropertyName = "GoodBarCode";
+            this.dqkcBarCode.HeaderText = "条形码";
+            this.dqkcBarCode.Name = "dqkcBarCode";
+            // 
+            // dqkcMC
+            // 
+            this.dqkcMC.DataPropertyName = "MC";
+            this.dqkcMC.HeaderText = "类别";
+            this.dqkcMC.Name = "dqkcMC";
+            // 
+            // dqkcOutPrice
+            // 
+            this.dqkcOutPrice.DataPropertyName = "OutPrice";
+            this.dqkcOutPrice.HeaderText = "售价";
+            this.dqkcOutPrice.Name = "dqkcOutPrice";
+            // 
+            // dqkcOutMen
+            // 
+            this.dqkcOutMen.DataPropertyName = "OutMen";
+            this.dqkcOutMen.HeaderText = "库存金额";
+            this.dqkcOutMen.Name = "dqkcOutMen";
             // 
             // dataGridViewTextBoxColumn82
             // 
@@ -4311,6 +4637,22 @@ namespace shopmanager
             // xiaoshouyuebaobiao
             // 
             this.xiaoshouyuebaobiao.Controls.Add(this.label95);
+            this.xiaoshouyuebaobiao.Controls.Add(this.label111);
+            this.xiaoshouyuebaobiao.Controls.Add(this.dateTimePicker33);
+            this.xiaoshouyuebaobiao.Controls.Add(this.label112);
+            this.xiaoshouyuebaobiao.Controls.Add(this.dateTimePicker32);
+            this.xiaoshouyuebaobiao.Controls.Add(this.button111);
+            this.xiaoshouyuebaobiao.Controls.Add(this.dataGridView31);
+            this.xiaoshouyuebaobiao.Controls.Add(this.label113);
+            this.xiaoshouyuebaobiao.Controls.Add(this.dataGridView32);
+            this.xiaoshouyuebaobiao.Controls.Add(this.label114);
+            this.xiaoshouyuebaobiao.Controls.Add(this.textBox111);
+            this.xiaoshouyuebaobiao.Controls.Add(this.label115);
+            this.xiaoshouyuebaobiao.Controls.Add(this.textBox112);
+            this.xiaoshouyuebaobiao.Controls.Add(this.label116);
+            this.xiaoshouyuebaobiao.Controls.Add(this.textBox113);
+            this.xiaoshouyuebaobiao.Controls.Add(this.label117);
+            this.xiaoshouyuebaobiao.Controls.Add(this.textBox114);
             this.xiaoshouyuebaobiao.Dock = System.Windows.Forms.DockStyle.Fill;
             this.xiaoshouyuebaobiao.Location = new System.Drawing.Point(0, 0);
             this.xiaoshouyuebaobiao.Name = "xiaoshouyuebaobiao";
@@ -4328,9 +4670,185 @@ namespace shopmanager
             this.label95.TabIndex = 0;
             this.label95.Text = "月销售统计";
             // 
+            // label111
+            // 
+            this.label111.AutoSize = true;
+            this.label111.Location = new System.Drawing.Point(10, 56);
+            this.label111.Name = "label111";
+            this.label111.Size = new System.Drawing.Size(20, 12);
+            this.label111.TabIndex = 1;
+            this.label111.Text = "从";
+            // 
+            // dateTimePicker33
+            // 
+            this.dateTimePicker33.Format = System.Windows.Forms.DateTimePickerFormat.Short;
+            this.dateTimePicker33.Location = new System.Drawing.Point(30, 52);
+            this.dateTimePicker33.Name = "dateTimePicker33";
+            this.dateTimePicker33.Size = new System.Drawing.Size(110, 21);
+            this.dateTimePicker33.TabIndex = 2;
+            // 
+            // label112
+            // 
+            this.label112.AutoSize = true;
+            this.label112.Location = new System.Drawing.Point(146, 56);
+            this.label112.Name = "label112";
+            this.label112.Size = new System.Drawing.Size(20, 12);
+            this.label112.TabIndex = 3;
+            this.label112.Text = "到";
+            // 
+            // dateTimePicker32
+            // 
+            this.dateTimePicker32.Format = System.Windows.Forms.DateTimePickerFormat.Short;
+            this.dateTimePicker32.Location = new System.Drawing.Point(166, 52);
+            this.dateTimePicker32.Name = "dateTimePicker32";
+            this.dateTimePicker32.Size = new System.Drawing.Size(110, 21);
+            this.dateTimePicker32.TabIndex = 4;
+            // 
+            // button111
+            // 
+            this.button111.Location = new System.Drawing.Point(286, 51);
+            this.button111.Name = "button111";
+            this.button111.Size = new System.Drawing.Size(60, 23);
+            this.button111.TabIndex = 5;
+            this.button111.Text = "统计";
+            this.button111.UseVisualStyleBackColor = true;
+            this.button111.Click += new System.EventHandler(this.button111_Click);
+            // 
+            // dataGridView31
+            // 
+            this.dataGridView31.AllowUserToAddRows = false;
+            this.dataGridView31.AllowUserToDeleteRows = false;
+            this.dataGridView31.BackgroundColor = System.Drawing.SystemColors.Window;
+            this.dataGridView31.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize;
+            this.dataGridView31.Anchor = ((System.Windows.Forms.AnchorStyles)(((System.Windows.Forms.AnchorStyles.Top | System.Windows.Forms.AnchorStyles.Left) | System.Windows.Forms.AnchorStyles.Right)));
+            this.dataGridView31.Location = new System.Drawing.Point(10, 84);
+            this.dataGridView31.Name = "dataGridView31";
+            this.dataGridView31.ReadOnly = true;
+            this.dataGridView31.RowTemplate.Height = 23;
+            this.dataGridView31.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect;
+            this.dataGridView31.Size = new System.Drawing.Size(814, 250);
+            this.dataGridView31.TabIndex = 6;
+            this.dataGridView31.CellClick += new System.Windows.Forms.DataGridViewCellEventHandler(this.dataGridView31_CellClick);
+            // 
+            // label113
+            // 
+            this.label113.AutoSize = true;
+            this.label113.Location = new System.Drawing.Point(10, 344);
+            this.label113.Name = "label113";
+            this.label113.Size = new System.Drawing.Size(64, 12);
+            this.label113.TabIndex = 7;
+            this.label113.Text = "各日明细：";
+            // 
+            // dataGridView32
+            // 
+            this.dataGridView32.AllowUserToAddRows = false;
+            this.dataGridView32.AllowUserToDeleteRows = false;
+            this.dataGridView32.BackgroundColor = System.Drawing.SystemColors.Window;
+            this.dataGridView32.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize;
+            this.dataGridView32.Anchor = ((System.Windows.Forms.AnchorStyles)((((System.Windows.Forms.AnchorStyles.Top | System.Windows.Forms.AnchorStyles.Left) | System.Windows.Forms.AnchorStyles.Bottom) | System.Windows.Forms.AnchorStyles.Right)));
+            this.dataGridView32.Location = new System.Drawing.Point(10, 364);
+            this.dataGridView32.Name = "dataGridView32";
+            this.dataGridView32.ReadOnly = true;
+            this.dataGridView32.RowTemplate.Height = 23;
+            this.dataGridView32.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect;
+            this.dataGridView32.Size = new System.Drawing.Size(814, 241);
+            this.dataGridView32.TabIndex = 8;
+            // 
+            // label114
+            // 
+            this.label114.Anchor = ((System.Windows.Forms.AnchorStyles)((System.Windows.Forms.AnchorStyles.Bottom | System.Windows.Forms.AnchorStyles.Left)));
+            this.label114.AutoSize = true;
+            this.label114.Location = new System.Drawing.Point(10, 615);
+            this.label114.Name = "label114";
+            this.label114.Size = new System.Drawing.Size(36, 12);
+            this.label114.TabIndex = 9;
+            this.label114.Text = "月数：";
+            // 
+            // textBox111
+            // 
+            this.textBox111.Anchor = ((System.Windows.Forms.AnchorStyles)((System.Windows.Forms.AnchorStyles.Bottom | System.Windows.Forms.AnchorStyles.Left)));
+            this.textBox111.Location = new System.Drawing.Point(50, 611);
+            this.textBox111.Name = "textBox111";
+            this.textBox111.ReadOnly = true;
+            this.textBox111.Size = new System.Drawing.Size(60, 21);
+            this.textBox111.TabIndex = 10;
+            // 
+            // label115
+            // 
+            this.label115.Anchor = ((System.Windows.Forms.AnchorStyles)((System.Windows.Forms.AnchorStyles.Bottom | System.Windows.Forms.AnchorStyles.Left)));
+            this.label115.AutoSize = true;
+            this.label115.Location = new System.Drawing.Point(120, 615);
+            this.label115.Name = "label115";
+            this.label115.Size = new System.Drawing.Size(52, 12);
+            this.label115.TabIndex = 11;
+            this.label115.Text = "销售数量：";
+            // 
+            // textBox112
+            // 
+            this.textBox112.Anchor = ((System.Windows.Forms.AnchorStyles)((System.Windows.Forms.AnchorStyles.Bottom | System.Windows.Forms.AnchorStyles.Left)));
+            this.textBox112.Location = new System.Drawing.Point(186, 611);
+            this.textBox112.Name = "textBox112";
+            this.textBox112.ReadOnly = true;
+            this.textBox112.Size = new System.Drawing.Size(90, 21);
+            this.textBox112.TabIndex = 12;
+            // 
+            // label116
+            // 
+            this.label116.Anchor = ((System.Windows.Forms.AnchorStyles)((System.Windows.Forms.AnchorStyles.Bottom | System.Windows.Forms.AnchorStyles.Left)));
+            this.label116.AutoSize = true;
+            this.label116.Location = new System.Drawing.Point(290, 615);
+            this.label116.Name = "label116";
+            this.label116.Size = new System.Drawing.Size(52, 12);
+            this.label116.TabIndex = 13;
+            this.label116.Text = "销售金额：";
+            // 
+            // textBox113
+            // 
+            this.textBox113.Anchor = ((System.Windows.Forms.AnchorStyles)((System.Windows.Forms.AnchorStyles.Bottom | System.Windows.Forms.AnchorStyles.Left)));
+            this.textBox113.Location = new System.Drawing.Point(356, 611);
+            this.textBox113.Name = "textBox113";
+            this.textBox113.ReadOnly = true;
+            this.textBox113.Size = new System.Drawing.Size(100, 21);
+            this.textBox113.TabIndex = 14;
+            // 
+            // label117
+            // 
+            this.label117.Anchor = ((System.Windows.Forms.AnchorStyles)((System.Windows.Forms.AnchorStyles.Bottom | System.Windows.Forms.AnchorStyles.Left)));
+            this.label117.AutoSize = true;
+            this.label117.Location = new System.Drawing.Point(470, 615);
+            this.label117.Name = "label117";
+            this.label117.Size = new System.Drawing.Size(44, 12);
+            this.label117.TabIndex = 15;
+            this.label117.Text = "毛利润：";
+            // 
+            // textBox114
+            // 
+            this.textBox114.Anchor = ((System.Windows.Forms.AnchorStyles)((System.Windows.Forms.AnchorStyles.Bottom | System.Windows.Forms.AnchorStyles.Left)));
+            this.textBox114.Location = new System.Drawing.Point(522, 611);
+            this.textBox114.Name = "textBox114";
+            this.textBox114.ReadOnly = true;
+            this.textBox114.Size = new System.Drawing.Size(100, 21);
+            this.textBox114.TabIndex = 16;
+            // 
             // xiaoshounianbaobiao
             // 
             this.xiaoshounianbaobiao.Controls.Add(this.label96);
+            this.xiaoshounianbaobiao.Controls.Add(this.label121);
+            this.xiaoshounianbaobiao.Controls.Add(this.dateTimePicker35);
+            this.xiaoshounianbaobiao.Controls.Add(this.label122);
+            this.xiaoshounianbaobiao.Controls.Add(this.dateTimePicker34);
+            this.xiaoshounianbaobiao.Controls.Add(this.button112);
+            this.xiaoshounianbaobiao.Controls.Add(this.dataGridView33);
+            this.xiaoshounianbaobiao.Controls.Add(this.label123);
+            this.xiaoshounianbaobiao.Controls.Add(this.dataGridView34);
+            this.xiaoshounianbaobiao.Controls.Add(this.label124);
+            this.xiaoshounianbaobiao.Controls.Add(this.textBox115);
+            this.xiaoshounianbaobiao.Controls.Add(this.label125);
+            this.xiaoshounianbaobiao.Controls.Add(this.textBox116);
+            this.xiaoshounianbaobiao.Controls.Add(this.label126);
+            this.xiaoshounianbaobiao.Controls.Add(this.textBox117);
+            this.xiaoshounianbaobiao.Controls.Add(this.label127);
+            this.xiaoshounianbaobiao.Controls.Add(this.textBox118);
             this.xiaoshounianbaobiao.Dock = System.Windows.Forms.DockStyle.Fill;
             this.xiaoshounianbaobiao.Location = new System.Drawing.Point(0, 0);
             this.xiaoshounianbaobiao.Name = "xiaoshounianbaobiao";
@@ -4348,9 +4866,175 @@ namespace shopmanager
             this.label96.TabIndex = 0;
             this.label96.Text = "年销售统计";
             // 
+            // label121
+            // 
+            this.label121.AutoSize = true;
+            this.label121.Location = new System.Drawing.Point(10, 56);
+            this.label121.Name = "label121";
+            this.label121.Size = new System.Drawing.Size(20, 12);
+            this.label121.TabIndex = 1;
+            this.label121.Text = "从";
+            // 
+            // dateTimePicker35
+            // 
+            this.dateTimePicker35.Format = System.Windows.Forms.DateTimePickerFormat.Short;
+            this.dateTimePicker35.Location = new System.Drawing.Point(30, 52);
+            this.dateTimePicker35.Name = "dateTimePicker35";
+            this.dateTimePicker35.Size = new System.Drawing.Size(110, 21);
+            this.dateTimePicker35.TabIndex = 2;
+            // 
+            // label122
+            // 
+            this.label122.AutoSize = true;
+            this.label122.Location = new System.Drawing.Point(146, 56);
+            this.label122.Name = "label122";
+            this.label122.Size = new System.Drawing.Size(20, 12);
+            this.label122.TabIndex = 3;
+            this.label122.Text = "到";
+            // 
+            // dateTimePicker34
+            // 
+            this.dateTimePicker34.Format = System.Windows.Forms.DateTimePickerFormat.Short;
+            this.dateTimePicker34.Location = new System.Drawing.Point(166, 52);
+            this.dateTimePicker34.Name = "dateTimePicker34";
+            this.dateTimePicker34.Size = new System.Drawing.Size(110, 21);
+            this.dateTimePicker34.TabIndex = 4;
+            // 
+            // button112
+            // 
+            this.button112.Location = new System.Drawing.Point(286, 51);
+            this.button112.Name = "button112";
+            this.button112.Size = new System.Drawing.Size(60, 23);
+            this.button112.TabIndex = 5;
+            this.button112.Text = "统计";
+            this.button112.UseVisualStyleBackColor = true;
+            this.button112.Click += new System.EventHandler(this.button112_Click);
+            // 
+            // dataGridView33
+            // 
+            this.dataGridView33.AllowUserToAddRows = false;
+            this.dataGridView33.AllowUserToDeleteRows = false;
+            this.dataGridView33.BackgroundColor = System.Drawing.SystemColors.Window;
+            this.dataGridView33.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize;
+            this.dataGridView33.Anchor = ((System.Windows.Forms.AnchorStyles)(((System.Windows.Forms.AnchorStyles.Top | System.Windows.Forms.AnchorStyles.Left) | System.Windows.Forms.AnchorStyles.Right)));
+            this.dataGridView33.Location = new System.Drawing.Point(10, 84);
+            this.dataGridView33.Name = "dataGridView33";
+            this.dataGridView33.ReadOnly = true;
+            this.dataGridView33.RowTemplate.Height = 23;
+            this.dataGridView33.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect;
+            this.dataGridView33.Size = new System.Drawing.Size(814, 250);
+            this.dataGridView33.TabIndex = 6;
+            this.dataGridView33.CellClick += new System.Windows.Forms.DataGridViewCellEventHandler(this.dataGridView33_CellClick);
+            // 
+            // label123
+            // 
+            this.label123.AutoSize = true;
+            this.label123.Location = new System.Drawing.Point(10, 344);
+            this.label123.Name = "label123";
+            this.label123.Size = new System.Drawing.Size(64, 12);
+            this.label123.TabIndex = 7;
+            this.label123.Text = "各月明细：";
+            // 
+            // dataGridView34
+            // 
+            this.dataGridView34.AllowUserToAddRows = false;
+            this.dataGridView34.AllowUserToDeleteRows = false;
+            this.dataGridView34.BackgroundColor = System.Drawing.SystemColors.Window;
+            this.dataGridView34.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize;
+            this.dataGridView34.Anchor = ((System.Windows.Forms.AnchorStyles)((((System.Windows.Forms.AnchorStyles.Top | System.Windows.Forms.AnchorStyles.Left) | System.Windows.Forms.AnchorStyles.Bottom) | System.Windows.Forms.AnchorStyles.Right)));
+            this.dataGridView34.Location = new System.Drawing.Point(10, 364);
+            this.dataGridView34.Name = "dataGridView34";
+            this.dataGridView34.ReadOnly = true;
+            this.dataGridView34.RowTemplate.Height = 23;
+            this.dataGridView34.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect;
+            this.dataGridView34.Size = new System.Drawing.Size(814, 241);
+            this.dataGridView34.TabIndex = 8;
+            // 
+            // label124
+            // 
+            this.label124.Anchor = ((System.Windows.Forms.AnchorStyles)((System.Windows.Forms.AnchorStyles.Bottom | System.Windows.Forms.AnchorStyles.Left)));
+            this.label124.AutoSize = true;
+            this.label124.Location = new System.Drawing.Point(10, 615);
+            this.label124.Name = "label124";
+            this.label124.Size = new System.Drawing.Size(36, 12);
+            this.label124.TabIndex = 9;
+            this.label124.Text = "年数：";
+            // 
+            // textBox115
+            // 
+            this.textBox115.Anchor = ((System.Windows.Forms.AnchorStyles)((System.Windows.Forms.AnchorStyles.Bottom | System.Windows.Forms.AnchorStyles.Left)));
+            this.textBox115.Location = new System.Drawing.Point(50, 611);
+            this.textBox115.Name = "textBox115";
+            this.textBox115.ReadOnly = true;
+            this.textBox115.Size = new System.Drawing.Size(60, 21);
+            this.textBox115.TabIndex = 10;
+            // 
+            // label125
+            // 
+            this.label125.Anchor = ((System.Windows.Forms.AnchorStyles)((System.Windows.Forms.AnchorStyles.Bottom | System.Windows.Forms.AnchorStyles.Left)));
+            this.label125.AutoSize = true;
+            this.label125.Location = new System.Drawing.Point(120, 615);
+            this.label125.Name = "label125";
+            this.label125.Size = new System.Drawing.Size(52, 12);
+            this.label125.TabIndex = 11;
+            this.label125.Text = "销售数量：";
+            // 
+            // textBox116
+            // 
+            this.textBox116.Anchor = ((System.Windows.Forms.AnchorStyles)((System.Windows.Forms.AnchorStyles.Bottom | System.Windows.Forms.AnchorStyles.Left)));
+            this.textBox116.Location = new System.Drawing.Point(186, 611);
+            this.textBox116.Name = "textBox116";
+            this.textBox116.ReadOnly = true;
+            this.textBox116.Size = new System.Drawing.Size(90, 21);
+            this.textBox116.TabIndex = 12;
+            // 
+            // label126
+            // 
+            this.label126.Anchor = ((System.Windows.Forms.AnchorStyles)((System.Windows.Forms.AnchorStyles.Bottom | System.Windows.Forms.AnchorStyles.Left)));
+            this.label126.AutoSize = true;
+            this.label126.Location = new System.Drawing.Point(290, 615);
+            this.label126.Name = "label126";
+            this.label126.Size = new System.Drawing.Size(52, 12);
+            this.label126.TabIndex = 13;
+            this.label126.Text = "销售金额：";
+            // 
+            // textBox117
+            // 
+            this.textBox117.Anchor = ((System.Windows.Forms.AnchorStyles)((System.Windows.Forms.AnchorStyles.Bottom | System.Windows.Forms.AnchorStyles.Left)));
+            this.textBox117.Location = new System.Drawing.Point(356, 611);
+            this.textBox117.Name = "textBox117";
+            this.textBox117.ReadOnly = true;
+            this.textBox117.Size = new System.Drawing.Size(100, 21);
+            this.textBox117.TabIndex = 14;
+            // 
+            // label127
+            // 
+            this.label127.Anchor = ((System.Windows.Forms.AnchorStyles)((System.Windows.Forms.AnchorStyles.Bottom | System.Windows.Forms.AnchorStyles.Left)));
+            this.label127.AutoSize = true;
+            this.label127.Location = new System.Drawing.Point(470, 615);
+            this.label127.Name = "label127";
+            this.label127.Size = new System.Drawing.Size(44, 12);
+            this.label127.TabIndex = 15;
+            this.label127.Text = "毛利润：";
+            // 
+            // textBox118
+            // 
+            this.textBox118.Anchor = ((System.Windows.Forms.AnchorStyles)((System.Windows.Forms.AnchorStyles.Bottom | System.Windows.Forms.AnchorStyles.Left)));
+            this.textBox118.Location = new System.Drawing.Point(522, 611);
+            this.textBox118.Name = "textBox118";
+            this.textBox118.ReadOnly = true;
+            this.textBox118.Size = new System.Drawing.Size(100, 21);
+            this.textBox118.TabIndex = 16;
+            // 
             // chuxiaoduanxin
             // 
             this.chuxiaoduanxin.Controls.Add(this.label97);
+            this.nxMessage1 = new shopmanager.NxFrom.NxMessage();
+            this.nxMessage1.TopLevel = false;
+            this.nxMessage1.Location = new System.Drawing.Point(0, 45);
+            this.nxMessage1.Name = "nxMessage1";
+            this.nxMessage1.Visible = true;
+            this.chuxiaoduanxin.Controls.Add(this.nxMessage1);
             this.chuxiaoduanxin.Dock = System.Windows.Forms.DockStyle.Fill;
             this.chuxiaoduanxin.Location = new System.Drawing.Point(0, 0);
             this.chuxiaoduanxin.Name = "chuxiaoduanxin";
@@ -4923,6 +5607,10 @@ namespace shopmanager
             ((System.ComponentModel.ISupportInitialize)(this.dataGridView14)).EndInit();
             ((System.ComponentModel.ISupportInitialize)(this.dataGridView20)).EndInit();
             ((System.ComponentModel.ISupportInitialize)(this.dataGridView15)).EndInit();
+            ((System.ComponentModel.ISupportInitialize)(this.dataGridView31)).EndInit();
+            ((System.ComponentModel.ISupportInitialize)(this.dataGridView32)).EndInit();
+            ((System.ComponentModel.ISupportInitialize)(this.dataGridView33)).EndInit();
+            ((System.ComponentModel.ISupportInitialize)(this.dataGridView34)).EndInit();
             ((System.ComponentModel.ISupportInitialize)(this.dataGridView22)).EndInit();
             ((System.ComponentModel.ISupportInitialize)(this.dataGridView24)).EndInit();
             this.contextMenuStrip1.ResumeLayout(false);
@@ -5023,6 +5711,7 @@ namespace shopmanager
         private System.Windows.Forms.Panel xiaoshouyuebaobiao;
         private System.Windows.Forms.Panel xiaoshounianbaobiao;
         private System.Windows.Forms.Panel chuxiaoduanxin;
+        private shopmanager.NxFrom.NxMessage nxMessage1;
         private System.Windows.Forms.Label label11;
         private LT.WinForm.ImageButton.ImageButton imageButton71;
         private LT.WinForm.ImageButton.ImageButton imageButton67;
@@ -5061,6 +5750,11 @@ namespace shopmanager
         private System.Windows.Forms.DataGridViewTextBoxColumn 库存数量;
         private System.Windows.Forms.DataGridViewTextBoxColumn 赠送商品;
         private System.Windows.Forms.DataGridViewTextBoxColumn goodBarCodeDataGridViewTextBoxColumn;
+        private System.Windows.Forms.DataGridViewTextBoxColumn goodIDDataGridViewTextBoxColumn21;
+        private System.Windows.Forms.DataGridViewTextBoxColumn goodNameDataGridViewTextBoxColumn21;
+        private System.Windows.Forms.DataGridViewTextBoxColumn outPriceDataGridViewTextBoxColumn21;
+        private System.Windows.Forms.DataGridViewTextBoxColumn xSSLDataGridViewTextBoxColumn21;
+        private System.Windows.Forms.DataGridViewTextBoxColumn myRemarkDataGridViewTextBoxColumn21;
         private System.Windows.Forms.Label label9;
         private System.Windows.Forms.Label label10;
         private System.Windows.Forms.Label label8;
@@ -5125,6 +5819,12 @@ namespace shopmanager
         private System.Windows.Forms.TreeView treeView1;
         private System.Windows.Forms.DataGridView dataGridView4;
         private System.Windows.Forms.DataGridViewTextBoxColumn dataGridViewTextBoxColumn1;
+        private System.Windows.Forms.DataGridViewTextBoxColumn spzlGoodName;
+        private System.Windows.Forms.DataGridViewTextBoxColumn spzlBarCode;
+        private System.Windows.Forms.DataGridViewTextBoxColumn spzlMC;
+        private System.Windows.Forms.DataGridViewTextBoxColumn spzlInPrice;
+        private System.Windows.Forms.DataGridViewTextBoxColumn spzlPinYin;
+        private System.Windows.Forms.DataGridViewTextBoxColumn spzlRemark;
         private System.Windows.Forms.DataGridViewTextBoxColumn dataGridViewTextBoxColumn6;
         private System.Windows.Forms.DataGridViewTextBoxColumn dataGridViewTextBoxColumn24;
         private System.Windows.Forms.DataGridViewTextBoxColumn dataGridViewTextBoxColumn23;
@@ -5141,6 +5841,14 @@ namespace shopmanager
         private LT.WinForm.ImageButton.ImageButton imageButton70;
         private System.Windows.Forms.DataGridView dataGridView8;
         private System.Windows.Forms.DataGridViewTextBoxColumn Column26;
+        private System.Windows.Forms.DataGridViewTextBoxColumn cgjhPCBH;
+        private System.Windows.Forms.DataGridViewTextBoxColumn cgjhRq;
+        private System.Windows.Forms.DataGridViewTextBoxColumn cgjhGoodID;
+        private System.Windows.Forms.DataGridViewTextBoxColumn cgjhGoodName;
+        private System.Windows.Forms.DataGridViewTextBoxColumn cgjhSPLBMC;
+        private System.Windows.Forms.DataGridViewTextBoxColumn cgjhGHS;
+        private System.Windows.Forms.DataGridViewTextBoxColumn cgjhShouJia;
+        private System.Windows.Forms.DataGridViewTextBoxColumn cgjhRemark;
         private System.Windows.Forms.DataGridViewTextBoxColumn Column28;
         private System.Windows.Forms.Label label35;
         private System.Windows.Forms.TextBox textBox22;
@@ -5157,6 +5865,9 @@ namespace shopmanager
         private LT.WinForm.ImageButton.ImageButton imageButton69;
         private System.Windows.Forms.DataGridView dataGridView19;
         private System.Windows.Forms.DataGridViewTextBoxColumn mIDDataGridViewTextBoxColumn4;
+        private System.Windows.Forms.DataGridViewTextBoxColumn ghsmRq;
+        private System.Windows.Forms.DataGridViewTextBoxColumn ghsmOpWorker;
+        private System.Windows.Forms.DataGridViewTextBoxColumn ghsmRamark;
         private System.Windows.Forms.DataGridViewTextBoxColumn sLDataGridViewTextBoxColumn5;
         private System.Windows.Forms.DataGridViewTextBoxColumn moneyDataGridViewTextBoxColumn;
         private System.Windows.Forms.Label label40;
@@ -5167,6 +5878,10 @@ namespace shopmanager
         private System.Windows.Forms.TextBox textBox85;
         private System.Windows.Forms.DataGridView gHS_DDataGridView;
         private System.Windows.Forms.DataGridViewTextBoxColumn tHSLDataGridViewTextBoxColumn;
+        private System.Windows.Forms.DataGridViewTextBoxColumn ghsdGoodID;
+        private System.Windows.Forms.DataGridViewTextBoxColumn ghsdGoodName;
+        private System.Windows.Forms.DataGridViewTextBoxColumn ghsdInPrice;
+        private System.Windows.Forms.DataGridViewTextBoxColumn ghsdGHC;
         private System.Windows.Forms.DataGridViewTextBoxColumn sumPriceDataGridViewTextBoxColumn;
         private System.Windows.Forms.Label label43;
         private System.Windows.Forms.TextBox textBox79;
@@ -5186,6 +5901,9 @@ namespace shopmanager
         private System.Windows.Forms.Button button56;
         private System.Windows.Forms.DataGridView dataGridView9;
         private System.Windows.Forms.DataGridViewTextBoxColumn goodNameDataGridViewTextBoxColumn;
+        private System.Windows.Forms.DataGridViewTextBoxColumn kcydBDLX;
+        private System.Windows.Forms.DataGridViewTextBoxColumn kcydRq;
+        private System.Windows.Forms.DataGridViewTextBoxColumn kcydRemark;
         private System.Windows.Forms.DataGridViewTextBoxColumn dataGridViewTextBoxColumn54;
         private System.Windows.Forms.DataGridViewTextBoxColumn dataGridViewTextBoxColumn62;
         private System.Windows.Forms.DataGridViewTextBoxColumn SL;
@@ -5197,6 +5915,12 @@ namespace shopmanager
         private System.Windows.Forms.Label label52;
         private System.Windows.Forms.DataGridView dataGridView10;
         private System.Windows.Forms.DataGridViewTextBoxColumn dataGridViewTextBoxColumn82;
+        private System.Windows.Forms.DataGridViewTextBoxColumn dqkcGoodID;
+        private System.Windows.Forms.DataGridViewTextBoxColumn dqkcGoodName;
+        private System.Windows.Forms.DataGridViewTextBoxColumn dqkcBarCode;
+        private System.Windows.Forms.DataGridViewTextBoxColumn dqkcMC;
+        private System.Windows.Forms.DataGridViewTextBoxColumn dqkcOutPrice;
+        private System.Windows.Forms.DataGridViewTextBoxColumn dqkcOutMen;
         private System.Windows.Forms.DataGridViewTextBoxColumn XSSL;
         private System.Windows.Forms.Label label53;
         private System.Windows.Forms.ComboBox comboBox3;
@@ -5296,6 +6020,38 @@ namespace shopmanager
         private System.Windows.Forms.DataGridView dataGridView24;
         private System.Windows.Forms.Label label95;
         private System.Windows.Forms.Label label96;
+        private System.Windows.Forms.Label label111;
+        private System.Windows.Forms.DateTimePicker dateTimePicker33;
+        private System.Windows.Forms.Label label112;
+        private System.Windows.Forms.DateTimePicker dateTimePicker32;
+        private System.Windows.Forms.Button button111;
+        private System.Windows.Forms.DataGridView dataGridView31;
+        private System.Windows.Forms.Label label113;
+        private System.Windows.Forms.DataGridView dataGridView32;
+        private System.Windows.Forms.Label label114;
+        private System.Windows.Forms.TextBox textBox111;
+        private System.Windows.Forms.Label label115;
+        private System.Windows.Forms.TextBox textBox112;
+        private System.Windows.Forms.Label label116;
+        private System.Windows.Forms.TextBox textBox113;
+        private System.Windows.Forms.Label label117;
+        private System.Windows.Forms.TextBox textBox114;
+        private System.Windows.Forms.Label label121;
+        private System.Windows.Forms.DateTimePicker dateTimePicker35;
+        private System.Windows.Forms.Label label122;
+        private System.Windows.Forms.DateTimePicker dateTimePicker34;
+        private System.Windows.Forms.Button button112;
+        private System.Windows.Forms.DataGridView dataGridView33;
+        private System.Windows.Forms.Label label123;
+        private System.Windows.Forms.DataGridView dataGridView34;
+        private System.Windows.Forms.Label label124;
+        private System.Windows.Forms.TextBox textBox115;
+        private System.Windows.Forms.Label label125;
+        private System.Windows.Forms.TextBox textBox116;
+        private System.Windows.Forms.Label label126;
+        private System.Windows.Forms.TextBox textBox117;
+        private System.Windows.Forms.Label label127;
+        private System.Windows.Forms.TextBox textBox118;
         private System.Windows.Forms.Label label97;
         private System.Windows.Forms.ContextMenuStrip contextMenuStrip1;
         private System.Windows.Forms.ToolStripMenuItem toolStripMenuItem19;

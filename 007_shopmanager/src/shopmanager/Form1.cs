@@ -310,6 +310,9 @@ namespace shopmanager
                     case "销售退货":
                         销售退换货 returnForm = new 销售退换货(comboBox1.Text, comboBox1);
                         returnForm.ShowDialog();
+                        // Disposed at once: under Mono a closed form left to the finalizer lays out its date
+                        // picker with freed fonts when the message boxes it owned are collected.
+                        returnForm.Dispose();
                         break;
                     case "每日明细":
                         ShowPanel(meirimingxiVIEW);
@@ -331,6 +334,8 @@ namespace shopmanager
                         break;
                     case "当前库存":
                         ShowPanel(dangqiankucun);
+                        dataGridView10.DataSource = operateDatabase.SetXiaoShouDataGridView(treeView1.Nodes.Count > 0 ? treeView1.Nodes[0] : null);
+                        dataGridView10_Sorted(dataGridView10, EventArgs.Empty);
                         break;
                     case "会员消费排行":
                         ShowPanel(huiyuanxiaofeitongji);

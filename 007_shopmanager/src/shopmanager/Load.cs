@@ -88,6 +88,15 @@ namespace shopmanager
                 GetSet.GetSet.SmallAdress = dr["SmallAddress"].ToString();
                 GetSet.GetSet.Copys = dr["Copys"].ToString();
                 GetSet.GetSet._NxPosComboBox = dr["PosName"].ToString();
+                if (dr["PosName"].ToString().Trim() == "自定义尺寸")
+                {
+                    // 自定义尺寸不带预设：宽度与各列比例取 T_system 中保存的值
+                    GetSet.GetSet._NxPosWidth = Convert.ToDecimal(dr["PosWidth"]);
+                    GetSet.GetSet._NxMCPercent = Convert.ToDecimal(dr["MCPercent"]);
+                    GetSet.GetSet._NxSLPercent = Convert.ToDecimal(dr["SLPercent"]);
+                    GetSet.GetSet._NxZKPercent = Convert.ToDecimal(dr["ZKPercent"]);
+                    GetSet.GetSet._NxHJPercent = Convert.ToDecimal(dr["HJPercent"]);
+                }
             }
             GetSet.GetSet._VIpAigo = "";
             operateDatabase.btnEditPwd();

@@ -24,11 +24,6 @@ namespace shopmanager
         public static DataTable Vip = NxTable(new string[] { "ID", "CardNO", "VipName", "MC", "CardPoint", "VIpAigo" });
 
         /// <summary>
-        /// 日销售统计（列由日销售统计界面建立）
-        /// </summary>
-        public static DataTable RiTJ = new DataTable();
-
-        /// <summary>
         /// 员工业绩明细
         /// </summary>
         public static DataTable YGTJ = NxTable(new string[] { "销售单", "商品编号", "商品名称", "商品规格", "售价", "数量", "折扣", "销售金额" });

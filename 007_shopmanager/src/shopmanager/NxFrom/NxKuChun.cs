@@ -23,12 +23,12 @@ namespace shopmanager.NxFrom
             NxTreeView.NxImageButton(this);
             decimal NxAlarm = Convert.ToDecimal(GetSet.GetSet.Alarm);
             DataTable dt = DataBase.DataBase.SelectDataTable("select GoodID,GoodName,GoodBarCode,KCSL+XSSL as KC from T_JCZL_Goods where KCSL+XSSL<=" + NxAlarm + " order by GoodID");
-            dataGridView1.DataSource = dt;
             string[] NxHeader = { "商品编号", "商品名称", "条码", "库存" };
             for (int i = 0; i < NxHeader.Length; i++)
             {
-                dataGridView1.Columns[i].HeaderText = NxHeader[i];
+                dt.Columns[i].ColumnName = NxHeader[i];
             }
+            dataGridView1.DataSource = dt;
             label1.Text = "库存不高于" + NxAlarm + "的商品：" + dt.Rows.Count + "种";
         }
 

@@ -102,14 +102,14 @@ namespace shopmanager.NxFrom
             this.textBox1.Location = new Point(72, 42);
             this.textBox1.Name = "textBox1";
             this.textBox1.Size = new Size(110, 21);
-            this.textBox1.TabIndex = 0;
+            this.textBox1.TabIndex = 1;
             // 
             // textBox2
             // 
             this.textBox2.Location = new Point(232, 42);
             this.textBox2.Name = "textBox2";
             this.textBox2.Size = new Size(126, 21);
-            this.textBox2.TabIndex = 1;
+            this.textBox2.TabIndex = 2;
             // 
             // textBox3
             // 
@@ -118,7 +118,7 @@ namespace shopmanager.NxFrom
             this.textBox3.Name = "textBox3";
             this.textBox3.ScrollBars = ScrollBars.Vertical;
             this.textBox3.Size = new Size(340, 134);
-            this.textBox3.TabIndex = 2;
+            this.textBox3.TabIndex = 0;
             // 
             // button1
             // 

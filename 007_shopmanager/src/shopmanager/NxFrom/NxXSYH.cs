@@ -50,12 +50,12 @@ namespace shopmanager.NxFrom
                 }
             }
             dt.AcceptChanges();
-            dataGridView1.DataSource = dt;
             string[] NxHeader = { "销售单号", "日期", "原价合计", "实收金额", "优惠金额" };
             for (int i = 0; i < NxHeader.Length; i++)
             {
-                dataGridView1.Columns[i].HeaderText = NxHeader[i];
+                dt.Columns[i].ColumnName = NxHeader[i];
             }
+            dataGridView1.DataSource = dt;
             label1.Text = "共" + dt.Rows.Count + "张销售单有优惠，优惠合计：" + NxSum + "元";
         }
 
@@ -98,10 +98,12 @@ namespace shopmanager.NxFrom
             // 
             // dateTimePicker1, dateTimePicker2
             // 
+            this.dateTimePicker1.Format = DateTimePickerFormat.Short;
             this.dateTimePicker1.Location = new Point(12, 36);
             this.dateTimePicker1.Name = "dateTimePicker1";
             this.dateTimePicker1.Size = new Size(120, 21);
             this.dateTimePicker1.TabIndex = 2;
+            this.dateTimePicker2.Format = DateTimePickerFormat.Short;
             this.dateTimePicker2.Location = new Point(140, 36);
             this.dateTimePicker2.Name = "dateTimePicker2";
             this.dateTimePicker2.Size = new Size(120, 21);
