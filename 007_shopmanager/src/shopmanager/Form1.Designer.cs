@@ -109,6 +109,7 @@ namespace shopmanager
             this.label11 = new System.Windows.Forms.Label();
             this.imageButton71 = new LT.WinForm.ImageButton.ImageButton();
             this.imageButton67 = new LT.WinForm.ImageButton.ImageButton();
+            this.imageButtonUpdate = new LT.WinForm.ImageButton.ImageButton();
             this.webBrowser4 = new System.Windows.Forms.WebBrowser();
             this.label12 = new System.Windows.Forms.Label();
             this.label5 = new System.Windows.Forms.Label();
@@ -208,6 +209,22 @@ namespace shopmanager
             this.button32 = new System.Windows.Forms.Button();
             this.dataGridView6 = new System.Windows.Forms.DataGridView();
             this.dataGridViewTextBoxColumn25 = new System.Windows.Forms.DataGridViewTextBoxColumn();
+            this.lpzsCardNO = new System.Windows.Forms.DataGridViewTextBoxColumn();
+            this.lpzsVipName = new System.Windows.Forms.DataGridViewTextBoxColumn();
+            this.lpzsTolPoint = new System.Windows.Forms.DataGridViewTextBoxColumn();
+            this.lpzsTolCount = new System.Windows.Forms.DataGridViewTextBoxColumn();
+            this.lpzsTolMoney = new System.Windows.Forms.DataGridViewTextBoxColumn();
+            this.lpzsOpDate = new System.Windows.Forms.DataGridViewTextBoxColumn();
+            this.lpzsOpWorker = new System.Windows.Forms.DataGridViewTextBoxColumn();
+            this.lpzsMyRemark = new System.Windows.Forms.DataGridViewTextBoxColumn();
+            this.lpmxGoodID = new System.Windows.Forms.DataGridViewTextBoxColumn();
+            this.lpmxGoodName = new System.Windows.Forms.DataGridViewTextBoxColumn();
+            this.lpmxMC = new System.Windows.Forms.DataGridViewTextBoxColumn();
+            this.lpmxCostPrice = new System.Windows.Forms.DataGridViewTextBoxColumn();
+            this.lpmxOutPrice = new System.Windows.Forms.DataGridViewTextBoxColumn();
+            this.lpmxSL = new System.Windows.Forms.DataGridViewTextBoxColumn();
+            this.lpmxtolMoney = new System.Windows.Forms.DataGridViewTextBoxColumn();
+            this.lpmxKCSL = new System.Windows.Forms.DataGridViewTextBoxColumn();
             this.label26 = new System.Windows.Forms.Label();
             this.textBox16 = new System.Windows.Forms.TextBox();
             this.label27 = new System.Windows.Forms.Label();
@@ -1302,6 +1319,7 @@ namespace shopmanager
             this.panel14.Controls.Add(this.label11);
             this.panel14.Controls.Add(this.imageButton71);
             this.panel14.Controls.Add(this.imageButton67);
+            this.panel14.Controls.Add(this.imageButtonUpdate);
             this.panel14.Controls.Add(this.webBrowser4);
             this.panel14.Dock = System.Windows.Forms.DockStyle.Fill;
             this.panel14.Location = new System.Drawing.Point(0, 0);
@@ -1342,6 +1360,18 @@ namespace shopmanager
             this.imageButton67.Size = new System.Drawing.Size(90, 28);
             this.imageButton67.TabIndex = 2;
             this.imageButton67.Click += new LT.WinForm.ImageButton.ImageButton.ClickEventHandler(this.imageButton67_Click);
+            //
+            // imageButtonUpdate (the updater's button, whose old name imageButton68 now belongs to 重置会员)
+            //
+            this.imageButtonUpdate.Anchor = ((System.Windows.Forms.AnchorStyles)((System.Windows.Forms.AnchorStyles.Top | System.Windows.Forms.AnchorStyles.Right)));
+            this.imageButtonUpdate.BackColor = System.Drawing.Color.Transparent;
+            this.imageButtonUpdate.ButtonText = "在线升级";
+            this.imageButtonUpdate.Cursor = System.Windows.Forms.Cursors.Hand;
+            this.imageButtonUpdate.Location = new System.Drawing.Point(500, 12);
+            this.imageButtonUpdate.Name = "imageButtonUpdate";
+            this.imageButtonUpdate.Size = new System.Drawing.Size(90, 28);
+            this.imageButtonUpdate.TabIndex = 3;
+            this.imageButtonUpdate.Click += new LT.WinForm.ImageButton.ImageButton.ClickEventHandler(this.imageButton68_Click);
             // 
             // webBrowser4
             // 
@@ -2129,6 +2159,7 @@ namespace shopmanager
             // 
             this.vipViewDataGridView.AllowUserToAddRows = false;
             this.vipViewDataGridView.AllowUserToDeleteRows = false;
+            this.vipViewDataGridView.AutoGenerateColumns = false;
             this.vipViewDataGridView.BackgroundColor = System.Drawing.SystemColors.Window;
             this.vipViewDataGridView.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize;
             this.vipViewDataGridView.Columns.AddRange(new System.Windows.Forms.DataGridViewColumn[] {
@@ -2377,8 +2408,17 @@ namespace shopmanager
             this.dataGridView6.AllowUserToDeleteRows = false;
             this.dataGridView6.BackgroundColor = System.Drawing.SystemColors.Window;
             this.dataGridView6.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize;
+            this.dataGridView6.AutoGenerateColumns = false;
             this.dataGridView6.Columns.AddRange(new System.Windows.Forms.DataGridViewColumn[] {
-                        this.dataGridViewTextBoxColumn25});
+                        this.dataGridViewTextBoxColumn25,
+                        this.lpzsCardNO,
+                        this.lpzsVipName,
+                        this.lpzsTolPoint,
+                        this.lpzsTolCount,
+                        this.lpzsTolMoney,
+                        this.lpzsOpDate,
+                        this.lpzsOpWorker,
+                        this.lpzsMyRemark});
             this.dataGridView6.Anchor = ((System.Windows.Forms.AnchorStyles)(((System.Windows.Forms.AnchorStyles.Top | System.Windows.Forms.AnchorStyles.Left) | System.Windows.Forms.AnchorStyles.Right)));
             this.dataGridView6.Location = new System.Drawing.Point(10, 84);
             this.dataGridView6.Name = "dataGridView6";
@@ -2394,6 +2434,102 @@ namespace shopmanager
             this.dataGridViewTextBoxColumn25.DataPropertyName = "M_ID";
             this.dataGridViewTextBoxColumn25.HeaderText = "赠送单";
             this.dataGridViewTextBoxColumn25.Name = "dataGridViewTextBoxColumn25";
+            // 
+            // lpzsCardNO
+            // 
+            this.lpzsCardNO.DataPropertyName = "CardNO";
+            this.lpzsCardNO.HeaderText = "卡号";
+            this.lpzsCardNO.Name = "lpzsCardNO";
+            // 
+            // lpzsVipName
+            // 
+            this.lpzsVipName.DataPropertyName = "VipName";
+            this.lpzsVipName.HeaderText = "姓名";
+            this.lpzsVipName.Name = "lpzsVipName";
+            // 
+            // lpzsTolPoint
+            // 
+            this.lpzsTolPoint.DataPropertyName = "TolPoint";
+            this.lpzsTolPoint.HeaderText = "积分";
+            this.lpzsTolPoint.Name = "lpzsTolPoint";
+            // 
+            // lpzsTolCount
+            // 
+            this.lpzsTolCount.DataPropertyName = "TolCount";
+            this.lpzsTolCount.HeaderText = "数量";
+            this.lpzsTolCount.Name = "lpzsTolCount";
+            // 
+            // lpzsTolMoney
+            // 
+            this.lpzsTolMoney.DataPropertyName = "TolMoney";
+            this.lpzsTolMoney.HeaderText = "金额";
+            this.lpzsTolMoney.Name = "lpzsTolMoney";
+            // 
+            // lpzsOpDate
+            // 
+            this.lpzsOpDate.DataPropertyName = "OpDate";
+            this.lpzsOpDate.HeaderText = "日期";
+            this.lpzsOpDate.Name = "lpzsOpDate";
+            // 
+            // lpzsOpWorker
+            // 
+            this.lpzsOpWorker.DataPropertyName = "OpWorker";
+            this.lpzsOpWorker.HeaderText = "经手人";
+            this.lpzsOpWorker.Name = "lpzsOpWorker";
+            // 
+            // lpzsMyRemark
+            // 
+            this.lpzsMyRemark.DataPropertyName = "MyRemark";
+            this.lpzsMyRemark.HeaderText = "备注";
+            this.lpzsMyRemark.Name = "lpzsMyRemark";
+            // 
+            // lpmxGoodID
+            // 
+            this.lpmxGoodID.DataPropertyName = "GoodID";
+            this.lpmxGoodID.HeaderText = "商品编号";
+            this.lpmxGoodID.Name = "lpmxGoodID";
+            // 
+            // lpmxGoodName
+            // 
+            this.lpmxGoodName.DataPropertyName = "GoodName";
+            this.lpmxGoodName.HeaderText = "名称";
+            this.lpmxGoodName.Name = "lpmxGoodName";
+            // 
+            // lpmxMC
+            // 
+            this.lpmxMC.DataPropertyName = "MC";
+            this.lpmxMC.HeaderText = "类别";
+            this.lpmxMC.Name = "lpmxMC";
+            // 
+            // lpmxCostPrice
+            // 
+            this.lpmxCostPrice.DataPropertyName = "CostPrice";
+            this.lpmxCostPrice.HeaderText = "成本";
+            this.lpmxCostPrice.Name = "lpmxCostPrice";
+            // 
+            // lpmxOutPrice
+            // 
+            this.lpmxOutPrice.DataPropertyName = "OutPrice";
+            this.lpmxOutPrice.HeaderText = "售价";
+            this.lpmxOutPrice.Name = "lpmxOutPrice";
+            // 
+            // lpmxSL
+            // 
+            this.lpmxSL.DataPropertyName = "SL";
+            this.lpmxSL.HeaderText = "数量";
+            this.lpmxSL.Name = "lpmxSL";
+            // 
+            // lpmxtolMoney
+            // 
+            this.lpmxtolMoney.DataPropertyName = "tolMoney";
+            this.lpmxtolMoney.HeaderText = "金额";
+            this.lpmxtolMoney.Name = "lpmxtolMoney";
+            // 
+            // lpmxKCSL
+            // 
+            this.lpmxKCSL.DataPropertyName = "KCSL";
+            this.lpmxKCSL.HeaderText = "库存";
+            this.lpmxKCSL.Name = "lpmxKCSL";
             // 
             // label26
             // 
@@ -2435,6 +2571,16 @@ namespace shopmanager
             this.dataGridView5.AllowUserToDeleteRows = false;
             this.dataGridView5.BackgroundColor = System.Drawing.SystemColors.Window;
             this.dataGridView5.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize;
+            this.dataGridView5.AutoGenerateColumns = false;
+            this.dataGridView5.Columns.AddRange(new System.Windows.Forms.DataGridViewColumn[] {
+                        this.lpmxGoodID,
+                        this.lpmxGoodName,
+                        this.lpmxMC,
+                        this.lpmxCostPrice,
+                        this.lpmxOutPrice,
+                        this.lpmxSL,
+                        this.lpmxtolMoney,
+                        this.lpmxKCSL});
             this.dataGridView5.Anchor = ((System.Windows.Forms.AnchorStyles)((((System.Windows.Forms.AnchorStyles.Top | System.Windows.Forms.AnchorStyles.Left) | System.Windows.Forms.AnchorStyles.Bottom) | System.Windows.Forms.AnchorStyles.Right)));
             this.dataGridView5.Location = new System.Drawing.Point(10, 368);
             this.dataGridView5.Name = "dataGridView5";
@@ -5715,6 +5861,7 @@ namespace shopmanager
         private System.Windows.Forms.Label label11;
         private LT.WinForm.ImageButton.ImageButton imageButton71;
         private LT.WinForm.ImageButton.ImageButton imageButton67;
+        private LT.WinForm.ImageButton.ImageButton imageButtonUpdate;
         private System.Windows.Forms.WebBrowser webBrowser4;
         private System.Windows.Forms.Label label12;
         private System.Windows.Forms.Label label5;
@@ -5805,6 +5952,22 @@ namespace shopmanager
         private System.Windows.Forms.Button button32;
         private System.Windows.Forms.DataGridView dataGridView6;
         private System.Windows.Forms.DataGridViewTextBoxColumn dataGridViewTextBoxColumn25;
+        private System.Windows.Forms.DataGridViewTextBoxColumn lpzsCardNO;
+        private System.Windows.Forms.DataGridViewTextBoxColumn lpzsVipName;
+        private System.Windows.Forms.DataGridViewTextBoxColumn lpzsTolPoint;
+        private System.Windows.Forms.DataGridViewTextBoxColumn lpzsTolCount;
+        private System.Windows.Forms.DataGridViewTextBoxColumn lpzsTolMoney;
+        private System.Windows.Forms.DataGridViewTextBoxColumn lpzsOpDate;
+        private System.Windows.Forms.DataGridViewTextBoxColumn lpzsOpWorker;
+        private System.Windows.Forms.DataGridViewTextBoxColumn lpzsMyRemark;
+        private System.Windows.Forms.DataGridViewTextBoxColumn lpmxGoodID;
+        private System.Windows.Forms.DataGridViewTextBoxColumn lpmxGoodName;
+        private System.Windows.Forms.DataGridViewTextBoxColumn lpmxMC;
+        private System.Windows.Forms.DataGridViewTextBoxColumn lpmxCostPrice;
+        private System.Windows.Forms.DataGridViewTextBoxColumn lpmxOutPrice;
+        private System.Windows.Forms.DataGridViewTextBoxColumn lpmxSL;
+        private System.Windows.Forms.DataGridViewTextBoxColumn lpmxtolMoney;
+        private System.Windows.Forms.DataGridViewTextBoxColumn lpmxKCSL;
         private System.Windows.Forms.Label label26;
         private System.Windows.Forms.TextBox textBox16;
         private System.Windows.Forms.Label label27;

@@ -35,23 +35,32 @@ namespace shopmanager
         private void NxLoad()
         {
             NxDt = DataBase.DataBase.SelectDataTable(NxSql + " order by MinPoint");
+            NxDt.TableNewRow += NxDt_TableNewRow;
             dataGridView1.DataSource = NxDt;
         }
 
         /// <summary>
-        /// 保存：名称不能为空或重复，折扣在 0 到 1 之间，最低积分不小于 0；新等级的 ID 接在最大的后面
+        /// 新等级的 ID 接在最大的后面
         /// </summary>
-        private void button1_Click(object sender, EventArgs e)
+        private void NxDt_TableNewRow(object sender, DataTableNewRowEventArgs e)
         {
-            dataGridView1.EndEdit();
             int NxID = 0;
             foreach (DataRow dr in NxDt.Rows)
             {
-                if (dr.RowState != DataRowState.Deleted && dr["ID"] != DBNull.Value)
+                if (dr.RowState != DataRowState.Deleted)
                 {
                     NxID = Math.Max(NxID, Convert.ToInt32(dr["ID"]));
                 }
             }
+            e.Row["ID"] = NxID + 1;
+        }
+
+        /// <summary>
+        /// 保存：名称不能为空或重复，折扣在 0 到 1 之间，最低积分不小于 0
+        /// </summary>
+        private void button1_Click(object sender, EventArgs e)
+        {
+            dataGridView1.EndEdit();
             foreach (DataRow dr in NxDt.Rows)
             {
                 if (dr.RowState == DataRowState.Deleted)
@@ -81,10 +90,6 @@ namespace shopmanager
                     MessageBox.Show(NxMsg, "提示", MessageBoxButtons.OK, MessageBoxIcon.Warning);
                     return;
                 }
-                if (dr["ID"] == DBNull.Value)
-                {
-                    dr["ID"] = ++NxID;
-                }
             }
             if (!DataBase.DataBase.UpdateDataTable(NxSql, NxDt))
             {
@@ -105,7 +110,7 @@ namespace shopmanager
                 return;
             }
             DataRow dr = ((DataRowView)dataGridView1.CurrentRow.DataBoundItem).Row;
-            if (dr["ID"] != DBNull.Value && dr.RowState != DataRowState.Added
+            if (dr.RowState != DataRowState.Added
                 && DataBase.DataBase.SelectDataTable("select top 1 XH from T_JCZL_Vip where CardGrade = " + Convert.ToInt64(dr["ID"])).Rows.Count > 0)
             {
                 MessageBox.Show("还有会员是“" + dr["MC"] + "”，不能删除", "提示", MessageBoxButtons.OK, MessageBoxIcon.Warning);
