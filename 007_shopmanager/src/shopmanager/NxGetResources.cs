@@ -12,10 +12,22 @@ namespace NxGetResources
     /// </summary>
     public class NxGetResources
     {
+        // 每个皮肤文件只读一次：悬停、按下等事件每次都要取图
+        static readonly System.Collections.Generic.Dictionary<string, string[]> NxFiles = new System.Collections.Generic.Dictionary<string, string[]>();
+
         public static dynamic NxGetVale(string NxFileName, string NxKey)
         {
             string NxPath = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, NxFileName);
-            foreach (string NxLine in File.ReadAllLines(NxPath, Encoding.UTF8))
+            string[] NxLines;
+            lock (NxFiles)
+            {
+                if (!NxFiles.TryGetValue(NxPath, out NxLines))
+                {
+                    NxLines = File.ReadAllLines(NxPath, Encoding.UTF8);
+                    NxFiles[NxPath] = NxLines;
+                }
+            }
+            foreach (string NxLine in NxLines)
             {
                 int i = NxLine.IndexOf('=');
                 if (NxLine.StartsWith("#") || i < 0 || NxLine.Remove(i).Trim() != NxKey) continue;
