@@ -114,12 +114,10 @@ namespace shopmanager.Tests
             }));
             string lb = Q("select ID from T_JCZL_SPLB where MC='饮料' and parentID=1").Rows[0]["ID"].ToString();
 
-            // A good enters with its first batch: 新商品 in 补录修改 of a purchase line.
-            operateDatabase.insertJinhuo(operateDatabase.JH_PC, "0", "60000001", "2", "5", DateTime.Now, "", "可乐", "1", "3", "690001");
-            ShowPurchases();
-            Modal(() => Click(Get<Control>("imageButton70")), d =>
+            // A good enters with its first batch: 进货 on the empty 采购进货 screen.
+            Click(Get<PictureBox>("QX_CGJH"));
+            Modal(() => Click(Get<Control>("imageButtonJinHuo")), d =>
             {
-                Press(d, "button3");
                 d.Controls["textBox2"].Text = "雪碧";
                 d.Controls["textBox3"].Text = "690002";
                 var tc = (TreeComboBox.TreeComboBox)d.Controls["treeComboBox1"];
@@ -130,12 +128,13 @@ namespace shopmanager.Tests
                 d.Controls["textBox6"].Text = "12";
                 Press(d, "button2");
             });
-            DataRow good = Q("select * from T_JCZL_Goods where GoodID='60000002'").Rows[0];
+            Assert.Equal("雪碧", Get<DataGridView>("dataGridView8").Rows.Cast<DataGridViewRow>().Single().Cells["cgjhGoodName"].Value);
+            DataRow good = Q("select * from T_JCZL_Goods where GoodID='60000001'").Rows[0];
             Assert.Equal(new object[] { "雪碧", "690002", "XB", int.Parse(lb), 2.5, 4.0, 12.0 },
                 new[] { "GoodName", "GoodBarCode", "PinYin", "GoodLB", "InPrice", "OutPrice", "XSSL" }.Select(c => good[c] is short ? (int)(short)good[c] : good[c]));
 
             DataGridView goods = ShowGoods("饮料");
-            Assert.Equal("60000002", goods.Rows.Cast<DataGridViewRow>().Single().Cells["dataGridViewTextBoxColumn1"].Value);
+            Assert.Equal("60000001", goods.Rows.Cast<DataGridViewRow>().Single().Cells["dataGridViewTextBoxColumn1"].Value);
             goods.Rows[0].Selected = true;
             Assert.Equal(new[] { "商品资料修改" }, Modal(() => Get<ToolStripMenuItem>("修改ToolStripMenuItem").PerformClick(), d =>
             {
@@ -149,7 +148,7 @@ namespace shopmanager.Tests
                 d.Controls["textBox3"].Text = "4.5";
                 Press(d, "button1");
             });
-            good = Q("select * from T_JCZL_Goods where GoodID='60000002'").Rows[0];
+            good = Q("select * from T_JCZL_Goods where GoodID='60000001'").Rows[0];
             Assert.Equal(new object[] { "雪碧 330ml", "690003", 2.5, 4.5 }, new[] { good["GoodName"], good["GoodBarCode"], good["CostPrice"], good["OutPrice"] });
             Assert.Equal(4.5, goods.Rows[0].Cells["dataGridViewTextBoxColumn24"].Value);
         }

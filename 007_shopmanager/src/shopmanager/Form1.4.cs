@@ -665,6 +665,16 @@ namespace shopmanager
             }
         }
 
+        /// <summary>
+        /// 进货：新的进货批次（进货单修改，不带进货行）
+        /// </summary>
+        private void imageButtonJinHuo_Click(object sender, EventArgs e)
+        {
+            进货单修改 NxForm = new 进货单修改(null);
+            NxForm.ShowDialog();
+            CaiGouJinHuo(CaiGouJinHuoid);
+        }
+
         private void imageButton71_Click(object sender, EventArgs e)
         {
             DialogResult dr = MessageBox.Show("你确定要切换用户", "提示", MessageBoxButtons.OKCancel, MessageBoxIcon.Asterisk);

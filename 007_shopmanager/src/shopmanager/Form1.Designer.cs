@@ -259,6 +259,7 @@ namespace shopmanager
             this.treeComboBox2 = new TreeComboBox.TreeComboBox();
             this.button50 = new System.Windows.Forms.Button();
             this.imageButton70 = new LT.WinForm.ImageButton.ImageButton();
+            this.imageButtonJinHuo = new LT.WinForm.ImageButton.ImageButton();
             this.dataGridView8 = new System.Windows.Forms.DataGridView();
             this.Column26 = new System.Windows.Forms.DataGridViewTextBoxColumn();
             this.cgjhPCBH = new System.Windows.Forms.DataGridViewTextBoxColumn();
@@ -2782,6 +2783,7 @@ namespace shopmanager
             this.caigoujinghuo.Controls.Add(this.treeComboBox2);
             this.caigoujinghuo.Controls.Add(this.button50);
             this.caigoujinghuo.Controls.Add(this.imageButton70);
+            this.caigoujinghuo.Controls.Add(this.imageButtonJinHuo);
             this.caigoujinghuo.Controls.Add(this.dataGridView8);
             this.caigoujinghuo.Controls.Add(this.label35);
             this.caigoujinghuo.Controls.Add(this.textBox22);
@@ -2893,6 +2895,17 @@ namespace shopmanager
             this.imageButton70.Size = new System.Drawing.Size(90, 28);
             this.imageButton70.TabIndex = 9;
             this.imageButton70.Click += new LT.WinForm.ImageButton.ImageButton.ClickEventHandler(this.imageButton70_Click);
+            // 
+            // imageButtonJinHuo (a new purchase batch)
+            // 
+            this.imageButtonJinHuo.BackColor = System.Drawing.Color.Transparent;
+            this.imageButtonJinHuo.ButtonText = "进货";
+            this.imageButtonJinHuo.Cursor = System.Windows.Forms.Cursors.Hand;
+            this.imageButtonJinHuo.Location = new System.Drawing.Point(710, 12);
+            this.imageButtonJinHuo.Name = "imageButtonJinHuo";
+            this.imageButtonJinHuo.Size = new System.Drawing.Size(90, 28);
+            this.imageButtonJinHuo.TabIndex = 10;
+            this.imageButtonJinHuo.Click += new LT.WinForm.ImageButton.ImageButton.ClickEventHandler(this.imageButtonJinHuo_Click);
             // 
             // dataGridView8
             // 
@@ -6002,6 +6015,7 @@ namespace shopmanager
         private TreeComboBox.TreeComboBox treeComboBox2;
         private System.Windows.Forms.Button button50;
         private LT.WinForm.ImageButton.ImageButton imageButton70;
+        private LT.WinForm.ImageButton.ImageButton imageButtonJinHuo;
         private System.Windows.Forms.DataGridView dataGridView8;
         private System.Windows.Forms.DataGridViewTextBoxColumn Column26;
         private System.Windows.Forms.DataGridViewTextBoxColumn cgjhPCBH;

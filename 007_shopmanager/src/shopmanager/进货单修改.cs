@@ -6,7 +6,7 @@ using System.Windows.Forms;
 namespace shopmanager
 {
     /// <summary>
-    /// 进货单修改（采购进货的“补录修改”）：打开时填入选中的进货行。“修改”改这一行（operateDatabase.UPDATEJinhuo，库存随数量差增减，
+    /// 进货单修改（采购进货的“补录修改”）：打开时填入选中的进货行（“进货”打开时不带行，只能补录）。“修改”改这一行（operateDatabase.UPDATEJinhuo，库存随数量差增减，
     /// 库存不够减时不改）；“补录”按输入记一笔新的进货批次（批次号 JH_PC）：商品编号已有的商品加库存（insertJinhuo1），
     /// 没有的新建商品（insertJinhuo，带拼音）；“新商品”给出下一个商品编号并清空商品资料。规格经 operateDatabase.DataBrak。
     /// </summary>
@@ -40,7 +40,6 @@ namespace shopmanager
             this.SetStyle(ControlStyles.AllPaintingInWmPaint | ControlStyles.OptimizedDoubleBuffer, true);
             NxTreeView.NxImageButton(this);
             NxDgvr = dgvr;
-            NxRow = ((DataRowView)dgvr.DataBoundItem).Row;
             DataTable ghs = DataBase.DataBase.SelectDataTable("select ID,MC from T_JCZL_GHS");
             DataRow none = ghs.NewRow();
             none["ID"] = 0;
@@ -50,6 +49,18 @@ namespace shopmanager
             comboBox1.DisplayMember = "MC";
             comboBox1.ValueMember = "ID";
             treeComboBox1.NxTV.Nodes.Add(NxTreeView.SetTreeNodeText());
+            if (dgvr == null)
+            {
+                // 进货（不带进货行）：只能补录新的批次，商品编号先给下一个
+                button1.Enabled = false;
+                label11.Text = "批次：新";
+                treeComboBox1.NxText = treeComboBox1.NxTV.Nodes[0].Text;
+                treeComboBox1.NxTag = treeComboBox1.NxTV.Nodes[0].Tag;
+                button3_Click(null, null);
+                dataGridView1.DataSource = operateDatabase.DataBrak;
+                return;
+            }
+            NxRow = ((DataRowView)dgvr.DataBoundItem).Row;
             label11.Text = "批次：" + NxRow["PCBH"];
             textBox1.Text = NxRow["GoodID"].ToString();
             textBox2.Text = NxRow["GoodName"].ToString();
