@@ -49,6 +49,7 @@ namespace shopmanager
             comboBox1.DisplayMember = "MC";
             comboBox1.ValueMember = "ID";
             treeComboBox1.NxTV.Nodes.Add(NxTreeView.SetTreeNodeText());
+            dataGridView1.DataSource = operateDatabase.DataBrak;
             if (dgvr == null)
             {
                 // 进货（不带进货行）：只能补录新的批次，商品编号先给下一个
@@ -57,7 +58,6 @@ namespace shopmanager
                 treeComboBox1.NxText = treeComboBox1.NxTV.Nodes[0].Text;
                 treeComboBox1.NxTag = treeComboBox1.NxTV.Nodes[0].Tag;
                 button3_Click(null, null);
-                dataGridView1.DataSource = operateDatabase.DataBrak;
                 return;
             }
             NxRow = ((DataRowView)dgvr.DataBoundItem).Row;
@@ -74,7 +74,6 @@ namespace shopmanager
             dateTimePicker1.Value = Convert.ToDateTime(NxRow["rq"]);
             textBox7.Text = NxRow["MyRemark"].ToString();
             operateDatabase.SetData1(NxRow["GoodsID"] == DBNull.Value ? "0" : NxRow["GoodsID"].ToString());
-            dataGridView1.DataSource = operateDatabase.DataBrak;
         }
 
         private void treeComboBox1_NxValeEvent(object sender, TreeComboBox.ValeChangedEventArgs e)
