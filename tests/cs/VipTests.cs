@@ -169,9 +169,14 @@ namespace shopmanager.Tests
                 var g = (DataGridView)C(d, "dataGridView1");
                 var dt = (DataTable)g.DataSource;
                 dt.Rows[1]["VIpAigo"] = 0.88;
-                DataRow dr = dt.NewRow();
-                dr.ItemArray = new object[] { dr["ID"], "钻石会员", 0.8, 10000 };
-                dt.Rows.Add(dr);
+                ((Button)C(d, "button4")).PerformClick();
+                var values = new[] { "钻石会员", "0.8", "10000" };
+                for (int i = 0; i < 3; i++)
+                {
+                    g.CurrentCell = g.Rows[3].Cells[i];
+                    g.BeginEdit(false);
+                    g.EditingControl.Text = values[i];
+                }
                 ((Button)C(d, "button1")).PerformClick();
                 g.CurrentCell = g.Rows[0].Cells[0];
                 ((Button)C(d, "button3")).PerformClick();

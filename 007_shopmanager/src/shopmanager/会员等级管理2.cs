@@ -19,6 +19,7 @@ namespace shopmanager
         private Button button1;
         private Button button3;
         private Button button2;
+        private Button button4;
         private PrintFrom NxPrintFrom = new PrintFrom();
         private DataTable NxDt;
         private const string NxSql = "select ID, MC, VIpAigo, MinPoint from T_JCZL_VipGrade";
@@ -124,6 +125,15 @@ namespace shopmanager
             this.Close();
         }
 
+        /// <summary>
+        /// 新增：在表里加一行新等级，光标放到它的名称上
+        /// </summary>
+        private void button4_Click(object sender, EventArgs e)
+        {
+            NxDt.Rows.Add(NxDt.NewRow());
+            dataGridView1.CurrentCell = dataGridView1.Rows[dataGridView1.Rows.Count - 1].Cells[0];
+        }
+
         private void 会员等级管理2_Paint(object sender, PaintEventArgs e)
         {
             try
@@ -151,11 +161,13 @@ namespace shopmanager
             this.button1 = new Button();
             this.button3 = new Button();
             this.button2 = new Button();
+            this.button4 = new Button();
             ((System.ComponentModel.ISupportInitialize)(this.dataGridView1)).BeginInit();
             this.SuspendLayout();
             // 
             // dataGridView1
             // 
+            this.dataGridView1.AllowUserToAddRows = false;
             this.dataGridView1.AllowUserToDeleteRows = false;
             this.dataGridView1.AutoGenerateColumns = false;
             this.dataGridView1.BackgroundColor = Color.White;
@@ -218,6 +230,16 @@ namespace shopmanager
             this.button2.Text = "关 闭";
             this.button2.Click += new EventHandler(this.button2_Click);
             // 
+            // button4
+            // 
+            this.button4.FlatStyle = FlatStyle.Flat;
+            this.button4.Location = new Point(70, 252);
+            this.button4.Name = "button4";
+            this.button4.Size = new Size(75, 23);
+            this.button4.TabIndex = 4;
+            this.button4.Text = "新 增";
+            this.button4.Click += new EventHandler(this.button4_Click);
+            // 
             // 会员等级管理2
             // 
             this.AutoScaleDimensions = new SizeF(6F, 12F);
@@ -228,6 +250,7 @@ namespace shopmanager
             this.Controls.Add(this.button1);
             this.Controls.Add(this.button3);
             this.Controls.Add(this.button2);
+            this.Controls.Add(this.button4);
             this.FormBorderStyle = FormBorderStyle.None;
             this.MaximizeBox = false;
             this.MinimizeBox = false;
