@@ -80,7 +80,7 @@ namespace shopmanager.Tests
             On(t, "OnKeyUp", new KeyEventArgs(Keys.Return));
         }
 
-        static Form1 Sell()
+        static Form1 Sell(string discount = "不打折")
         {
             var load = new Load();
             load.Show();
@@ -89,7 +89,7 @@ namespace shopmanager.Tests
             Modal(((Button)load.Controls["button1"]).PerformClick);
             Form1 f = Application.OpenForms.OfType<Form1>().Single();
             On(C<Control>(f, "QX_SPXS"), "OnClick", EventArgs.Empty);
-            Pick(C<ComboBox>(f, "comboBox14"), "不打折");
+            if (discount != null) Pick(C<ComboBox>(f, "comboBox14"), discount);
             return f;
         }
 
@@ -112,6 +112,17 @@ namespace shopmanager.Tests
         static void Pick(ComboBox c, string text)
         {
             c.SelectedIndex = c.Items.Cast<DataRowView>().Select(r => r["name"].ToString()).ToList().IndexOf(text);
+        }
+
+        [Fact]
+        public void The_till_starts_with_no_discount_and_then_with_the_last_one_picked()
+        {
+            System.IO.File.Delete(System.IO.Path.Combine(Application.StartupPath, "NxConfig"));
+            Form1 f = Sell(null);
+            Assert.Equal("不打折", C<ComboBox>(f, "comboBox14").Text);
+            Pick(C<ComboBox>(f, "comboBox14"), "九折");
+            f.Dispose();
+            Assert.Equal("九折", C<ComboBox>(Sell(null), "comboBox14").Text);
         }
 
         [Fact]

@@ -61,16 +61,18 @@ namespace shopmanager
         private void Form1_Load(object sender, EventArgs e)
         {
             intptr = this.Handle;
-            operateDatabase.NxCom = comboBox14;
+            string NxLast = "不打折";
             try
             {
-                // 上次选的折扣
+                // 上次选的折扣，在绑定折扣表之前读（绑定时会把第一行写进 NxConfig）；没有时不打折
                 if (File.Exists(Application.StartupPath + @"\NxConfig"))
                 {
-                    comboBox14.Text = File.ReadAllText(Application.StartupPath + @"\NxConfig", System.Text.Encoding.UTF8);
+                    NxLast = File.ReadAllText(Application.StartupPath + @"\NxConfig", System.Text.Encoding.UTF8);
                 }
             }
             catch { }
+            operateDatabase.NxCom = comboBox14;
+            comboBox14.Text = NxLast;
             dataGridView1.DataSource = operateDatabase.XiaoDataTable;
             dataGridView1.Columns["会员折扣"].Visible = false;
             dataGridView1.Columns["赠送积分"].Visible = false;
