@@ -195,7 +195,7 @@ namespace shopmanager.Tests
                 d.Close();
             });
             Assert.Equal("老王", Q("select LXR from T_JCZL_GHS where MC='甲公司'").Rows[0]["LXR"]);
-            operateDatabase.insertJinhuo(operateDatabase.JH_PC, "1", "60000001", "2", "10", DateTime.Now, "", "可乐", "1", "3", "690001");
+            operateDatabase.insertJinhuo(operateDatabase.JH_PC, "1", "60000001", "1.2", "10", DateTime.Now, "", "可乐", "1", "3", "690001");
 
             Click(Get<PictureBox>("pictureBox34"));
             Modal(() => Click(Get<Control>("imageButton72")), d =>
@@ -209,12 +209,12 @@ namespace shopmanager.Tests
             string th = "TH" + DateTime.Now.ToString("yyyyMMdd") + "001";
             Assert.Equal(6.0, Q("select XSSL from T_JCZL_Goods").Rows[0]["XSSL"]);
             DataRow d1 = Q("select * from GHS_D").Rows[0];
-            Assert.Equal(new object[] { th, "60000001", 4, 8.0, "甲公司" }, new[] { d1["M_ID"], d1["GoodID"], d1["THSL"], d1["SumPrice"], d1["GHC"] });
+            Assert.Equal(new object[] { th, "60000001", 1.2, 4, 4.8, "甲公司" }, new[] { d1["M_ID"], d1["GoodID"], d1["InPrice"], d1["THSL"], d1["SumPrice"], d1["GHC"] });
 
             Get<ComboBox>("comboBox5").SelectedItem = "显示当天";
             var returns = Get<DataGridView>("dataGridView19");
             Assert.Equal(th, returns.Rows.Cast<DataGridViewRow>().Single().Cells["mIDDataGridViewTextBoxColumn4"].Value);
-            Assert.Equal(new[] { "1", "4", "8" }, new[] { "textBox83", "textBox86", "textBox85" }.Select(n => Get<TextBox>(n).Text));
+            Assert.Equal(new[] { "1", "4", "4.8" }, new[] { "textBox83", "textBox86", "textBox85" }.Select(n => Get<TextBox>(n).Text));
             returns.Rows[0].Selected = true;
             typeof(Form1).GetMethod("dataGridView19_CellClick", BindingFlags.Instance | BindingFlags.NonPublic)
                 .Invoke(f, new object[] { returns, new DataGridViewCellEventArgs(0, 0) });

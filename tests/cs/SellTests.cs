@@ -146,7 +146,7 @@ namespace shopmanager.Tests
             Assert.Equal(new object[] { "8001", 6.3, 2.0 }, new[] { m["CardNO"], m["TolMoney"], m["tolCount"] });
             Assert.Equal(2, Q("select * from T_VIP_XiaoFei_D where M_ID='" + m["M_ID"] + "' and GoodAigo=0.9").Rows.Count);
             Assert.Equal(new object[] { 9.0, 9.0 }, new[] { Xssl("690001"), Xssl("690002") });
-            Assert.Equal(6.0, Q("select CardPoint from T_JCZL_Vip").Rows[0][0]);
+            Assert.Equal(new object[] { 6.0, 1 }, new[] { Q("select CardPoint from T_JCZL_Vip").Rows[0][0], Convert.ToInt32(Q("select TolCount from T_JCZL_Vip").Rows[0][0]) });
             Assert.Empty(operateDatabase.XiaoDataTable.Rows);
             Assert.Equal(new[] { "姓名：", "应付:0元" }, new[] { C<Label>(f, "label2").Text, C<Label>(f, "label8").Text });
         }
@@ -238,6 +238,8 @@ namespace shopmanager.Tests
             Assert.Equal(new object[] { -1.0, -3.0 }, new[] { xt.Rows[0]["Sl"], xt.Rows[0]["TolMoney"] });
             Assert.Equal(1.0, Q("select Sl from T_VIP_XiaoFei_D where M_ID like 'XS%'").Rows[0][0]);
             Assert.Equal(1, operateDatabase.T_TuiHuo(Q("select ID from T_VIP_XiaoFei_D where M_ID like 'XS%'").Rows[0][0].ToString()));
+            DataTable day = operateDatabase.GetMTJData(DateTime.Today);
+            Assert.Equal(new object[] { 1.0, 3.0 }, new[] { day.Compute("Sum(Sl之总计)", ""), day.Compute("Sum(myPrice之总计)", "") });
         }
 
         [Fact]

@@ -72,7 +72,7 @@ namespace shopmanager
                     DataRow v = vip.Rows[0];
                     int point = Convert.ToInt32(myPoint) + Convert.ToInt32(GetNotXiaoShu(v["CardPoint"].ToString()));
                     DataBase.DataBase.execnonsql("update T_JCZL_Vip set CardPoint = " + point + ",TolMoney = " + (Convert.ToDecimal(v["TolMoney"]) + tolMoney)
-                        + ",TolCount = " + (Convert.ToDecimal(v["TolCount"]) + tolCount) + " where XH = " + Convert.ToInt64(tb.Tag));
+                        + ",TolCount = " + (Convert.ToDecimal(v["TolCount"]) + 1) + " where XH = " + Convert.ToInt64(tb.Tag));
                     if (GetSet.GetSet._HuiYuanShengj)
                     {
                         string grade = "";
