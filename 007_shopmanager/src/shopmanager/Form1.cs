@@ -257,7 +257,7 @@ namespace shopmanager
                         dataGridView1.Tag = null;
                         基本设定 settingsForm = new 基本设定(this);
                         settingsForm.ShowDialog();
-                        dateTimePicker1.Enabled = !GetSet.GetSet.NxSetDateTime;
+                        dateTimePicker1.Enabled = GetSet.GetSet.NxSetDateTime;
                         operateDatabase.NxCom = comboBox14;
                         textBox75.Visible = GetSet.GetSet.NxUserKuChun;
                         label94.Visible = GetSet.GetSet.NxUserKuChun;
