@@ -625,6 +625,7 @@ namespace shopmanager
         {
             商品选择 g = new 商品选择(textBox2.Text.Trim(),comboBox1.Text, 1, "");
             g.ShowDialog();
+            g.Dispose();
             xiaoshu();
 
             tableLayoutPanel12.RowStyles[0].Height = 99.9f;

@@ -188,6 +188,7 @@ namespace shopmanager
 		{
 			添加会员 form = new 添加会员();
 			form.ShowDialog();
+			form.Dispose();
 			this.vipSet();
 		}   //修改按钮
 		private void button2_Click(object sender, System.EventArgs e)
@@ -202,6 +203,7 @@ namespace shopmanager
 					// changed without a cell click.
 					会员修改 form = new 会员修改(this.vipViewDataGridView.SelectedRows[0].Cells["CardNO"].Value.ToString(), this.vipViewDataGridView.SelectedRows[0].Cells["VipName"].Value.ToString(), this.vipViewDataGridView.SelectedRows[0].Cells["MC"].Value.ToString(), this.vipViewDataGridView.SelectedRows[0].Cells["CardPoint"].Value.ToString(), Convert.ToDateTime(this.vipViewDataGridView.Rows[this.selectVIPIndex].Cells["StartDate"].Value.ToString()), this.vipViewDataGridView.SelectedRows[0].Cells["TolMoney"].Value.ToString(), this.vipViewDataGridView.SelectedRows[0].Cells["TolCount"].Value.ToString(), this.vipViewDataGridView.SelectedRows[0].Cells["VipSex"].Value.ToString(), this.vipViewDataGridView.SelectedRows[0].Cells["VipTel"].Value.ToString(), this.vipViewDataGridView.SelectedRows[0].Cells["VipAddress"].Value.ToString(), this.vipViewDataGridView.SelectedRows[0].Cells["MyRemark"].Value.ToString(), Convert.ToDateTime(this.vipViewDataGridView.SelectedRows[0].Cells["brithday"].Value), this.vipViewDataGridView.SelectedRows[0]);
 					form.ShowDialog();
+					form.Dispose();
 				}
 			}
 			catch
@@ -239,6 +241,7 @@ namespace shopmanager
 		{
 		    补办新卡 form = new 补办新卡();
 		    form.ShowDialog();
+		    form.Dispose();
 		    this.vipViewDataGridView.DataSource = operateDatabase.GetVipTable(this.textBox18.Text.Trim());
 		}
 		private void button34_Click(object sender, System.EventArgs e)
@@ -253,6 +256,7 @@ namespace shopmanager
 		{
 			添加赠送礼品 form = new 添加赠送礼品();
 			form.ShowDialog();
+			form.Dispose();
 			this.zengsong(this.i);
 		}
 		private void comboBox4_SelectedIndexChanged(object sender, System.EventArgs e)

@@ -85,6 +85,7 @@ namespace shopmanager
         {
             NxMessage NxMessage = new NxMessage();
             NxMessage.ShowDialog();
+            NxMessage.Dispose();
         }
 
         private void toolStripStatusLabel11_Click(object sender, EventArgs e)
@@ -135,6 +136,7 @@ namespace shopmanager
                         // A null cell value throws here and ends up in the "非法操作" warning below.
                         商品资料修改 NxForm712 = new 商品资料修改(dgvr.Cells["dataGridViewTextBoxColumn1"].Value.ToString(), dgvr);
                         NxForm712.ShowDialog();
+                        NxForm712.Dispose();
                         return;
 
                     }
@@ -198,6 +200,7 @@ namespace shopmanager
         {
             会员等级管理2 NxForm711 = new 会员等级管理2();
             NxForm711.ShowDialog();
+            NxForm711.Dispose();
         }
 
         private void dataGridView4_CellMouseDown(object sender, DataGridViewCellMouseEventArgs e)
@@ -655,6 +658,7 @@ namespace shopmanager
                 // whatever its result.
                 进货单修改 NxForm74 = new 进货单修改(dataGridView8.SelectedRows[0]);
                 NxForm74.ShowDialog();
+                NxForm74.Dispose();
                 CaiGouJinHuo(CaiGouJinHuoid);
             }
             else
@@ -672,6 +676,7 @@ namespace shopmanager
         {
             进货单修改 NxForm = new 进货单修改(null);
             NxForm.ShowDialog();
+            NxForm.Dispose();
             CaiGouJinHuo(CaiGouJinHuoid);
         }
 
@@ -798,6 +803,7 @@ namespace shopmanager
         {
             短信购买 buy = new 短信购买();
             buy.ShowDialog();
+            buy.Dispose();
         }
 
         private void pictureBox29_MouseDown(object sender, MouseEventArgs e)
@@ -851,6 +857,7 @@ namespace shopmanager
         {
             换货 NxForm73 = new 换货();
             NxForm73.ShowDialog();
+            NxForm73.Dispose();
             // Refreshes the label because the exchange dialog may change the current sales order
             // number.
             this.label5.Text = "销售单：" + operateDatabase.XS_D;
@@ -872,6 +879,7 @@ namespace shopmanager
             {
                 调价 diaojia = new 调价(DataGridViewRow);
                 diaojia.ShowDialog();
+                diaojia.Dispose();
                 return;
             }
 
@@ -881,6 +889,7 @@ namespace shopmanager
         {
             新增类别 NxForm75 = new 新增类别();
             NxForm75.ShowDialog();
+            NxForm75.Dispose();
             // Categories are reloaded so a newly added one appears.
             this.LoadData();
         }
@@ -907,6 +916,7 @@ namespace shopmanager
         {
             添加供应商 NxForm76 = new 添加供应商(quanxian);
             NxForm76.ShowDialog();
+            NxForm76.Dispose();
         }
 
         private void pictureBox32_MouseDown(object sender, MouseEventArgs e)
@@ -931,6 +941,7 @@ namespace shopmanager
         {
             运行日志 NxForm77 = new 运行日志();
             NxForm77.ShowDialog();
+            NxForm77.Dispose();
         }
 
         private void pictureBox33_MouseDown(object sender, MouseEventArgs e)

@@ -81,6 +81,7 @@ namespace shopmanager
         {
             采购退货 xx = new 采购退货();
             xx.ShowDialog();
+            xx.Dispose();
         }
 
         private void imageButton10_Click_1(object sender, EventArgs e)
@@ -92,6 +93,7 @@ namespace shopmanager
             Pos pos = new Pos(label5, textBox1, label2, label3,label58,this.BackColor, checkBox1, dateTimePicker1, comboBox14);
 
             pos.ShowDialog();
+            pos.Dispose();
             xiaoshu();
             NxBackMingX.RunWorkerAsync();
         }
@@ -127,6 +129,7 @@ namespace shopmanager
             GetSet.GetSet.MainHwnd = this.Handle;
             Pos pos = new Pos(label5, textBox1, label2, label3, label58, this.BackColor, checkBox1, dateTimePicker1, comboBox14);
             pos.ShowDialog();
+            pos.Dispose();
             // As with imageButton10, the totals are worked out again before the worker starts.
             xiaoshu();
             NxBackMingX.RunWorkerAsync();
@@ -185,6 +188,7 @@ namespace shopmanager
                     }
                     商品选择 goodselect = new 商品选择(textBox2.Text.Trim(), comboBox1.Text, 1, xx);
                     goodselect.ShowDialog();
+                    goodselect.Dispose();
                     xiaoshu();
                     textBox2.Text = "";
                 }
@@ -715,11 +719,13 @@ namespace shopmanager
         {
             shopmanager.NxFrom.NxLiuYanBan ny = new shopmanager.NxFrom.NxLiuYanBan();
             ny.ShowDialog();
+            ny.Dispose();
         }
         private void NxSelectSkin(object sender, EventArgs e)
         {
             shopmanager.NxFrom.SetSkin xs = new shopmanager.NxFrom.SetSkin(this.Handle);
             xs.ShowDialog();
+            xs.Dispose();
 
         }
         private void pictureBox35_MouseDown(object sender, System.Windows.Forms.MouseEventArgs e)
@@ -795,6 +801,7 @@ namespace shopmanager
         {
             shopmanager.NxFrom.StartMessage xs = new shopmanager.NxFrom.StartMessage();
             xs.ShowDialog();
+            xs.Dispose();
         }
 
         private void pictureBox1_MouseDown_1(object sender, System.Windows.Forms.MouseEventArgs e)
@@ -819,6 +826,7 @@ namespace shopmanager
         {
             shopmanager.NxFrom.NxXSYH ny = new shopmanager.NxFrom.NxXSYH();
             ny.ShowDialog();
+            ny.Dispose();
         }
 
         private void Form1_SizeChanged(object sender, EventArgs e)
@@ -830,6 +838,7 @@ namespace shopmanager
         {
             shopmanager.NxFrom.NxKuChun ny = new shopmanager.NxFrom.NxKuChun();
             ny.ShowDialog();
+            ny.Dispose();
         }
 
         private void pictureBox2_MouseEnter_1(object sender, EventArgs e)
@@ -971,6 +980,7 @@ namespace shopmanager
                             修改 xg = new 修改(dataGridView1.SelectedRows[0],
                                 dataGridView1.SelectedRows[0].Index);
                             xg.ShowDialog();
+                            xg.Dispose();
                             NxXiaoShu();
                         }
 

@@ -45,6 +45,7 @@ namespace shopmanager
                 {
                     修改 pr = new 修改(this.dataGridView1.SelectedRows[0], this.dataGridView1.SelectedRows[0].Index);
                     pr.ShowDialog();
+                    pr.Dispose();
                     NxXiaoShu();
                 }
                 catch (Exception ove) { journal.journal._journal(ove.Message.ToString(), GetSet.GetSet.UserName); }
@@ -108,6 +109,7 @@ namespace shopmanager
                         }
                         统一折扣 nx = new 统一折扣(dataGridView1, comboBox14);
                         nx.ShowDialog();
+                        nx.Dispose();
                         Userxiaoshu();
                         break;
                     case "折扣管理":
@@ -122,6 +124,7 @@ namespace shopmanager
                         }
                         NxZheKou zheKou = new NxZheKou();
                         zheKou.ShowDialog();
+                        zheKou.Dispose();
                         operateDatabase.NxCom = comboBox14;
                         try
                         { if (File.Exists(System.Windows.Forms.Application.StartupPath + @"\NxConfig"))

@@ -236,19 +236,23 @@ namespace shopmanager
                     case "员工管理":
                         员工管理 staffForm = new 员工管理();
                         staffForm.ShowDialog();
+                        staffForm.Dispose();
                         break;
                     case "收支管理":
                         收支管理 accountsForm = new 收支管理();
                         accountsForm.ShowDialog();
+                        accountsForm.Dispose();
                         break;
                     case "用户与权限":
                         用户权限 rightsForm = new 用户权限();
                         rightsForm.ShowDialog();
+                        rightsForm.Dispose();
                         break;
                     case "备份及还原":
                         GetSet.GetSet.MainHwnd = this.Handle;
                         beifenyuhuanyuan backupForm = new beifenyuhuanyuan(this.Handle);
                         backupForm.ShowDialog();
+                        backupForm.Dispose();
                         break;
                     // dataGridView1.Tag is cleared before the settings dialog opens, and the
                     // controls below are re-synced from GetSet only after it closes, because
@@ -257,6 +261,7 @@ namespace shopmanager
                         dataGridView1.Tag = null;
                         基本设定 settingsForm = new 基本设定(this);
                         settingsForm.ShowDialog();
+                        settingsForm.Dispose();
                         dateTimePicker1.Enabled = GetSet.GetSet.NxSetDateTime;
                         operateDatabase.NxCom = comboBox14;
                         textBox75.Visible = GetSet.GetSet.NxUserKuChun;
@@ -387,6 +392,7 @@ namespace shopmanager
         {
             会员管理 memberForm = new 会员管理(1);
             memberForm.ShowDialog();
+            memberForm.Dispose();
             if (operateDatabase.Vip.Rows.Count != 0)
             {
                 // When several rows come back, each one is applied in turn and the last row's card

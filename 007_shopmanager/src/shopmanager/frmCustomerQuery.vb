@@ -46,6 +46,7 @@ Public Class frmCustomerQuery
         PririNia.CL.FormClear(frmCustomer)
         frmCustomer.CusCode.ReadOnly = False
         frmCustomer.ShowDialog()
+        frmCustomer.Dispose()
     End Sub
 
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
@@ -65,6 +66,7 @@ Public Class frmCustomerQuery
             ' The code is the key the record was loaded by, so it is locked while editing.
             frmCustomer.CusCode.ReadOnly = True
             frmCustomer.ShowDialog()
+            frmCustomer.Dispose()
         Else
             MsgBox("顾客信息可能已删除")
         End If

@@ -54,6 +54,7 @@ Public Class frmMerchandiseQuery
         ' An editable code box tells the save step this is a new product.
         frmMerchandise.MerCode.ReadOnly = False
         frmMerchandise.ShowDialog()
+        frmMerchandise.Dispose()
     End Sub
 
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
@@ -70,6 +71,7 @@ Public Class frmMerchandiseQuery
                 o.WriteForm(frmMerchandise)
                 frmMerchandise.MerCode.ReadOnly = True
                 frmMerchandise.ShowDialog()
+                frmMerchandise.Dispose()
             Else
                 MsgBox("商品信息可能已删除")
             End If

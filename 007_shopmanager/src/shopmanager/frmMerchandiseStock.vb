@@ -28,6 +28,7 @@ Public Class frmMerchandiseStock
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         frmMerchandiseStockAll.ShowDialog()
+        frmMerchandiseStockAll.Dispose()
     End Sub
 End Class
 End Namespace

@@ -71,6 +71,7 @@ Public Class frmPayQuery
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         PririNia.CL.FormClear(frmPay)
         frmPay.ShowDialog()
+        frmPay.Dispose()
     End Sub
 
     Private Sub Button7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button7.Click
@@ -83,6 +84,7 @@ Public Class frmPayQuery
             End If
         End With
         frmSupplierQuery.ShowDialog()
+        frmSupplierQuery.Dispose()
     End Sub
 
 End Class

@@ -159,6 +159,7 @@ Public Class frmPurchase1
         objGrid = Nothing
 
         frmMerchandiseQuery.ShowDialog()         '显示
+        frmMerchandiseQuery.Dispose()
     End Sub
 End Class
 End Namespace

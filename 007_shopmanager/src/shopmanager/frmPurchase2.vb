@@ -8,6 +8,7 @@ Public Class frmPurchase2
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         frmSupplierQuery.ShowDialog()
+        frmSupplierQuery.Dispose()
     End Sub
 
     Private Sub SupCode_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles SupCode.TextChanged

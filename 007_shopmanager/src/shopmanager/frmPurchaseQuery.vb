@@ -52,6 +52,7 @@ Public Class frmPurchaseQuery
             End If
         End With
         frmSupplierQuery.ShowDialog()
+        frmSupplierQuery.Dispose()
     End Sub
     '商品信息
     Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button6.Click
@@ -62,6 +63,7 @@ Public Class frmPurchaseQuery
             End If
         End With
         frmMerchandiseQuery.ShowDialog()
+        frmMerchandiseQuery.Dispose()
     End Sub
     '删除
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
@@ -112,6 +114,7 @@ Public Class frmPurchaseQuery
             End If
         End With
         frmPay.ShowDialog()
+        frmPay.Dispose()
     End Sub
 End Class
 End Namespace

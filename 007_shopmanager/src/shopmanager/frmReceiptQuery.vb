@@ -68,6 +68,7 @@ Public Class frmReceiptQuery
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         PririNia.CL.FormClear(frmReceipt)
         frmReceipt.ShowDialog()
+        frmReceipt.Dispose()
     End Sub
 
     Private Sub Button7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button7.Click
@@ -79,6 +80,7 @@ Public Class frmReceiptQuery
             End If
         End With
         frmCustomerQuery.ShowDialog()
+        frmCustomerQuery.Dispose()
     End Sub
 
 End Class

@@ -47,6 +47,7 @@ Public Class frmSell1
             End If
         End With
         frmMerchandiseQuery.ShowDialog()
+        frmMerchandiseQuery.Dispose()
     End Sub
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click

@@ -5,6 +5,7 @@ Namespace ShopManager
 Public Class frmSell2
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         frmCustomerQuery.ShowDialog()
+        frmCustomerQuery.Dispose()
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click

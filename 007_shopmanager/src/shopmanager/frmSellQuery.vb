@@ -51,6 +51,7 @@ Public Class frmSellQuery
             End If
         End With
         frmCustomerQuery.ShowDialog()
+        frmCustomerQuery.Dispose()
     End Sub
     '商品信息
     Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button6.Click
@@ -61,6 +62,7 @@ Public Class frmSellQuery
             End If
         End With
         frmMerchandiseQuery.ShowDialog()
+        frmMerchandiseQuery.Dispose()
     End Sub
     '删除
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
@@ -111,6 +113,7 @@ Public Class frmSellQuery
             End If
         End With
         frmReceipt.ShowDialog()
+        frmReceipt.Dispose()
     End Sub
 End Class
 End Namespace

@@ -51,6 +51,7 @@ Public Class frmShop
         ' The login dialog opens from Shown so the bar is already visible, and it blocks the bar
         ' until it closes.
         frmEmployeeLogin.ShowDialog()
+        frmEmployeeLogin.Dispose()
     End Sub
 
     Private Sub PictureBox1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox1.Click
@@ -81,10 +82,12 @@ Public Class frmShop
     Private Sub 店铺名称ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 店铺名称ToolStripMenuItem.Click
         ' Settings dialogs are modal and block the bar until closed.
         frmShopName.ShowDialog()
+        frmShopName.Dispose()
     End Sub
 
     Private Sub 登录密码ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 登录密码ToolStripMenuItem.Click
         frmEmployeePassword.ShowDialog()
+        frmEmployeePassword.Dispose()
     End Sub
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
@@ -97,6 +100,7 @@ Public Class frmShop
 
     Private Sub 关于ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 关于ToolStripMenuItem.Click
         frmAbout.ShowDialog()
+        frmAbout.Dispose()
     End Sub
 
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click

@@ -51,6 +51,7 @@ Public Class frmSupplierQuery
         PririNia.CL.FormClear(frmSupplier)
         frmSupplier.SupCode.ReadOnly = False
         frmSupplier.ShowDialog()
+        frmSupplier.Dispose()
     End Sub
 
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
@@ -70,6 +71,7 @@ Public Class frmSupplierQuery
             ' The code is the key the record was loaded by, so it is locked while editing.
             frmSupplier.SupCode.ReadOnly = True
             frmSupplier.ShowDialog()
+            frmSupplier.Dispose()
         Else
             MsgBox("供应商信息可能已删除")
         End If

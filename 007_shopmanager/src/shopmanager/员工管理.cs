@@ -220,6 +220,7 @@ namespace shopmanager
         {
             用户权限 NxForm = new 用户权限();
             NxForm.ShowDialog();
+            NxForm.Dispose();
         }
 
         private void button4_Click(object sender, EventArgs e)
