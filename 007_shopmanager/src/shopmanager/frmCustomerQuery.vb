@@ -4,14 +4,11 @@ Public Class frmCustomerQuery
         Dim s1 As String
         Dim ds As DataSet
         Dim d As DataGridView
-        ' Single quotes are doubled so the text stays inside the Like literals below.
-        s1 = Replace(Trim(TextBox1.Text), "'", "''")
-
-        s1 = "Select Top 100 CusCode As 顾客代码,CusName As 顾客名称,CusDesc As 备注" & _
-                " From Customer Where CusCode Like '%" & s1 & "%'" & _
-                " Or CusName Like '%" & s1 & "%' Or CusDesc Like '%" & s1 & "%';"
+        ' The search text, inside % wildcards, is the value of each of the three ? below.
+        s1 = "%" & Trim(TextBox1.Text) & "%"
         ' Nothing means the query failed; the grid then keeps its previous rows.
-        ds = MShop.Shop.ExecuteDataSet(s1, "t1")
+        ds = MShop.Shop.ExecuteDataSet("Select Top 100 CusCode As 顾客代码,CusName As 顾客名称,CusDesc As 备注" & _
+                " From Customer Where CusCode Like ? Or CusName Like ? Or CusDesc Like ?;", "t1", s1, s1, s1)
         If IsNothing(ds) Then
             MsgBox("查询顾客错误！")
             Exit Sub

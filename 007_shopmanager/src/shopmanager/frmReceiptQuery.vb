@@ -4,13 +4,14 @@ Namespace ShopManager
 Public Class frmReceiptQuery
 
     Public Sub DoFind()
-        ' Doubling single quotes keeps the search text inside its quoted literal; empty text
-        ' becomes '%%', which matches any non-null value.
-        Dim s As String = Replace(Trim(TextBox1.Text), "'", "''")
+        ' Empty text becomes "%%", which matches any non-null value.
+        Dim s As String = "%" & Trim(TextBox1.Text) & "%"
+        ' The range runs from the start of the earlier picker's day to the last second of the later one's.
+        Dim d1 As Date = DateTimePicker1.Value.Date, d2 As Date = DateTimePicker2.Value.Date
         ' Delete reads RecId from cell 0, the customer button reads CusCode from cell 1, and the
         ' widths below are set by index. At most 100 rows are listed.
-        s = "Select Top 100 RecId As 编号,CusCode As 顾客,RecAmount As 收款金额,RecDesc As 备注,EmpCode As 员工,RecTime As 时间 From Receipt Where (CusCode Like '%" & s & "%' Or RecDesc Like '%" & s & "%' Or EmpCode Like '%" & s & "%') And " & ShopManager.PririNia.CDateTime.GetAccessDateBetween("RecTime", DateTimePicker1.Value, DateTimePicker2.Value) & ";"
-        Dim DS As DataSet = Shop.ExecuteDataSet(s, "t1")
+        Dim DS As DataSet = Shop.ExecuteDataSet("Select Top 100 RecId As 编号,CusCode As 顾客,RecAmount As 收款金额,RecDesc As 备注,EmpCode As 员工,RecTime As 时间 From Receipt Where (CusCode Like ? Or RecDesc Like ? Or EmpCode Like ?) And (RecTime >= ? AND RecTime<= ?);", "t1", _
+            s, s, s, If(d1 < d2, d1, d2), If(d1 < d2, d2, d1).AddSeconds(86399))
         With DataGridView1
             .DataSource = DS
             .DataMember = "t1"

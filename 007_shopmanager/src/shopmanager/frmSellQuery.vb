@@ -4,14 +4,14 @@ Public Class frmSellQuery
     '查找
     Public Sub DoFind()
         Dim find As String
-        ' Single quotes are doubled so the text stays inside the quoted Like patterns. Empty text
-        ' gives '%%', which matches every record in the date range.
-        find = Replace(Trim(TextBox1.Text), "'", "''")
-        Dim sqlstr As String
+        ' Empty text gives "%%", which matches every record in the date range.
+        find = "%" & Trim(TextBox1.Text) & "%"
+        ' The range runs from the start of the earlier picker's day to the last second of the later one's.
+        Dim d1 As Date = DateTimePicker1.Value.Date, d2 As Date = DateTimePicker2.Value.Date
         ' Cell 0 is the sale id used for deletion, cell 1 the customer code and cell 2 the product
         ' code; the widths below assume these seven columns.
-        sqlstr = "Select Top 100 SelId As 编号,CusCode As 顾客,MerCode As 商品,SelPrice As 单价,SelNumber As 数量,EmpCode As 员工,SelTime As 时间 From Sell Where (CusCode Like '%" & find & "%' Or MerCode Like '%" & find & "%' Or EmpCode Like '%" & find & "%') And " & PririNia.CDateTime.GetAccessDateBetween("SelTime", DateTimePicker1.Value, DateTimePicker2.Value) & ";"
-        Dim ds As DataSet = Shop.ExecuteDataSet(sqlstr, "t1")
+        Dim ds As DataSet = Shop.ExecuteDataSet("Select Top 100 SelId As 编号,CusCode As 顾客,MerCode As 商品,SelPrice As 单价,SelNumber As 数量,EmpCode As 员工,SelTime As 时间 From Sell Where (CusCode Like ? Or MerCode Like ? Or EmpCode Like ?) And (SelTime >= ? AND SelTime<= ?);", "t1", _
+            find, find, find, If(d1 < d2, d1, d2), If(d1 < d2, d2, d1).AddSeconds(86399))
         With DataGridView1
             .DataSource = ds
             .DataMember = "t1"

@@ -29,6 +29,24 @@ Public Class COledbEngine
     End Function
 
     ''' <summary>
+    ''' As ExecuteDataSet, with values bound in order to the ? placeholders of sql.
+    ''' </summary>
+    Public Overloads Function ExecuteDataSet(ByVal sql As String, ByVal tableName As String, ByVal ParamArray values() As Object) As DataSet
+        Try
+            Dim cmd As New OleDbCommand(sql, New OleDbConnection(myCnnStr))
+            For Each v As Object In values
+                cmd.Parameters.AddWithValue("?", v)
+            Next
+            Dim ds As New DataSet
+            Dim dadp As New OleDbDataAdapter(cmd)
+            dadp.Fill(ds, tableName)
+            Return ds
+        Catch ex As Exception
+            Return Nothing
+        End Try
+    End Function
+
+    ''' <summary>
     ''' Only the first row is read. Nothing means either no matching row or a failed query; the
     ''' caller cannot tell which.
     ''' </summary>
