@@ -125,6 +125,13 @@ Namespace VbData
             Assert.Equal({"您真的要删除此商品记录吗？", "商品记录已删除"}, Said(AddressOf q.Button4.PerformClick))
             Assert.False(New CMerchandise().PkExists("m2"))
             Assert.True(New CMerchandise().PkExists("m1"))
+            ' 101 goods in all: the list shows the first 100.
+            For i = 1 To 100
+                AddMerchandise("n" & i, "1")
+            Next
+            q.TextBox1.Text = ""
+            q.DoFind()
+            Assert.Equal(100, q.DataGridView1.Rows.Count)
             q.Close()
         End Sub
 
@@ -273,13 +280,16 @@ Namespace VbData
 
         <Fact>
         Public Sub Profit_IsReceiptsLessPayments()
+            Renew("frmFinanceGain")
+            Dim f = My.Forms.frmFinanceGain
+            f.Show()
+            ' No purchases, payments, sales or receipts yet: every total is 0.
+            Assert.Equal({"0", "0", "0", "0", "0"}, {f.txtPurchaseAmount.Text, f.txtPaidAmount.Text, f.txtSoldAmount.Text, f.txtReceiptedAmount.Text, f.txtGain.Text})
             Assert.True(MShop.Employee.Purchase("000", "m1", 2.5D, 4D))
             Assert.True(MShop.Employee.Pay("000", 6D))
             Assert.True(MShop.Employee.Sell("00", "m1", 5D, 3D))
             Assert.True(MShop.Employee.Receipt("00", 4D))
-            Renew("frmFinanceGain")
-            Dim f = My.Forms.frmFinanceGain
-            f.Show()
+            f.Button1.PerformClick()
             Assert.Equal({"10", "6", "15", "4", "-2"}, {f.txtPurchaseAmount.Text, f.txtPaidAmount.Text, f.txtSoldAmount.Text, f.txtReceiptedAmount.Text, f.txtGain.Text})
             Assert.Equal(Drawing.Color.LightPink, f.txtGain.BackColor)
             f.Close()
