@@ -2,7 +2,7 @@ Imports ShopManager
 
 Namespace VbData
 
-    ' The jobs of the login, password, about, customer, sale and receipt forms (issue 4), through their own buttons on the
+    ' The jobs of the login, password, about, customer, sale and receipt forms, through their own buttons on the
     ' program's default instances; the data file, message boxes and dialogs as in DataJobsTests (module Data).
     Public Class FormJobsTests
         Public Sub New()
