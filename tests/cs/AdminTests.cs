@@ -6,6 +6,7 @@ using System.Linq;
 using System.Reflection;
 using System.Windows.Forms;
 using Xunit;
+using static shopmanager.Tests.Helpers;
 
 namespace shopmanager.Tests
 {
@@ -45,32 +46,7 @@ namespace shopmanager.Tests
         /// <summary>
         /// Clicks the button while answering each message box it shows with Yes; returns their texts.
         /// </summary>
-        static List<string> Click(Form f, string button)
-        {
-            var seen = new List<string>();
-            var t = new Timer { Interval = 50 };
-            t.Tick += delegate
-            {
-                foreach (Form m in Application.OpenForms.Cast<Form>().Where(m => m.Modal && m.Visible).ToArray())
-                {
-                    var text = m.GetType().GetField("msgbox_text", BindingFlags.Instance | BindingFlags.NonPublic);
-                    seen.Add(text != null ? (string)text.GetValue(m) : m.GetType().Name);
-                    m.DialogResult = text != null ? DialogResult.Yes : DialogResult.Cancel;
-                }
-            };
-            t.Start();
-            try { ((Button)C(f, button)).PerformClick(); } finally { t.Dispose(); }
-            return seen;
-        }
-
-        static Form1 LogIn(string workerID, string psd)
-        {
-            var load = Show(new Load());
-            ((ComboBox)C(load, "comboBox1")).SelectedValue = workerID;
-            C(load, "textBox1").Text = psd;
-            Click(load, "button1");
-            return Application.OpenForms.OfType<Form1>().SingleOrDefault();
-        }
+        static List<string> Click(Form f, string button) { return Modal(((Button)C(f, button)).PerformClick, null, DialogResult.Yes); }
 
         [Fact]
         public void Workers_are_added_edited_and_deleted_and_the_new_one_passes_the_login_check()

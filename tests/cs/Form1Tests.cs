@@ -6,6 +6,7 @@ using System.Reflection;
 using System.Windows.Forms;
 using BSE.Windows.Forms;
 using Xunit;
+using static shopmanager.Tests.Helpers;
 
 namespace shopmanager.Tests
 {
@@ -38,40 +39,6 @@ namespace shopmanager.Tests
             c.BeginInvoke(new MethodInvoker(delegate { drained = true; }));
             while (!drained) Application.DoEvents();
             c.Dispose();
-        }
-
-        /// <summary>
-        /// Runs act while answering the modal windows it opens: each is noted (a message box by its text, a form by its
-        /// type name), then answered by answer, or else closed with OK.
-        /// </summary>
-        static List<string> Modal(Action act, Action<Form> answer = null)
-        {
-            var seen = new List<string>();
-            var done = new HashSet<Form>();
-            var t = new Timer { Interval = 50 };
-            t.Tick += delegate
-            {
-                foreach (Form f in Application.OpenForms.Cast<Form>().Where(f => f.Modal && f.Visible && done.Add(f)).ToArray())
-                {
-                    var text = f.GetType().GetField("msgbox_text", BindingFlags.Instance | BindingFlags.NonPublic);
-                    seen.Add(text != null ? (string)text.GetValue(f) : f.GetType().Name);
-                    if (answer != null && text == null) answer(f); else f.DialogResult = DialogResult.OK;
-                }
-            };
-            t.Start();
-            try { act(); } finally { t.Dispose(); }
-            return seen;
-        }
-
-        static Form1 LogIn(string workerID, string psd, List<string> seen = null)
-        {
-            var load = new Load();
-            load.Show();
-            ((ComboBox)load.Controls["comboBox1"]).SelectedValue = workerID;
-            load.Controls["textBox1"].Text = psd;
-            var s = Modal(((Button)load.Controls["button1"]).PerformClick);
-            if (seen != null) seen.AddRange(s);
-            return Application.OpenForms.OfType<Form1>().SingleOrDefault();
         }
 
         static Control Find(Form f, string name) { return f.Controls.Find(name, true).Single(); }

@@ -6,6 +6,7 @@ using System.Linq;
 using System.Reflection;
 using System.Windows.Forms;
 using Xunit;
+using static shopmanager.Tests.Helpers;
 
 namespace shopmanager.Tests
 {
@@ -48,29 +49,6 @@ namespace shopmanager.Tests
         static void Click(Control c)
         {
             typeof(Control).GetMethod("OnClick", BindingFlags.Instance | BindingFlags.NonPublic).Invoke(c, new object[] { EventArgs.Empty });
-        }
-
-        /// <summary>
-        /// Runs act while answering the modal windows it opens (a message box noted by its text, a form by its type name):
-        /// a form goes to answer, which closes it; anything else gets OK.
-        /// </summary>
-        static List<string> Modal(Action act, Action<Form> answer = null)
-        {
-            var seen = new List<string>();
-            var done = new HashSet<Form>();
-            var t = new Timer { Interval = 50 };
-            t.Tick += delegate
-            {
-                foreach (Form m in Application.OpenForms.Cast<Form>().Where(m => m.Modal && m.Visible && done.Add(m)).ToArray())
-                {
-                    var text = m.GetType().GetField("msgbox_text", BindingFlags.Instance | BindingFlags.NonPublic);
-                    seen.Add(text != null ? (string)text.GetValue(m) : m.GetType().Name);
-                    if (answer != null && text == null) answer(m); else m.DialogResult = DialogResult.OK;
-                }
-            };
-            t.Start();
-            try { act(); } finally { t.Dispose(); }
-            return seen;
         }
 
         static void Press(Form d, string button) { ((Button)d.Controls[button]).PerformClick(); }

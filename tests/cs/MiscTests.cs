@@ -7,6 +7,7 @@ using System.Threading;
 using System.Windows.Forms;
 using BSE.Windows.Forms;
 using Xunit;
+using static shopmanager.Tests.Helpers;
 
 namespace shopmanager.Tests
 {
@@ -21,12 +22,7 @@ namespace shopmanager.Tests
         public MiscTests()
         {
             new DataTests();
-            var load = new Load();
-            load.Show();
-            ((ComboBox)load.Controls["comboBox1"]).SelectedValue = "1000";
-            load.Controls["textBox1"].Text = "123456";
-            ((Button)load.Controls["button1"]).PerformClick();
-            f = Application.OpenForms.OfType<Form1>().Single();
+            f = LogIn();
         }
 
         public void Dispose()

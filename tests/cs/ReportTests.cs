@@ -6,6 +6,7 @@ using System.Linq;
 using System.Reflection;
 using System.Windows.Forms;
 using Xunit;
+using static shopmanager.Tests.Helpers;
 
 namespace shopmanager.Tests
 {
@@ -30,12 +31,7 @@ namespace shopmanager.Tests
             Sale("XS" + Today + "0002", "60000002", 1, 6, "", Now);
             Sale("XS202001150001", "60000001", 3, 15, "", "#1/15/2020#");
             Sale("XS202002010001", "60000002", 1, 6, "", "#2/1/2020#");
-            var load = new Load();
-            load.Show();
-            ((ComboBox)load.Controls["comboBox1"]).SelectedValue = "1000";
-            load.Controls["textBox1"].Text = "123456";
-            ((Button)load.Controls["button1"]).PerformClick();
-            f = Application.OpenForms.OfType<Form1>().Single();
+            f = LogIn();
         }
 
         public void Dispose()
@@ -89,28 +85,6 @@ namespace shopmanager.Tests
         }
 
         static object[] Col(DataGridView g, string column) { return g.Rows.Cast<DataGridViewRow>().Select(r => r.Cells[column].Value).ToArray(); }
-
-        /// <summary>
-        /// Runs act while answering the modal windows it opens: answer gets each form, message boxes are closed with OK.
-        /// </summary>
-        static List<string> Modal(Action act, Action<Form> answer = null)
-        {
-            var seen = new List<string>();
-            var done = new HashSet<Form>();
-            var t = new Timer { Interval = 50 };
-            t.Tick += delegate
-            {
-                foreach (Form m in Application.OpenForms.Cast<Form>().Where(m => m.Modal && m.Visible && done.Add(m)).ToArray())
-                {
-                    var text = m.GetType().GetField("msgbox_text", BindingFlags.Instance | BindingFlags.NonPublic);
-                    seen.Add(text != null ? (string)text.GetValue(m) : m.Text);
-                    if (text == null && answer != null) answer(m); else m.DialogResult = DialogResult.OK;
-                }
-            };
-            t.Start();
-            try { act(); } finally { t.Dispose(); }
-            return seen;
-        }
 
         [Fact]
         public void The_days_orders_show_their_lines_and_a_deleted_order_gives_its_stock_back()
@@ -228,8 +202,9 @@ namespace shopmanager.Tests
             Open("pictureBox16");
             C<ComboBox>("comboBox13").SelectedItem = "显示全部";
             int pages = 0;
-            Assert.Equal(new[] { "打印预览" }, Modal(C<ToolStripMenuItem>("打印主表ToolStripMenuItem1").PerformClick, p =>
+            Assert.Equal(new[] { "Form" }, Modal(C<ToolStripMenuItem>("打印主表ToolStripMenuItem1").PerformClick, p =>
             {
+                Assert.Equal("打印预览", p.Text);
                 pages = p.Controls.OfType<PictureBox>().Count();
                 p.DialogResult = DialogResult.Cancel;
             }));

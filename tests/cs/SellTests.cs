@@ -5,6 +5,7 @@ using System.Linq;
 using System.Reflection;
 using System.Windows.Forms;
 using Xunit;
+using static shopmanager.Tests.Helpers;
 
 namespace shopmanager.Tests
 {
@@ -41,31 +42,6 @@ namespace shopmanager.Tests
         static void X(string sql) { DataBase.DataBase.execnonsql(sql); }
         static object Xssl(string code) { return Q("select XSSL from T_JCZL_Goods where GoodBarCode='" + code + "'").Rows[0][0]; }
 
-        /// <summary>
-        /// Runs act while answering the modal windows it opens (as Form1Tests does): message boxes are noted by their
-        /// text and closed with OK, forms are noted by type name and given to answer (after the timer's tick, so that
-        /// the message boxes the answer opens are answered too), or else closed.
-        /// </summary>
-        static List<string> Modal(Action act, Action<Form> answer = null)
-        {
-            var seen = new List<string>();
-            var done = new HashSet<Form>();
-            var t = new Timer { Interval = 50 };
-            t.Tick += delegate
-            {
-                foreach (Form f in Application.OpenForms.Cast<Form>().Where(f => f.Modal && f.Visible && done.Add(f)).ToArray())
-                {
-                    var text = f.GetType().GetField("msgbox_text", BindingFlags.Instance | BindingFlags.NonPublic);
-                    seen.Add(text != null ? (string)text.GetValue(f) : f.GetType().Name);
-                    Form d = f;
-                    if (answer != null && text == null) d.BeginInvoke(new MethodInvoker(() => answer(d))); else d.DialogResult = DialogResult.OK;
-                }
-            };
-            t.Start();
-            try { act(); } finally { t.Dispose(); }
-            return seen;
-        }
-
         static T C<T>(Control f, string name) where T : Control { return (T)f.Controls.Find(name, true).First(); }
 
         static void On(Control c, string method, EventArgs e)
@@ -82,12 +58,7 @@ namespace shopmanager.Tests
 
         static Form1 Sell()
         {
-            var load = new Load();
-            load.Show();
-            ((ComboBox)load.Controls["comboBox1"]).SelectedValue = "1000";
-            load.Controls["textBox1"].Text = "123456";
-            Modal(((Button)load.Controls["button1"]).PerformClick);
-            Form1 f = Application.OpenForms.OfType<Form1>().Single();
+            Form1 f = LogIn();
             On(C<Control>(f, "QX_SPXS"), "OnClick", EventArgs.Empty);
             Pick(C<ComboBox>(f, "comboBox14"), "不打折");
             return f;

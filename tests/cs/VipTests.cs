@@ -5,6 +5,7 @@ using System.Linq;
 using System.Reflection;
 using System.Windows.Forms;
 using Xunit;
+using static shopmanager.Tests.Helpers;
 
 namespace shopmanager.Tests
 {
@@ -54,37 +55,9 @@ namespace shopmanager.Tests
             typeof(Control).GetMethod("OnClick", BindingFlags.Instance | BindingFlags.NonPublic).Invoke(c, new object[] { EventArgs.Empty });
         }
 
-        /// <summary>
-        /// Clicks the control while answering the modal windows it opens: a message box is noted by its text and closed
-        /// with OK, a dialog is noted by its type name and handed to answer, which runs in the dialog's own loop.
-        /// </summary>
-        static List<string> Modal(Control c, Action<Form> answer = null)
-        {
-            var seen = new List<string>();
-            var done = new HashSet<Form>();
-            Exception error = null;
-            var t = new Timer { Interval = 50 };
-            t.Tick += delegate
-            {
-                foreach (Form m in Application.OpenForms.Cast<Form>().Where(m => m.Modal && m.Visible && done.Add(m)).ToArray())
-                {
-                    var text = m.GetType().GetField("msgbox_text", BindingFlags.Instance | BindingFlags.NonPublic);
-                    seen.Add(text != null ? (string)text.GetValue(m) : m.GetType().Name);
-                    if (text == null && answer != null)
-                        m.BeginInvoke(new MethodInvoker(() => { try { answer(m); } catch (Exception e) { error = e; m.Close(); } }));
-                    else
-                        m.DialogResult = DialogResult.OK;
-                }
-            };
-            t.Start();
-            try { Click(c); } finally { t.Dispose(); }
-            if (error != null) throw new Exception("answer failed", error);
-            return seen;
-        }
-
         List<string> AddMember(string card, string name)
         {
-            return Modal(C("button1"), d =>
+            return Modal(() => Click("button1"), d =>
             {
                 C(d, "textBox1").Text = card;
                 C(d, "textBox2").Text = name;
@@ -127,7 +100,7 @@ namespace shopmanager.Tests
         {
             AddMember("8001", "张三");
             DataGridViewRow r = Search("8001");
-            Assert.Equal(new[] { "会员修改" }, Modal(C("button2"), d =>
+            Assert.Equal(new[] { "会员修改" }, Modal(() => Click("button2"), d =>
             {
                 Assert.Equal("8001", C(d, "textBox1").Text);
                 C(d, "textBox2").Text = "李四";
@@ -146,7 +119,7 @@ namespace shopmanager.Tests
             AddMember("8001", "张三");
             AddMember("8002", "李四");
             DataBase.DataBase.execnonsql("INSERT INTO T_VIP_XiaoFei_M (M_ID, CardNO, TolMoney) VALUES ('XS1', '8001', 50)");
-            Assert.Equal(new[] { "补办新卡", "该卡号已有会员使用，请换一个卡号" }, Modal(C("button22"), d =>
+            Assert.Equal(new[] { "补办新卡", "该卡号已有会员使用，请换一个卡号" }, Modal(() => Click("button22"), d =>
             {
                 C(d, "textBox1").Text = "8001";
                 ((Button)C(d, "button3")).PerformClick();
@@ -164,7 +137,7 @@ namespace shopmanager.Tests
         public void Grades_are_changed_and_added_but_one_members_hold_is_not_deleted()
         {
             AddMember("8001", "张三");
-            Assert.Equal(new[] { "会员等级管理2", "还有会员是“普通会员”，不能删除" }, Modal(C("imageButton66"), d =>
+            Assert.Equal(new[] { "会员等级管理2", "还有会员是“普通会员”，不能删除" }, Modal(() => Click("imageButton66"), d =>
             {
                 var g = (DataGridView)C(d, "dataGridView1");
                 var dt = (DataTable)g.DataSource;
@@ -188,7 +161,7 @@ namespace shopmanager.Tests
             AddMember("8001", "张三");
             DataBase.DataBase.execnonsql("INSERT INTO T_JCZL_Goods (GoodID, GoodName, GoodBarCode, GoodLB, OutPrice, CostPrice, KCSL) VALUES ('60000001', '可乐', '690001', 1, 3, 2, 10)");
             Click("QX_LPZS");
-            Assert.Equal(new[] { "添加赠送礼品" }, Modal(C("button33"), d =>
+            Assert.Equal(new[] { "添加赠送礼品" }, Modal(() => Click("button33"), d =>
             {
                 C(d, "textBox1").Text = "8001";
                 ((Button)C(d, "button3")).PerformClick();
@@ -208,7 +181,7 @@ namespace shopmanager.Tests
             Assert.Equal("可乐", Grid("dataGridView5").Rows[0].Cells[1].Value);
             Assert.Equal(new[] { "2.0", "2.0" }, new[] { C("textBox12").Text, C("textBox14").Text });
 
-            Assert.Equal(new[] { "你确定要删除，一旦删除将不可恢复" }, Modal(C("button32")));
+            Assert.Equal(new[] { "你确定要删除，一旦删除将不可恢复" }, Modal(() => Click("button32")));
             Assert.Equal(10.0, Q("select KCSL from T_JCZL_Goods").Rows[0][0]);
             Assert.Empty(Grid("dataGridView6").Rows.Cast<DataGridViewRow>());
         }
@@ -219,11 +192,11 @@ namespace shopmanager.Tests
             AddMember("8001", "张三");
             C("textBox18").Text = "";
             Click("button34");
-            Assert.Empty(Modal(C("button19")));
+            Assert.Empty(Modal(() => Click("button19")));
             Assert.Equal(1, Q("select * from T_JCZL_Vip").Rows.Count);
 
             Search("8001");
-            Assert.Equal(new[] { "一旦删除不可恢复" }, Modal(C("button19")));
+            Assert.Equal(new[] { "一旦删除不可恢复" }, Modal(() => Click("button19")));
             Assert.Equal(0, Q("select * from T_JCZL_Vip").Rows.Count);
             Assert.Empty(Grid("vipViewDataGridView").Rows.Cast<DataGridViewRow>());
         }
