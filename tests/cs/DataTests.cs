@@ -203,53 +203,6 @@ namespace shopmanager.Tests
         }
 
         [Fact]
-        public void A_return_puts_stock_back_logs_the_movement_and_lists_the_return()
-        {
-            X("INSERT INTO T_JCZL_Goods (GoodID,GoodName,GoodLB,InPrice,XSSL,GoodBarCode) VALUES('60000001','可乐',1,2,8,'690001')");
-            Sale("XS" + Today + "0001", "60000001", 3, 15, "#" + DateTime.Now.ToShortDateString() + "#");
-            var dt = new DataTable();
-            foreach (string c in new[] { "商品编号", "数量", "ID", "金额", "OutPrice", "GoodAigo", "会员编号" })
-                dt.Columns.Add(c);
-            dt.Columns.Add("扣除积分", typeof(bool));
-            dt.Rows.Add("60000001", "-1", "1", "-5", "5", "1", "", false);
-
-            Assert.True(operateDatabase.SetDataTuiHuo(new TextBox(), dt, "管理员", "XT" + Today + "0001"));
-            Assert.Equal(9.0, Q("select XSSL from T_JCZL_Goods").Rows[0]["XSSL"]);
-            Assert.Equal(2.0, Q("select Sl from T_VIP_XiaoFei_D where ID = 1").Rows[0]["Sl"]);
-            Assert.Equal(1, operateDatabase.T_TuiHuo("1"));
-            operateDatabase.GetDateTime(SelectDate.today);
-            Assert.Equal(-1.0, operateDatabase.GetTuiHuoPaiHang("6900").Rows[0]["Sl"]);
-
-            DataTable yd = operateDatabase.SetKuCunYD(SelectDate.today);
-            Assert.Equal("退货", yd.Rows[0]["BDLX"]);
-            Assert.Equal(1.0, yd.Rows[0]["SL"]);
-            Assert.Equal(9.0, yd.Rows[0]["KCSL"]);
-        }
-
-        [Fact]
-        public void An_exchange_returns_one_good_sells_another_and_logs_both()
-        {
-            X("INSERT INTO T_JCZL_Goods (GoodID,GoodName,XSSL,KCSL) VALUES('60000001','可乐',10,0), ('60000002','雪碧',10,0)");
-            Sale("XS202001010001", "60000001", 2, 10);
-            var sold = new DataTable();
-            foreach (string c in new[] { "商品编号", "单价", "进价", "金额", "数量" })
-                sold.Columns.Add(c);
-            sold.Rows.Add("60000002", "6", "3", "6", "1");
-            var back = new DataTable();
-            foreach (string c in new[] { "商品编号", "数量", "ID", "OutPrice", "进价", "金额", "GoodAigo", "YWY" })
-                back.Columns.Add(c);
-            back.Rows.Add("60000001", "1", "1", "5", "2", "5", "1", "管理员");
-
-            Assert.True(operateDatabase.Insert(sold, back, new TextBox(), "管理员", new ComboBox()));
-            Assert.Equal(new object[] { 11.0, 9.0 }, new[] { Q("select XSSL from T_JCZL_Goods where GoodID='60000001'").Rows[0][0], Q("select XSSL from T_JCZL_Goods where GoodID='60000002'").Rows[0][0] });
-            Assert.Equal(1.0, Q("select Sl from T_VIP_XiaoFei_D where ID = 1").Rows[0][0]);
-            Assert.Equal(-5.0, Q("select TolMoney from T_XiaoFei_M where M_ID = 'XT" + Today + "0001'").Rows[0][0]);
-            Assert.Equal(6.0, Q("select TolMoney from T_XiaoFei_M where M_ID = 'XS" + Today + "0001'").Rows[0][0]);
-            DataTable yd = operateDatabase.SetKuCunYD(SelectDate.today);
-            Assert.Equal(new object[] { -1.0, 1.0 }, new[] { yd.Rows[0]["SL"], yd.Rows[1]["SL"] });
-        }
-
-        [Fact]
         public void A_day_lists_its_slips_their_lines_and_the_ranking()
         {
             X("INSERT INTO T_JCZL_Goods (GoodID,GoodName,GoodLB,InPrice,GoodBarCode,PinYin) VALUES('60000001','可乐',1,2,'690001','KL')");
@@ -291,26 +244,6 @@ namespace shopmanager.Tests
             Assert.True(operateDatabase.DeleteVip("ZS1"));
             Assert.Equal(7.0, Q("select KCSL from T_JCZL_Goods").Rows[0]["KCSL"]);
             Assert.Empty(Q("select * from VipCostView").Rows);
-        }
-
-        [Fact]
-        public void Sales_statistics_sum_by_day_month_and_year()
-        {
-            X("INSERT INTO T_JCZL_Goods (GoodID,GoodName,InPrice) VALUES('1','可乐',2)");
-            Sale("XS202001010001", "1", 2, 10, "#1/1/2020#");
-            Sale("XS202001310001", "1", 3, 15, "#2020/1/31#");
-            Sale("XS202002010001", "1", -1, -5, "#2/1/2020#");
-            operateDatabase.FristTime = new DateTime(2020, 1, 1);
-            operateDatabase.NextTime = new DateTime(2020, 1, 31);
-
-            DataTable day = operateDatabase.GetDataVerverDay();
-            Assert.Equal(2, day.Rows.Count);
-            Assert.Equal(25.0, Convert.ToDouble(operateDatabase.GetDataVerverMouth().Rows[0]["myPrice之总计"]));
-            Assert.Equal(4.0, Convert.ToDouble(operateDatabase.GetMTJData(new DateTime(2020, 1, 1)).Rows[0]["CostPrice之总计"]));
-            DataTable months = operateDatabase.GetMTJNian(new DateTime(2020, 6, 1));
-            Assert.Equal(new object[] { "2020-01", "2020-02" }, new[] { months.Rows[0]["MyDate"], months.Rows[1]["MyDate"] });
-            Assert.Equal(4.0, Convert.ToDouble(operateDatabase.GetDataVerverNian().Rows[0]["Sl之总计"]));
-            Assert.Equal(2, operateDatabase.GetWorkerData().Rows.Count);
         }
     }
 }

@@ -198,6 +198,8 @@ namespace shopmanager.Tests
             Assert.Equal(new object[] { -1.0, -3.0 }, new[] { xt.Rows[0]["Sl"], xt.Rows[0]["TolMoney"] });
             Assert.Equal(1.0, Q("select Sl from T_VIP_XiaoFei_D where M_ID like 'XS%'").Rows[0][0]);
             Assert.Equal(1, operateDatabase.T_TuiHuo(Q("select ID from T_VIP_XiaoFei_D where M_ID like 'XS%'").Rows[0][0].ToString()));
+            DataRow moved = operateDatabase.SetKuCunYD(SelectDate.today).Rows[0];
+            Assert.Equal(new object[] { "退货", 1.0, 9.0 }, new[] { moved["BDLX"], moved["SL"], moved["KCSL"] });
         }
 
         [Fact]
@@ -217,6 +219,8 @@ namespace shopmanager.Tests
             Assert.Equal(new object[] { 10.0, 9.0 }, new[] { Xssl("690001"), Xssl("690002") });
             Assert.Equal(4.0, Q("select TolMoney from T_VIP_XiaoFei_M where M_ID like 'XS%' order by ID desc").Rows[0][0]);
             Assert.Equal(-3.0, Q("select TolMoney from T_VIP_XiaoFei_M where M_ID like 'XT%'").Rows[0][0]);
+            DataTable yd = operateDatabase.SetKuCunYD(SelectDate.today);
+            Assert.Equal(new object[] { -1.0, 1.0 }, new[] { yd.Rows[0]["SL"], yd.Rows[1]["SL"] });
         }
 
         [Fact]
