@@ -126,7 +126,7 @@ CREATE VIEW XiaoFei_M AS SELECT * FROM T_VIP_XiaoFei_M;
 -- The one settings row, with the receipt layout for a 58 mm printer.
 INSERT INTO T_system (id, SoftTitle, BakPath, MoneyToPoint, DotLimit, Copys, PosFontSize, noteCopys, BeforeVipDay,
   PosName, PosWidth, MCPercent, SLPercent, ZKPercent, HJPercent)
-  VALUES (1, '开心店铺', '', 1, 2, 1, 9, 1, 0, '宽：58mm尺寸', '33', '0.55', '0.17', '0.20', '0.17');
+  VALUES (1, '我的店铺', '', 1, 2, 1, 9, 1, 0, '宽：58mm尺寸', '33', '0.55', '0.17', '0.20', '0.17');
 -- The administrator (password 123456; WorkerPsd = Encrypt.MD5.Hase of it); other workers are numbered from 1001.
 INSERT INTO T_JCZL_Worker (WorkerID, WorkerName, WorkerPsd) VALUES ('1000', '管理员', 'e10adc3949ba59abbe56e057f20f883e');
 INSERT INTO T_JCZL_SPLB (ID, parentID, MC) VALUES (1, 0, '所有分类');
