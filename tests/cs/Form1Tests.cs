@@ -6,6 +6,7 @@ using System.Reflection;
 using System.Windows.Forms;
 using BSE.Windows.Forms;
 using Xunit;
+using static shopmanager.Tests.Helpers;
 
 namespace shopmanager.Tests
 {
@@ -40,40 +41,6 @@ namespace shopmanager.Tests
             c.Dispose();
         }
 
-        /// <summary>
-        /// Runs act while answering the modal windows it opens: each is noted (a message box by its text, a form by its
-        /// type name), then answered by answer, or else closed with OK.
-        /// </summary>
-        static List<string> Modal(Action act, Action<Form> answer = null)
-        {
-            var seen = new List<string>();
-            var done = new HashSet<Form>();
-            var t = new Timer { Interval = 50 };
-            t.Tick += delegate
-            {
-                foreach (Form f in Application.OpenForms.Cast<Form>().Where(f => f.Modal && f.Visible && done.Add(f)).ToArray())
-                {
-                    var text = f.GetType().GetField("msgbox_text", BindingFlags.Instance | BindingFlags.NonPublic);
-                    seen.Add(text != null ? (string)text.GetValue(f) : f.GetType().Name);
-                    if (answer != null && text == null) answer(f); else f.DialogResult = DialogResult.OK;
-                }
-            };
-            t.Start();
-            try { act(); } finally { t.Dispose(); }
-            return seen;
-        }
-
-        static Form1 LogIn(string workerID, string psd, List<string> seen = null)
-        {
-            var load = new Load();
-            load.Show();
-            ((ComboBox)load.Controls["comboBox1"]).SelectedValue = workerID;
-            load.Controls["textBox1"].Text = psd;
-            var s = Modal(((Button)load.Controls["button1"]).PerformClick);
-            if (seen != null) seen.AddRange(s);
-            return Application.OpenForms.OfType<Form1>().SingleOrDefault();
-        }
-
         static Control Find(Form f, string name) { return f.Controls.Find(name, true).Single(); }
 
         static void Click(Control c)
@@ -106,6 +73,7 @@ namespace shopmanager.Tests
                 Assert.All(p.Controls.Cast<PictureBox>(), pb => Assert.NotNull(pb.Image));
             }
             Control screens = ((SplitContainer)Find(f, "splitContainer1")).Panel2;
+            var dialogs = new List<Form>();
             foreach (string item in new[] { "QX_SPXS=xiaoshou", "QX_XSTH=销售退换货", "QX_MRMX=meirimingxiVIEW", "pictureBox30=换货",
                 "QX_HYZL=huiyuanziliao", "QX_LPZS=lipingzengshong", "QX_CXSX=NxMessage", "pictureBox29=短信购买", "QX_SPZL=shangpinziliao",
                 "QX_CGJH=caigoujinghuo", "pictureBox34=panel15", "QX_DQKC=dangqiankucun", "QX_KCYD=KunCunYiDong", "pictureBox31=新增类别",
@@ -116,9 +84,26 @@ namespace shopmanager.Tests
                 "pictureBox1=NxXSYH", "QX_SJ=NxKuChun" })
             {
                 string[] kv = item.Split('=');
-                var seen = Modal(() => Click(Find(f, kv[0])));
+                var seen = Modal(() => Click(Find(f, kv[0])), d => { dialogs.Add(d); d.Close(); });
                 Assert.Equal(kv[1], seen.Count > 0 ? seen.Single() : screens.Controls.Cast<Control>().Single(c => c.Visible).Name);
             }
+            // A closed dialog is disposed at once, not left to the finalizer.
+            Assert.All(dialogs, d => Assert.True(d.IsDisposed, d.Name));
+        }
+
+        [Fact]
+        public void Allowing_a_changed_sale_date_in_the_settings_enables_the_date_picker()
+        {
+            Form1 f = LogIn("1000", "123456");
+            var date = (DateTimePicker)typeof(Form1).GetField("dateTimePicker1", BindingFlags.Instance | BindingFlags.NonPublic).GetValue(f);
+            Assert.False(date.Enabled);
+            Modal(() => Click(Find(f, "pictureBox25")), d =>
+            {
+                ((CheckBox)Find(d, "checkBox3")).Checked = true;
+                ((Button)Find(d, "button1")).PerformClick();
+                if (d.Visible) d.Close();
+            });
+            Assert.True(date.Enabled);
         }
 
         [Fact]

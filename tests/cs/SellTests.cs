@@ -5,6 +5,7 @@ using System.Linq;
 using System.Reflection;
 using System.Windows.Forms;
 using Xunit;
+using static shopmanager.Tests.Helpers;
 
 namespace shopmanager.Tests
 {
@@ -41,31 +42,6 @@ namespace shopmanager.Tests
         static void X(string sql) { DataBase.DataBase.execnonsql(sql); }
         static object Xssl(string code) { return Q("select XSSL from T_JCZL_Goods where GoodBarCode='" + code + "'").Rows[0][0]; }
 
-        /// <summary>
-        /// Runs act while answering the modal windows it opens (as Form1Tests does): message boxes are noted by their
-        /// text and closed with OK, forms are noted by type name and given to answer (after the timer's tick, so that
-        /// the message boxes the answer opens are answered too), or else closed.
-        /// </summary>
-        static List<string> Modal(Action act, Action<Form> answer = null)
-        {
-            var seen = new List<string>();
-            var done = new HashSet<Form>();
-            var t = new Timer { Interval = 50 };
-            t.Tick += delegate
-            {
-                foreach (Form f in Application.OpenForms.Cast<Form>().Where(f => f.Modal && f.Visible && done.Add(f)).ToArray())
-                {
-                    var text = f.GetType().GetField("msgbox_text", BindingFlags.Instance | BindingFlags.NonPublic);
-                    seen.Add(text != null ? (string)text.GetValue(f) : f.GetType().Name);
-                    Form d = f;
-                    if (answer != null && text == null) d.BeginInvoke(new MethodInvoker(() => answer(d))); else d.DialogResult = DialogResult.OK;
-                }
-            };
-            t.Start();
-            try { act(); } finally { t.Dispose(); }
-            return seen;
-        }
-
         static T C<T>(Control f, string name) where T : Control { return (T)f.Controls.Find(name, true).First(); }
 
         static void On(Control c, string method, EventArgs e)
@@ -82,12 +58,7 @@ namespace shopmanager.Tests
 
         static Form1 Sell(string discount = "不打折")
         {
-            var load = new Load();
-            load.Show();
-            ((ComboBox)load.Controls["comboBox1"]).SelectedValue = "1000";
-            load.Controls["textBox1"].Text = "123456";
-            Modal(((Button)load.Controls["button1"]).PerformClick);
-            Form1 f = Application.OpenForms.OfType<Form1>().Single();
+            Form1 f = LogIn();
             On(C<Control>(f, "QX_SPXS"), "OnClick", EventArgs.Empty);
             if (discount != null) Pick(C<ComboBox>(f, "comboBox14"), discount);
             return f;
@@ -240,6 +211,8 @@ namespace shopmanager.Tests
             Assert.Equal(1, operateDatabase.T_TuiHuo(Q("select ID from T_VIP_XiaoFei_D where M_ID like 'XS%'").Rows[0][0].ToString()));
             DataTable day = operateDatabase.GetMTJData(DateTime.Today);
             Assert.Equal(new object[] { 1.0, 3.0 }, new[] { day.Compute("Sum(Sl之总计)", ""), day.Compute("Sum(myPrice之总计)", "") });
+            DataRow moved = operateDatabase.SetKuCunYD(SelectDate.today).Rows[0];
+            Assert.Equal(new object[] { "退货", 1.0, 9.0 }, new[] { moved["BDLX"], moved["SL"], moved["KCSL"] });
         }
 
         [Fact]
@@ -259,6 +232,8 @@ namespace shopmanager.Tests
             Assert.Equal(new object[] { 10.0, 9.0 }, new[] { Xssl("690001"), Xssl("690002") });
             Assert.Equal(4.0, Q("select TolMoney from T_VIP_XiaoFei_M where M_ID like 'XS%' order by ID desc").Rows[0][0]);
             Assert.Equal(-3.0, Q("select TolMoney from T_VIP_XiaoFei_M where M_ID like 'XT%'").Rows[0][0]);
+            DataTable yd = operateDatabase.SetKuCunYD(SelectDate.today);
+            Assert.Equal(new object[] { -1.0, 1.0 }, new[] { yd.Rows[0]["SL"], yd.Rows[1]["SL"] });
         }
 
         [Fact]
