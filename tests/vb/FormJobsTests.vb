@@ -73,6 +73,12 @@ Namespace VbData
             Assert.Equal({"您真的要删除此顾客信息吗？", "顾客信息已删除"}, Said(AddressOf f.Button4.PerformClick))
             Assert.False(New CCustomer().PkExists("c2"))
             Assert.Equal({"c1"}, Column(f.DataGridView1, 0))
+
+            ' The add form, shown modally and closed, is disposed at once rather than left to the finalizer.
+            Dim editor = My.Forms.frmCustomer
+            AddHandler editor.Shown, Sub() editor.Close()
+            f.Button2.PerformClick()
+            Assert.True(editor.IsDisposed)
             f.Close()
         End Sub
 
