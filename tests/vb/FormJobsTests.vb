@@ -51,6 +51,17 @@ Namespace VbData
             f.Show()
             Assert.Equal("ShopManager", f.Label1.Text)
             Assert.Equal("版本 " & GetType(frmAbout).Assembly.GetName.Version.ToString, f.Label2.Text)
+
+            ' With no opener on the PATH, the vendor link says it can't open the page and the program goes on.
+            Dim path = Environment.GetEnvironmentVariable("PATH")
+            Environment.SetEnvironmentVariable("PATH", IO.Path.GetTempPath)
+            Try
+                Dim click = GetType(LinkLabel).GetMethod("OnLinkClicked", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                Assert.Equal({"无法打开网页 http://www.shopvendor.example"},
+                             Said(Sub() click.Invoke(f.LinkLabel1, {New LinkLabelLinkClickedEventArgs(f.LinkLabel1.Links(0))})))
+            Finally
+                Environment.SetEnvironmentVariable("PATH", path)
+            End Try
             f.Button1.PerformClick()
             Assert.False(f.Visible)
         End Sub

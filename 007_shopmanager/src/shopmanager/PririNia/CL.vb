@@ -45,8 +45,12 @@ Namespace ShopManager.PririNia
                 Try
                     System.Diagnostics.Process.Start("http://www.shopvendor.example")
                 Catch ex As System.ComponentModel.Win32Exception
-                    ' Mono on Linux does not open a web address itself; the desktop's opener does.
-                    System.Diagnostics.Process.Start("xdg-open", "http://www.shopvendor.example")
+                    ' Mono on Linux does not open a web address itself; the desktop's opener does, where there is one.
+                    Try
+                        System.Diagnostics.Process.Start("xdg-open", "http://www.shopvendor.example")
+                    Catch ex2 As System.ComponentModel.Win32Exception
+                        MsgBox("无法打开网页 http://www.shopvendor.example")
+                    End Try
                 End Try
             Else
                 MsgBox("请检查您的电脑是否已正确连接到互联网")
