@@ -21,6 +21,14 @@ namespace DataBase
         /// </summary>
         public static DataTable SelectDataTable(string sql)
         {
+            return SelectDataTable(sql, new object[0]);
+        }
+
+        /// <summary>
+        /// 同上，values 按顺序作为语句中 ? 参数的值
+        /// </summary>
+        public static DataTable SelectDataTable(string sql, params object[] values)
+        {
             DataTable dt = new DataTable();
             if (sql.Trim() == "")
             {
@@ -28,6 +36,10 @@ namespace DataBase
             }
             using (OleDbDataAdapter da = new OleDbDataAdapter(sql, ConnectionString))
             {
+                foreach (object v in values)
+                {
+                    da.SelectCommand.Parameters.Add(new OleDbParameter("?", v));
+                }
                 da.MissingSchemaAction = MissingSchemaAction.AddWithKey;
                 da.Fill(dt);
             }
@@ -39,9 +51,21 @@ namespace DataBase
         /// </summary>
         public static int execnonsql(string sql)
         {
+            return execnonsql(sql, new object[0]);
+        }
+
+        /// <summary>
+        /// 同上，values 按顺序作为语句中 ? 参数的值
+        /// </summary>
+        public static int execnonsql(string sql, params object[] values)
+        {
             using (OleDbConnection conn = new OleDbConnection(ConnectionString))
             using (OleDbCommand cmd = new OleDbCommand(sql, conn))
             {
+                foreach (object v in values)
+                {
+                    cmd.Parameters.AddWithValue("?", v);
+                }
                 conn.Open();
                 return cmd.ExecuteNonQuery();
             }
@@ -52,12 +76,24 @@ namespace DataBase
         /// </summary>
         public static bool UpdateDataTable(string sql, DataTable dt)
         {
+            return UpdateDataTable(sql, dt, new object[0]);
+        }
+
+        /// <summary>
+        /// 同上，values 按顺序作为查询语句中 ? 参数的值
+        /// </summary>
+        public static bool UpdateDataTable(string sql, DataTable dt, params object[] values)
+        {
             try
             {
                 using (OleDbConnection conn = new OleDbConnection(ConnectionString))
                 using (OleDbDataAdapter da = new OleDbDataAdapter(sql, conn))
                 using (OleDbCommandBuilder cb = new OleDbCommandBuilder(da))
                 {
+                    foreach (object v in values)
+                    {
+                        da.SelectCommand.Parameters.Add(new OleDbParameter("?", v));
+                    }
                     da.Update(dt);
                 }
                 return true;
