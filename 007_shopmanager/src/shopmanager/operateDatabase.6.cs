@@ -53,7 +53,7 @@ namespace shopmanager
         /// </summary>
         public static string goodKunCun(string GoodID)
         {
-            DataTable dt = DataBase.DataBase.SelectDataTable("select top 1 KCSL,XSSL from T_JCZL_Goods where GoodID = '" + EscapeSql(GoodID) + "'");
+            DataTable dt = DataBase.DataBase.SelectDataTable("select top 1 KCSL,XSSL from T_JCZL_Goods where GoodID = ?", GoodID);
             return dt.Rows.Count > 0 ? dt.Rows[0][GetSet.GetSet.NxUserKuChun ? "KCSL" : "XSSL"].ToString() : "0";
         }
 
@@ -62,7 +62,7 @@ namespace shopmanager
         /// </summary>
         public static string goodXSSL(string GoodID)
         {
-            DataTable dt = DataBase.DataBase.SelectDataTable("select top 1 XSSL from T_JCZL_Goods where GoodID = '" + EscapeSql(GoodID) + "'");
+            DataTable dt = DataBase.DataBase.SelectDataTable("select top 1 XSSL from T_JCZL_Goods where GoodID = ?", GoodID);
             return dt.Rows.Count > 0 ? dt.Rows[0]["XSSL"].ToString() : "0";
         }
 
@@ -88,7 +88,7 @@ namespace shopmanager
         /// </summary>
         public static void InsertT_T_kc_KCYD(string BDLX, string GoodID, string SL, DateTime rq, string MyRemark, string KCSL, string CostPrice, string OutPrice)
         {
-            DataTable lb = DataBase.DataBase.SelectDataTable("select top 1 ID from T_KC_YDLB where BDLX = '" + EscapeSql(BDLX) + "'");
+            DataTable lb = DataBase.DataBase.SelectDataTable("select top 1 ID from T_KC_YDLB where BDLX = ?", BDLX);
             string sql = "select * from T_kc_KCYD where ID = ''";
             DataTable dt = DataBase.DataBase.SelectDataTable(sql);
             DataRow dr = dt.NewRow();

@@ -95,9 +95,12 @@ namespace shopmanager
             public override Color MenuBorder { get { return GetSet.GetSet.DataGridViewColumnEnd; } }
         }
 
-        static string NxDates(string column, DateTime frist, DateTime next)
+        /// <summary>
+        /// 日期段条件，两个参数：起止日期（只取日期部分）
+        /// </summary>
+        static string NxDates(string column)
         {
-            return "((" + column + ")>=#" + frist.Month + "/" + frist.Day + "/" + frist.Year + "#) and ((" + column + ")<=#" + next.Month + "/" + next.Day + "/" + next.Year + "#)";
+            return "((" + column + ")>=?) and ((" + column + ")<=?)";
         }
 
         /// <summary>
@@ -105,8 +108,8 @@ namespace shopmanager
         /// </summary>
         public static DataTable GetVipTable(string Text)
         {
-            string t = EscapeSql(Text);
-            return DataBase.DataBase.SelectDataTable("select * from VipView where (CardNO like '%" + t + "%') or (VipName like '%" + t + "%') or (pinying like '%" + t + "%') or (VipTel like '%" + t + "%')");
+            string t = "%" + Text + "%";
+            return DataBase.DataBase.SelectDataTable("select * from VipView where (CardNO like ?) or (VipName like ?) or (pinying like ?) or (VipTel like ?)", t, t, t, t);
         }
 
         /// <summary>
@@ -114,7 +117,7 @@ namespace shopmanager
         /// </summary>
         public static void DeleteT_T_kc_KCYD(string XH)
         {
-            DataBase.DataBase.execnonsql("delete from T_JCZL_Vip where XH = " + Convert.ToInt64(XH));
+            DataBase.DataBase.execnonsql("delete from T_JCZL_Vip where XH = ?", Convert.ToInt64(XH));
         }
 
         /// <summary>
@@ -122,17 +125,19 @@ namespace shopmanager
         /// </summary>
         public static DataTable GetJinHuoView(DateTime frist, DateTime next, string Text, int i)
         {
-            string sql = "SELECT * FROM JinHuoView WHERE " + NxDates("rq", frist, next);
+            string sql = "SELECT * FROM JinHuoView WHERE " + NxDates("rq");
             if (i == 1)
             {
-                sql += " and ((SPLBID = " + Convert.ToInt64(Text) + ") or (parentID = " + Convert.ToInt64(Text) + "))";
+                sql += " and ((SPLBID = ?) or (parentID = ?))";
+                return DataBase.DataBase.SelectDataTable(sql, frist.Date, next.Date, Convert.ToInt64(Text), Convert.ToInt64(Text));
             }
             else if (i == 3)
             {
-                string t = EscapeSql(Text);
-                sql += " and ((GoodName like '%" + t + "%') or (GoodID like '%" + t + "%') or (PCBH like '%" + t + "%'))";
+                string t = "%" + Text + "%";
+                sql += " and ((GoodName like ?) or (GoodID like ?) or (PCBH like ?))";
+                return DataBase.DataBase.SelectDataTable(sql, frist.Date, next.Date, t, t, t);
             }
-            return DataBase.DataBase.SelectDataTable(sql);
+            return DataBase.DataBase.SelectDataTable(sql, frist.Date, next.Date);
         }
 
         /// <summary>
@@ -140,7 +145,7 @@ namespace shopmanager
         /// </summary>
         public static DataTable GetGHS_M()
         {
-            return DataBase.DataBase.SelectDataTable("SELECT * FROM GHS_M WHERE " + NxDates("rq", FristTime, NextTime));
+            return DataBase.DataBase.SelectDataTable("SELECT * FROM GHS_M WHERE " + NxDates("rq"), FristTime.Date, NextTime.Date);
         }
 
         /// <summary>
@@ -148,7 +153,7 @@ namespace shopmanager
         /// </summary>
         public static DataTable GetGHS_D(string M_ID)
         {
-            return DataBase.DataBase.SelectDataTable("SELECT * FROM GHS_D WHERE M_ID = '" + EscapeSql(M_ID) + "'");
+            return DataBase.DataBase.SelectDataTable("SELECT * FROM GHS_D WHERE M_ID = ?", M_ID);
         }
 
         /// <summary>
@@ -156,9 +161,9 @@ namespace shopmanager
         /// </summary>
         public static DataTable GetKunCunYD(DateTime frist, DateTime next, string Text)
         {
-            string t = EscapeSql(Text);
-            return DataBase.DataBase.SelectDataTable("SELECT * FROM SelectKunYD WHERE " + NxDates("rq", frist, next)
-                + " and ((GoodName like '%" + t + "%') or (GoodID like '%" + t + "%') or (GoodBarCode like '%" + t + "%'))");
+            string t = "%" + Text + "%";
+            return DataBase.DataBase.SelectDataTable("SELECT * FROM SelectKunYD WHERE " + NxDates("rq")
+                + " and ((GoodName like ?) or (GoodID like ?) or (GoodBarCode like ?))", frist.Date, next.Date, t, t, t);
         }
 
         /// <summary>
@@ -168,7 +173,7 @@ namespace shopmanager
         {
             try
             {
-                DataBase.DataBase.execnonsql("delete from T_kc_KCYD where ID = '" + EscapeSql(((DataRowView)dgvr.DataBoundItem)["ID"].ToString()) + "'");
+                DataBase.DataBase.execnonsql("delete from T_kc_KCYD where ID = ?", ((DataRowView)dgvr.DataBoundItem)["ID"].ToString());
                 return true;
             }
             catch (Exception ex)

@@ -1,6 +1,5 @@
 using System;
 using System.Data;
-using System.Text;
 using System.Windows.Forms;
 
 namespace shopmanager
@@ -19,7 +18,7 @@ namespace shopmanager
                 DataTable vip = null;
                 if (tb.Tag != null && tb.Tag.ToString() != "")
                 {
-                    vip = DataBase.DataBase.SelectDataTable("select * from VipView where XH = " + Convert.ToInt64(tb.Tag));
+                    vip = DataBase.DataBase.SelectDataTable("select * from VipView where XH = ?", Convert.ToInt64(tb.Tag));
                 }
                 bool hy = vip != null && vip.Rows.Count > 0;
                 decimal tolMoney = 0;
@@ -39,18 +38,13 @@ namespace shopmanager
                     {
                         jfMoney += xj;
                     }
-                    StringBuilder sb = new StringBuilder();
-                    sb.Append("INSERT INTO T_VIP_XiaoFei_D (M_ID,GoodID,OutPrice,CostPrice,myPrice,Sl,GoodAigo,TolMoney,YWY,YJHJ,JFF,Remark) VALUES('");
-                    sb.Append(SqlText(M_ID)).Append("','").Append(SqlText(Convert.ToString(dr["商品编号"]))).Append("',");
-                    sb.Append(Convert.ToDecimal(dr["售价"])).Append(",").Append(Convert.ToDecimal(dr["原价"])).Append(",");
-                    sb.Append(xj).Append(",").Append(Convert.ToDecimal(dr["数量"])).Append(",").Append(Convert.ToDecimal(dr["折扣"])).Append(",");
-                    sb.Append(xj).Append(",'").Append(SqlText(Convert.ToString(dr["销售人员"]))).Append("',").Append(xj).Append(",");
-                    sb.Append(jf).Append(",'").Append(SqlText(Convert.ToString(dr["赠品说明"]))).Append("')");
-                    DataBase.DataBase.execnonsql(sb.ToString());
+                    string sql = "INSERT INTO T_VIP_XiaoFei_D (M_ID,GoodID,OutPrice,CostPrice,myPrice,Sl,GoodAigo,TolMoney,YWY,YJHJ,JFF,Remark) VALUES(?,?,?,?,?,?,?,?,?,?,?,?)";
+                    object[] values = { M_ID, Convert.ToString(dr["商品编号"]), Convert.ToDecimal(dr["售价"]), Convert.ToDecimal(dr["原价"]),
+                        xj, Convert.ToDecimal(dr["数量"]), Convert.ToDecimal(dr["折扣"]), xj, Convert.ToString(dr["销售人员"]), xj, jf, Convert.ToString(dr["赠品说明"]) };
+                    DataBase.DataBase.execnonsql(sql, values);
                     //中间表
-                    sb.Replace("T_VIP_XiaoFei_D", "T_XiaoFei_D");
-                    DataBase.DataBase.execnonsql(sb.ToString());
-                    DataBase.DataBase.execnonsql("UPDATE T_JCZL_Goods set XSSL = XSSL - " + Convert.ToDecimal(dr["数量"]) + " where GoodID = '" + SqlText(Convert.ToString(dr["商品编号"])) + "'");
+                    DataBase.DataBase.execnonsql(sql.Replace("T_VIP_XiaoFei_D", "T_XiaoFei_D"), values);
+                    DataBase.DataBase.execnonsql("UPDATE T_JCZL_Goods set XSSL = XSSL - ? where GoodID = ?", Convert.ToDecimal(dr["数量"]), Convert.ToString(dr["商品编号"]));
                 }
 
                 string myPoint = "0";
@@ -58,21 +52,17 @@ namespace shopmanager
                 {
                     myPoint = GetNotXiaoShu((jfMoney / Convert.ToDecimal(GetSet.GetSet._XFJF)).ToString());
                 }
-                StringBuilder m = new StringBuilder();
-                m.Append("INSERT INTO T_VIP_XiaoFei_M (M_ID,CardNO,TolMoney,tolCount,TolPoint,OpWorker,OpDate) VALUES('");
-                m.Append(SqlText(M_ID)).Append("','").Append(hy ? SqlText(vip.Rows[0]["CardNO"].ToString()) : "").Append("',");
-                m.Append(tolMoney).Append(",").Append(tolCount).Append(",").Append(myPoint).Append(",'");
-                m.Append(SqlText(GetSet.GetSet.UserName)).Append("',#").Append(OpDate.Month + "/" + OpDate.Day + "/" + OpDate.Year).Append("#)");
-                DataBase.DataBase.execnonsql(m.ToString());
-                m.Replace("T_VIP_XiaoFei_M", "T_XiaoFei_M");
-                DataBase.DataBase.execnonsql(m.ToString());
+                string m = "INSERT INTO T_VIP_XiaoFei_M (M_ID,CardNO,TolMoney,tolCount,TolPoint,OpWorker,OpDate) VALUES(?,?,?,?,?,?,?)";
+                object[] mValues = { M_ID, hy ? vip.Rows[0]["CardNO"].ToString() : "", tolMoney, tolCount, Convert.ToDecimal(myPoint), GetSet.GetSet.UserName ?? "", OpDate.Date };
+                DataBase.DataBase.execnonsql(m, mValues);
+                DataBase.DataBase.execnonsql(m.Replace("T_VIP_XiaoFei_M", "T_XiaoFei_M"), mValues);
 
                 if (hy)
                 {
                     DataRow v = vip.Rows[0];
                     int point = Convert.ToInt32(myPoint) + Convert.ToInt32(GetNotXiaoShu(v["CardPoint"].ToString()));
-                    DataBase.DataBase.execnonsql("update T_JCZL_Vip set CardPoint = " + point + ",TolMoney = " + (Convert.ToDecimal(v["TolMoney"]) + tolMoney)
-                        + ",TolCount = " + (Convert.ToDecimal(v["TolCount"]) + tolCount) + " where XH = " + Convert.ToInt64(tb.Tag));
+                    DataBase.DataBase.execnonsql("update T_JCZL_Vip set CardPoint = ?,TolMoney = ?,TolCount = ? where XH = ?", point,
+                        Convert.ToDecimal(v["TolMoney"]) + tolMoney, Convert.ToDecimal(v["TolCount"]) + tolCount, Convert.ToInt64(tb.Tag));
                     if (GetSet.GetSet._HuiYuanShengj)
                     {
                         string grade = "";
@@ -85,7 +75,7 @@ namespace shopmanager
                         }
                         if (grade != "")
                         {
-                            DataBase.DataBase.execnonsql("update T_JCZL_Vip set CardGrade = " + grade + " where XH = " + Convert.ToInt64(tb.Tag));
+                            DataBase.DataBase.execnonsql("update T_JCZL_Vip set CardGrade = ? where XH = ?", Convert.ToInt64(grade), Convert.ToInt64(tb.Tag));
                         }
                     }
                 }
@@ -93,8 +83,8 @@ namespace shopmanager
                 //取单结账后删除原挂单
                 if (!string.IsNullOrEmpty(GetSet.GetSet._QuDan))
                 {
-                    DataBase.DataBase.execnonsql("delete FROM Tmp_M where M_ID = '" + SqlText(GetSet.GetSet._QuDan) + "'");
-                    DataBase.DataBase.execnonsql("delete FROM Tmp_D where M_ID = '" + SqlText(GetSet.GetSet._QuDan) + "'");
+                    DataBase.DataBase.execnonsql("delete FROM Tmp_M where M_ID = ?", GetSet.GetSet._QuDan);
+                    DataBase.DataBase.execnonsql("delete FROM Tmp_D where M_ID = ?", GetSet.GetSet._QuDan);
                     GetSet.GetSet._QuDan = "";
                 }
                 return true;
