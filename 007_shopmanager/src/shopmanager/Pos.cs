@@ -227,7 +227,7 @@ namespace shopmanager
                 row["赠品说明"] = dr["Remark"].ToString();
                 operateDatabase.XiaoDataTable.Rows.Add(row);
             }
-            DataTable m = DataBase.DataBase.SelectDataTable("select CardNO from Tmp_M where M_ID = '" + M_ID.Replace("'", "''") + "'");
+            DataTable m = DataBase.DataBase.SelectDataTable("select CardNO from Tmp_M where M_ID = ?", M_ID);
             if (m.Rows.Count > 0)
             {
                 foreach (DataRow dr in operateDatabase.GetDan_M(m.Rows[0]["CardNO"].ToString()).Rows)

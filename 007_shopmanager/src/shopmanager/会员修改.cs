@@ -45,15 +45,16 @@ namespace shopmanager
             {
                 return false;
             }
-            string sql = "select * from T_JCZL_Vip where XH = " + Convert.ToInt64(operateDatabase._VipXH);
-            DataTable dt = DataBase.DataBase.SelectDataTable(sql);
+            string sql = "select * from T_JCZL_Vip where XH = ?";
+            long XH = Convert.ToInt64(operateDatabase._VipXH);
+            DataTable dt = DataBase.DataBase.SelectDataTable(sql, XH);
             if (dt.Rows.Count == 0)
             {
                 MessageBox.Show("该会员已不存在", "提示", MessageBoxButtons.OK, MessageBoxIcon.Warning);
                 return false;
             }
             NxSetRow(dt.Rows[0]);
-            if (!DataBase.DataBase.UpdateDataTable(sql, dt))
+            if (!DataBase.DataBase.UpdateDataTable(sql, dt, XH))
             {
                 return false;
             }

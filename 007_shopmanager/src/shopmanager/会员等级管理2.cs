@@ -111,7 +111,7 @@ namespace shopmanager
             }
             DataRow dr = ((DataRowView)dataGridView1.CurrentRow.DataBoundItem).Row;
             if (dr.RowState != DataRowState.Added
-                && DataBase.DataBase.SelectDataTable("select top 1 XH from T_JCZL_Vip where CardGrade = " + Convert.ToInt64(dr["ID"])).Rows.Count > 0)
+                && DataBase.DataBase.SelectDataTable("select top 1 XH from T_JCZL_Vip where CardGrade = ?", Convert.ToInt64(dr["ID"])).Rows.Count > 0)
             {
                 MessageBox.Show("还有会员是“" + dr["MC"] + "”，不能删除", "提示", MessageBoxButtons.OK, MessageBoxIcon.Warning);
                 return;

@@ -208,7 +208,7 @@ namespace shopmanager
                 return;
             }
             // 编号会再分给下一个新职员，所以他的权限行一并删除
-            DataBase.DataBase.execnonsql("delete from T_User where WorkerID = " + Convert.ToInt64(NxID));
+            DataBase.DataBase.execnonsql("delete from T_User where WorkerID = ?", Convert.ToInt64(NxID));
             journal.journal._journal("删除职员：" + NxName, GetSet.GetSet.UserName);
             NxLoad();
         }

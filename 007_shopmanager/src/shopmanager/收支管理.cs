@@ -58,8 +58,7 @@ namespace shopmanager
         private void NxSelect()
         {
             DateTime NxFrist = dateTimePicker1.Value.Date, NxNext = dateTimePicker2.Value.Date.AddDays(1);
-            NxDt = DataBase.DataBase.SelectDataTable("select * from T_SYS_SZGL where RQ >=#" + NxFrist.Month + "/" + NxFrist.Day + "/" + NxFrist.Year
-                + "# and RQ <#" + NxNext.Month + "/" + NxNext.Day + "/" + NxNext.Year + "# order by RQ,ID");
+            NxDt = DataBase.DataBase.SelectDataTable("select * from T_SYS_SZGL where RQ >=? and RQ <? order by RQ,ID", NxFrist, NxNext);
             dataGridView1.DataSource = NxDt;
             decimal NxShouRu = 0, NxZhiChu = 0;
             foreach (DataRow dr in NxDt.Rows)

@@ -44,7 +44,7 @@ namespace shopmanager
         {
             textBox1.Text = e.Node.Text;
             dataGridView1.Rows.Clear();
-            foreach (DataRow dr in DataBase.DataBase.SelectDataTable("select Title,MC from T_JCZL_GOODPP where SPLB_ID = " + Convert.ToInt32(e.Node.Tag)).Rows)
+            foreach (DataRow dr in DataBase.DataBase.SelectDataTable("select Title,MC from T_JCZL_GOODPP where SPLB_ID = ?", Convert.ToInt32(e.Node.Tag)).Rows)
             {
                 dataGridView1.Rows.Add(dr["Title"], dr["MC"]);
             }

@@ -140,14 +140,14 @@ namespace shopmanager
             string M_ID = "ZS" + operateDatabase.XSdan;
             string NxCard = NxVip["CardNO"].ToString();
             decimal NxMoney = 0, NxCount = 0;
-            string sql = "select * from T_vip_GiftToVip_D where M_ID = '" + M_ID + "'";
-            DataTable dtD = DataBase.DataBase.SelectDataTable(sql);
+            string sql = "select * from T_vip_GiftToVip_D where M_ID = ?";
+            DataTable dtD = DataBase.DataBase.SelectDataTable(sql, M_ID);
             foreach (DataRow dr in NxGift.Rows)
             {
-                string NxGood = "select id, GoodID, KCSL from T_JCZL_Goods where GoodID = '" + dr["GoodID"].ToString().Replace("'", "''") + "'";
-                DataTable good = DataBase.DataBase.SelectDataTable(NxGood);
+                string NxGood = "select id, GoodID, KCSL from T_JCZL_Goods where GoodID = ?";
+                DataTable good = DataBase.DataBase.SelectDataTable(NxGood, dr["GoodID"].ToString());
                 good.Rows[0]["KCSL"] = NxDecimal(good.Rows[0]["KCSL"]) - (decimal)dr["SL"];
-                DataBase.DataBase.UpdateDataTable(NxGood, good);
+                DataBase.DataBase.UpdateDataTable(NxGood, good, dr["GoodID"].ToString());
                 DataRow d = dtD.NewRow();
                 d["M_ID"] = M_ID;
                 d["GoodID"] = dr["GoodID"];
@@ -160,9 +160,9 @@ namespace shopmanager
                 NxMoney += (decimal)dr["tolMoney"];
                 NxCount += (decimal)dr["SL"];
             }
-            DataBase.DataBase.UpdateDataTable(sql, dtD);
-            sql = "select * from T_vip_GiftToVip_M where M_ID = '" + M_ID + "'";
-            DataTable dtM = DataBase.DataBase.SelectDataTable(sql);
+            DataBase.DataBase.UpdateDataTable(sql, dtD, M_ID);
+            sql = "select * from T_vip_GiftToVip_M where M_ID = ?";
+            DataTable dtM = DataBase.DataBase.SelectDataTable(sql, M_ID);
             DataRow m = dtM.NewRow();
             m["M_ID"] = M_ID;
             m["CardNO"] = NxCard;
@@ -173,11 +173,11 @@ namespace shopmanager
             m["OpWorker"] = GetSet.GetSet.UserName;
             m["MyRemark"] = textBox5.Text.Trim();
             dtM.Rows.Add(m);
-            DataBase.DataBase.UpdateDataTable(sql, dtM);
-            sql = "select XH, CardPoint from T_JCZL_Vip where CardNO = '" + NxCard.Replace("'", "''") + "'";
-            DataTable vip = DataBase.DataBase.SelectDataTable(sql);
+            DataBase.DataBase.UpdateDataTable(sql, dtM, M_ID);
+            sql = "select XH, CardPoint from T_JCZL_Vip where CardNO = ?";
+            DataTable vip = DataBase.DataBase.SelectDataTable(sql, NxCard);
             vip.Rows[0]["CardPoint"] = NxDecimal(vip.Rows[0]["CardPoint"]) - NxPoint;
-            DataBase.DataBase.UpdateDataTable(sql, vip);
+            DataBase.DataBase.UpdateDataTable(sql, vip, NxCard);
             journal.journal._journal("会员" + NxCard + "积分换礼品：" + M_ID, GetSet.GetSet.UserName);
             this.DialogResult = DialogResult.OK;
             this.Close();

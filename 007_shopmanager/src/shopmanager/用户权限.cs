@@ -68,7 +68,7 @@ namespace shopmanager
                 NxDt = null;
                 return;
             }
-            NxDt = DataBase.DataBase.SelectDataTable("select * from T_User where WorkerID = " + Convert.ToInt64(comboBox1.SelectedValue));
+            NxDt = DataBase.DataBase.SelectDataTable("select * from T_User where WorkerID = ?", Convert.ToInt64(comboBox1.SelectedValue));
             NxAddRows(NxPictureQX, true);
             NxAddRows(NxButtonQX, false);
         }

@@ -77,7 +77,7 @@ namespace shopmanager
             }
             foreach (string NxTable in new string[] { "T_JCZL_Vip", "T_VIP_XiaoFei_M", "T_XiaoFei_M", "Tmp_M", "T_vip_GiftToVip_M" })
             {
-                DataBase.DataBase.execnonsql("update " + NxTable + " set CardNO = '" + NxNewCard.Replace("'", "''") + "' where CardNO = '" + NxOldCard.Replace("'", "''") + "'");
+                DataBase.DataBase.execnonsql("update " + NxTable + " set CardNO = ? where CardNO = ?", NxNewCard, NxOldCard);
             }
             journal.journal._journal("补办新卡：" + NxOldCard + " 换为 " + NxNewCard, GetSet.GetSet.UserName);
             this.DialogResult = DialogResult.OK;

@@ -50,13 +50,14 @@ namespace shopmanager
                     return;
                 }
             }
-            string sql = "select id,InPrice,CostPrice,OutPrice from T_JCZL_Goods where id = " + Convert.ToInt64(NxRow["GoodsID"]);
-            DataTable dt = DataBase.DataBase.SelectDataTable(sql);
+            string sql = "select id,InPrice,CostPrice,OutPrice from T_JCZL_Goods where id = ?";
+            long id = Convert.ToInt64(NxRow["GoodsID"]);
+            DataTable dt = DataBase.DataBase.SelectDataTable(sql, id);
             for (int i = 0; i < 3; i++)
             {
                 dt.Rows[0][NxColumns[i]] = NxPrice[i];
             }
-            if (!DataBase.DataBase.UpdateDataTable(sql, dt))
+            if (!DataBase.DataBase.UpdateDataTable(sql, dt, id))
             {
                 MessageBox.Show("调价失败", "提示", MessageBoxButtons.OK, MessageBoxIcon.Warning);
                 return;

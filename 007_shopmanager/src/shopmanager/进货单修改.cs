@@ -133,7 +133,7 @@ namespace shopmanager
                 return;
             }
             string PCBH = operateDatabase.JH_PC;
-            DataTable good = DataBase.DataBase.SelectDataTable("select top 1 id from T_JCZL_Goods where GoodID = '" + textBox1.Text.Trim().Replace("'", "''") + "'");
+            DataTable good = DataBase.DataBase.SelectDataTable("select top 1 id from T_JCZL_Goods where GoodID = ?", textBox1.Text.Trim());
             bool ok;
             if (good.Rows.Count > 0)
             {

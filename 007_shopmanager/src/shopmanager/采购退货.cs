@@ -53,8 +53,8 @@ namespace shopmanager
         /// </summary>
         private void button1_Click(object sender, EventArgs e)
         {
-            string t = textBox1.Text.Trim().Replace("'", "''");
-            DataTable dt = DataBase.DataBase.SelectDataTable("select top 1 GoodID,GoodName,InPrice from T_JCZL_Goods where GoodID = '" + t + "' or GoodBarCode = '" + t + "'");
+            string t = textBox1.Text.Trim();
+            DataTable dt = DataBase.DataBase.SelectDataTable("select top 1 GoodID,GoodName,InPrice from T_JCZL_Goods where GoodID = ? or GoodBarCode = ?", t, t);
             if (t == "" || dt.Rows.Count == 0)
             {
                 MessageBox.Show("没有此商品", "提示", MessageBoxButtons.OK, MessageBoxIcon.Warning);
@@ -123,10 +123,10 @@ namespace shopmanager
                     D.Rows.Add(dr);
                     NxSL += sl;
                     NxMoney += money;
-                    string sqlG = "select id," + NxKC + " from T_JCZL_Goods where GoodID = '" + dgvr.Cells["Column1"].Value.ToString().Replace("'", "''") + "'";
-                    DataTable G = DataBase.DataBase.SelectDataTable(sqlG);
+                    string sqlG = "select id," + NxKC + " from T_JCZL_Goods where GoodID = ?", GoodID = dgvr.Cells["Column1"].Value.ToString();
+                    DataTable G = DataBase.DataBase.SelectDataTable(sqlG, GoodID);
                     G.Rows[0][NxKC] = Convert.ToDecimal(G.Rows[0][NxKC]) - sl;
-                    DataBase.DataBase.UpdateDataTable(sqlG, G);
+                    DataBase.DataBase.UpdateDataTable(sqlG, G, GoodID);
                 }
                 DataRow drM = M.NewRow();
                 drM["M_ID"] = M_ID;

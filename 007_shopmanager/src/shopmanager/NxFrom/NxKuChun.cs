@@ -22,7 +22,7 @@ namespace shopmanager.NxFrom
             this.SetStyle(ControlStyles.AllPaintingInWmPaint | ControlStyles.OptimizedDoubleBuffer, true);
             NxTreeView.NxImageButton(this);
             decimal NxAlarm = Convert.ToDecimal(GetSet.GetSet.Alarm);
-            DataTable dt = DataBase.DataBase.SelectDataTable("select GoodID,GoodName,GoodBarCode,KCSL+XSSL as KC from T_JCZL_Goods where KCSL+XSSL<=" + NxAlarm + " order by GoodID");
+            DataTable dt = DataBase.DataBase.SelectDataTable("select GoodID,GoodName,GoodBarCode,KCSL+XSSL as KC from T_JCZL_Goods where KCSL+XSSL<=? order by GoodID", NxAlarm);
             string[] NxHeader = { "商品编号", "商品名称", "条码", "库存" };
             for (int i = 0; i < NxHeader.Length; i++)
             {

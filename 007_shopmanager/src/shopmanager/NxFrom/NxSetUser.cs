@@ -53,7 +53,7 @@ namespace shopmanager.NxFrom
         /// </summary>
         public static bool NxCheck(string WorkerID, string Psd)
         {
-            DataTable dt = DataBase.DataBase.SelectDataTable("select WorkerPsd from T_JCZL_Worker where WorkerID = '" + WorkerID.Replace("'", "''") + "'");
+            DataTable dt = DataBase.DataBase.SelectDataTable("select WorkerPsd from T_JCZL_Worker where WorkerID = ?", WorkerID);
             return dt.Rows.Count > 0 && dt.Rows[0]["WorkerPsd"].ToString() == Encrypt.MD5.Hase(Psd);
         }
 

@@ -36,8 +36,8 @@ namespace shopmanager.NxFrom
             DateTime d1 = dateTimePicker1.Value.Date, d2 = dateTimePicker2.Value.Date.AddDays(1);
             DataTable dt = DataBase.DataBase.SelectDataTable("SELECT T_XiaoFei_M.M_ID, T_XiaoFei_M.OpDate, Sum(T_XiaoFei_D.OutPrice*T_XiaoFei_D.Sl) AS YJ, Sum(T_XiaoFei_D.TolMoney) AS SS"
                 + " FROM T_XiaoFei_M INNER JOIN T_XiaoFei_D ON T_XiaoFei_M.M_ID = T_XiaoFei_D.M_ID"
-                + " WHERE T_XiaoFei_M.OpDate>=#" + d1.Month + "/" + d1.Day + "/" + d1.Year + "# AND T_XiaoFei_M.OpDate<#" + d2.Month + "/" + d2.Day + "/" + d2.Year + "#"
-                + " GROUP BY T_XiaoFei_M.M_ID, T_XiaoFei_M.OpDate ORDER BY T_XiaoFei_M.OpDate");
+                + " WHERE T_XiaoFei_M.OpDate>=? AND T_XiaoFei_M.OpDate<?"
+                + " GROUP BY T_XiaoFei_M.M_ID, T_XiaoFei_M.OpDate ORDER BY T_XiaoFei_M.OpDate", d1, d2);
             dt.Columns.Add("YH", typeof(decimal));
             decimal NxSum = 0;
             foreach (DataRow dr in dt.Rows)

@@ -58,11 +58,6 @@ namespace shopmanager.NxFrom
             return true;
         }
 
-        private static string NxText(string s)
-        {
-            return s.Trim().Replace("'", "''");
-        }
-
         private void dataGridView1_SelectionChanged(object sender, EventArgs e)
         {
             if (dataGridView1.SelectedRows.Count > 0)
@@ -77,7 +72,7 @@ namespace shopmanager.NxFrom
         {
             if (NxCheck())
             {
-                DataBase.DataBase.execnonsql("INSERT INTO NxZheKou (name,ZK) VALUES('" + NxText(textBox1.Text) + "','" + NxText(textBox2.Text) + "')");
+                DataBase.DataBase.execnonsql("INSERT INTO NxZheKou (name,ZK) VALUES(?,?)", textBox1.Text.Trim(), textBox2.Text.Trim());
                 NxLoad();
             }
         }
@@ -87,7 +82,7 @@ namespace shopmanager.NxFrom
         {
             if (NxID() != null && NxCheck())
             {
-                DataBase.DataBase.execnonsql("UPDATE NxZheKou set name='" + NxText(textBox1.Text) + "',ZK='" + NxText(textBox2.Text) + "' where id=" + Convert.ToInt64(NxID()));
+                DataBase.DataBase.execnonsql("UPDATE NxZheKou set name=?,ZK=? where id=?", textBox1.Text.Trim(), textBox2.Text.Trim(), Convert.ToInt64(NxID()));
                 NxLoad();
             }
         }
@@ -97,7 +92,7 @@ namespace shopmanager.NxFrom
         {
             if (NxID() != null && MessageBox.Show("你确定要删除该折扣吗！", "提示", MessageBoxButtons.OKCancel, MessageBoxIcon.Asterisk) == DialogResult.OK)
             {
-                DataBase.DataBase.execnonsql("DELETE FROM NxZheKou where id=" + Convert.ToInt64(NxID()));
+                DataBase.DataBase.execnonsql("DELETE FROM NxZheKou where id=?", Convert.ToInt64(NxID()));
                 NxLoad();
             }
         }
