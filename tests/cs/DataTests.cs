@@ -312,5 +312,20 @@ namespace shopmanager.Tests
             Assert.Equal(4.0, Convert.ToDouble(operateDatabase.GetDataVerverNian().Rows[0]["Sl之总计"]));
             Assert.Equal(2, operateDatabase.GetWorkerData().Rows.Count);
         }
+
+        [Fact]
+        public void Date_parameters_take_the_same_rows_as_the_Jet_date_literals_did()
+        {
+            X("INSERT INTO T_JCZL_Goods (GoodID,GoodName,GoodBarCode) VALUES('1','可乐','690001')");
+            string[] rq = { "#12/31/2019 23:59:59#", "#1/1/2020#", "#1/15/2020 10:00:00#", "#1/31/2020#", "#1/31/2020 10:00:00#", "#2/1/2020#" };
+            for (int i = 0; i < rq.Length; i++)
+                X("INSERT INTO T_kc_KCYD (ID,GoodID,SL,rq) VALUES('" + i + "','1',1," + rq[i] + ")");
+            DateTime frist = new DateTime(2020, 1, 1, 15, 30, 0), next = new DateTime(2020, 1, 31, 9, 0, 0);
+            DataTable old = Q("SELECT * FROM SelectKunYD WHERE ((rq)>=#" + frist.Month + "/" + frist.Day + "/" + frist.Year + "#) and ((rq)<=#"
+                + next.Month + "/" + next.Day + "/" + next.Year + "#) and ((GoodName like '%可%') or (GoodID like '%可%') or (GoodBarCode like '%可%'))");
+            DataTable now = operateDatabase.GetKunCunYD(frist, next, "可");
+            Assert.Equal(new object[] { "1", "2", "3" }, Array.ConvertAll(old.Select("", "ID"), r => r["ID"]));
+            Assert.Equal(new object[] { "1", "2", "3" }, Array.ConvertAll(now.Select("", "ID"), r => r["ID"]));
+        }
     }
 }
