@@ -17,9 +17,9 @@ namespace DataBase
         }
 
         /// <summary>
-        /// 查询，返回带主键和自动编号信息的表；没有语句时为空表
+        /// 查询，返回带主键和自动编号信息的表；没有语句时为空表。values 按顺序作为语句中 ? 参数的值
         /// </summary>
-        public static DataTable SelectDataTable(string sql)
+        public static DataTable SelectDataTable(string sql, params object[] values)
         {
             DataTable dt = new DataTable();
             if (sql.Trim() == "")
@@ -28,6 +28,10 @@ namespace DataBase
             }
             using (OleDbDataAdapter da = new OleDbDataAdapter(sql, ConnectionString))
             {
+                foreach (object v in values)
+                {
+                    da.SelectCommand.Parameters.Add(new OleDbParameter("?", v));
+                }
                 da.MissingSchemaAction = MissingSchemaAction.AddWithKey;
                 da.Fill(dt);
             }
@@ -35,22 +39,26 @@ namespace DataBase
         }
 
         /// <summary>
-        /// 执行增删改及建表语句，返回受影响的行数
+        /// 执行增删改及建表语句，返回受影响的行数。values 按顺序作为语句中 ? 参数的值
         /// </summary>
-        public static int execnonsql(string sql)
+        public static int execnonsql(string sql, params object[] values)
         {
             using (OleDbConnection conn = new OleDbConnection(ConnectionString))
             using (OleDbCommand cmd = new OleDbCommand(sql, conn))
             {
+                foreach (object v in values)
+                {
+                    cmd.Parameters.AddWithValue("?", v);
+                }
                 conn.Open();
                 return cmd.ExecuteNonQuery();
             }
         }
 
         /// <summary>
-        /// 把表中新增、修改、删除的行按查询语句（含主键）写回数据库
+        /// 把表中新增、修改、删除的行按查询语句（含主键）写回数据库。values 按顺序作为查询语句中 ? 参数的值
         /// </summary>
-        public static bool UpdateDataTable(string sql, DataTable dt)
+        public static bool UpdateDataTable(string sql, DataTable dt, params object[] values)
         {
             try
             {
@@ -58,6 +66,10 @@ namespace DataBase
                 using (OleDbDataAdapter da = new OleDbDataAdapter(sql, conn))
                 using (OleDbCommandBuilder cb = new OleDbCommandBuilder(da))
                 {
+                    foreach (object v in values)
+                    {
+                        da.SelectCommand.Parameters.Add(new OleDbParameter("?", v));
+                    }
                     da.Update(dt);
                 }
                 return true;
