@@ -72,7 +72,7 @@ namespace shopmanager
                     nxsql = "";
                     break;
             }
-            return DataBase.DataBase.SelectDataTable(nxsql);
+            return DataBase.DataBase.SelectDataTable(nxsql, VipCosdDates);
         }
         private static string SqlInteger(string value)
         {

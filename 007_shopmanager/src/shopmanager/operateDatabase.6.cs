@@ -1,6 +1,5 @@
 using System;
 using System.Data;
-using System.Text;
 
 namespace shopmanager
 {
@@ -67,21 +66,20 @@ namespace shopmanager
         }
 
         /// <summary>
-        /// 会员赠送记录的时段SQL语句
+        /// 会员赠送记录的时段SQL语句；它的日期参数放在 VipCosdDates
         /// </summary>
         static string GetVipCosd(DateTime fristdate, DateTime lastTime, int i)
         {
-            StringBuilder sb = new StringBuilder();
             if (i == 0)
             {
-                sb.Append("SELECT * FROM VipCostView WHERE (((OpDate)=#" + fristdate.Month + "/" + fristdate.Day + "/" + fristdate.Year + "#));");
+                VipCosdDates = new object[] { fristdate.Date };
+                return "SELECT * FROM VipCostView WHERE (((OpDate)=?));";
             }
-            else
-            {
-                sb.Append("SELECT * FROM VipCostView WHERE (((OpDate)>=#" + fristdate.Month + "/" + fristdate.Day + "/" + fristdate.Year + "#)) and (((OpDate)<=#" + lastTime.Month + "/" + lastTime.Day + "/" + lastTime.Year + "#));");
-            }
-            return sb.ToString();
+            VipCosdDates = new object[] { fristdate.Date, lastTime.Date };
+            return "SELECT * FROM VipCostView WHERE (((OpDate)>=?)) and (((OpDate)<=?));";
         }
+
+        static object[] VipCosdDates;
 
         /// <summary>
         /// 记录库存异动：类别 BDLX，带符号数量 SL，异动后库存 KCSL，成本价与售价（空为无）
