@@ -6,8 +6,15 @@ using System.Windows.Forms;
 using System.Runtime.InteropServices;
 using System.IO;
 using System.Data;
+using System.Drawing;
+using System.Drawing.Drawing2D;
 namespace shopmanager
 {
+    /// <summary>
+    /// 查询时段
+    /// </summary>
+    public enum SelectDate { today, yesterday, thisweek, lastweek, thismonth, lastMouth, currentseason, thisyear, NextNian, allDate }
+
     partial class operateDatabase
     {
         /// <summary>
@@ -1131,5 +1138,377 @@ namespace shopmanager
         }
 
         #endregion
+
+        /// <summary>
+        /// 折扣表（name 名称，ZK 折扣率）
+        /// </summary>
+        public static DataTable NxZheKou
+        {
+            get { return DataBase.DataBase.SelectDataTable("select * from NxZheKou"); }
+        }
+
+        /// <summary>
+        /// 销售界面商品表
+        /// </summary>
+        public static DataTable dtet = new DataTable();
+
+        /// <summary>
+        /// 销售排行结果
+        /// </summary>
+        public static DataTable NxXiaoFeiDt = new DataTable();
+
+        /// <summary>
+        /// 商品备注（属性）：Title 名称，MC 取值，Column3 可选值
+        /// </summary>
+        public static DataTable DataBrak = NewDataBrak();
+
+        static DataTable NewDataBrak()
+        {
+            DataTable dt = new DataTable();
+            dt.Columns.Add("Title");
+            dt.Columns.Add("MC");
+            dt.Columns.Add("Column3");
+            return dt;
+        }
+
+        /// <summary>
+        /// 修改进货是否执行（库存不足时为 false）
+        /// </summary>
+        public static bool NxEditJinHuoD;
+
+        /// <summary>
+        /// 商品库存（按 NxUserKuChun 取 KCSL 或 XSSL），无此商品为 0
+        /// </summary>
+        public static string goodKunCun(string GoodID)
+        {
+            DataTable dt = DataBase.DataBase.SelectDataTable("select top 1 KCSL,XSSL from T_JCZL_Goods where GoodID = ?", GoodID);
+            return dt.Rows.Count > 0 ? dt.Rows[0][GetSet.GetSet.NxUserKuChun ? "KCSL" : "XSSL"].ToString() : "0";
+        }
+
+        /// <summary>
+        /// 商品销售库存 XSSL，无此商品为 0
+        /// </summary>
+        public static string goodXSSL(string GoodID)
+        {
+            DataTable dt = DataBase.DataBase.SelectDataTable("select top 1 XSSL from T_JCZL_Goods where GoodID = ?", GoodID);
+            return dt.Rows.Count > 0 ? dt.Rows[0]["XSSL"].ToString() : "0";
+        }
+
+        /// <summary>
+        /// 会员赠送记录的时段SQL语句；它的日期参数放在 VipCosdDates
+        /// </summary>
+        static string GetVipCosd(DateTime fristdate, DateTime lastTime, int i)
+        {
+            if (i == 0)
+            {
+                VipCosdDates = new object[] { fristdate.Date };
+                return "SELECT * FROM VipCostView WHERE (((OpDate)=?));";
+            }
+            VipCosdDates = new object[] { fristdate.Date, lastTime.Date };
+            return "SELECT * FROM VipCostView WHERE (((OpDate)>=?)) and (((OpDate)<=?));";
+        }
+
+        static object[] VipCosdDates;
+
+        /// <summary>
+        /// 记录库存异动：类别 BDLX，带符号数量 SL，异动后库存 KCSL，成本价与售价（空为无）
+        /// </summary>
+        public static void InsertT_T_kc_KCYD(string BDLX, string GoodID, string SL, DateTime rq, string MyRemark, string KCSL, string CostPrice, string OutPrice)
+        {
+            DataTable lb = DataBase.DataBase.SelectDataTable("select top 1 ID from T_KC_YDLB where BDLX = ?", BDLX);
+            string sql = "select * from T_kc_KCYD where ID = ''";
+            DataTable dt = DataBase.DataBase.SelectDataTable(sql);
+            DataRow dr = dt.NewRow();
+            dr["ID"] = Guid.NewGuid().ToString();
+            if (lb.Rows.Count > 0)
+            {
+                dr["YDLB"] = lb.Rows[0]["ID"];
+            }
+            dr["GoodID"] = GoodID;
+            dr["SL"] = SL;
+            dr["rq"] = rq.Date;
+            dr["MyRemark"] = MyRemark;
+            dr["KCSL"] = KCSL == "" ? (object)DBNull.Value : KCSL;
+            dr["CostPrice"] = CostPrice == "" ? (object)DBNull.Value : CostPrice;
+            dr["OutPrice"] = OutPrice == "" ? (object)DBNull.Value : OutPrice;
+            dt.Rows.Add(dr);
+            DataBase.DataBase.UpdateDataTable(sql, dt);
+        }
+
+        // The members only Form1 uses: the cart and statistics tables, the skinned grid headers and context menus, and the
+        // queries of the member, purchase, supplier-return and stock-movement screens.
+        /// <summary>
+        /// 销售单（购物车）：dataGridView1 的数据源
+        /// </summary>
+        public static DataTable XiaoDataTable = NxTable(new string[] { "商品编号", "名称", "数量:d", "原价:d", "折扣:d", "会员折扣:b", "赠送积分:b",
+            "售价:d", "售价小计:d", "销售人员", "销售人员ID", "MyRemark", "库存数量:d", "赠品说明" });
+
+        /// <summary>
+        /// 选中的会员（会员管理与刷卡填入）
+        /// </summary>
+        public static DataTable Vip = NxTable(new string[] { "ID", "CardNO", "VipName", "MC", "CardPoint", "VIpAigo" });
+
+        /// <summary>
+        /// 员工业绩明细
+        /// </summary>
+        public static DataTable YGTJ = NxTable(new string[] { "销售单", "商品编号", "商品名称", "商品规格", "售价", "数量", "折扣", "销售金额" });
+
+        /// <summary>
+        /// 会员消费明细
+        /// </summary>
+        public static DataTable HYTJ = NxTable(new string[] { "销售单", "商品编号", "商品名称", "商品规格", "折扣", "消费数量", "单价", "消费金额" });
+
+        /// <summary>
+        /// Columns named "name:d" are decimal, "name:b" bool, the rest text.
+        /// </summary>
+        static DataTable NxTable(string[] columns)
+        {
+            DataTable dt = new DataTable();
+            foreach (string c in columns)
+            {
+                string[] s = c.Split(':');
+                dt.Columns.Add(s[0], s.Length == 1 ? typeof(string) : s[1] == "d" ? typeof(decimal) : typeof(bool));
+            }
+            return dt;
+        }
+
+        /// <summary>
+        /// 金额按小数位（_XSW）取舍
+        /// </summary>
+        public static decimal NxXS(decimal d)
+        {
+            return Math.Round(d, Convert.ToInt32(GetSet.GetSet._XSW));
+        }
+
+        /// <summary>
+        /// 表头按皮肤颜色（DataGridViewColumnBegin/Middle/End）从上到下渐变绘制
+        /// </summary>
+        public static void CellPainting(object sender, DataGridViewCellPaintingEventArgs e)
+        {
+            if (e.RowIndex != -1 || e.CellBounds.Width <= 0 || e.CellBounds.Height <= 0 || GetSet.GetSet.DataGridViewColumnBegin.IsEmpty)
+            {
+                return;
+            }
+            using (LinearGradientBrush b = new LinearGradientBrush(e.CellBounds, GetSet.GetSet.DataGridViewColumnBegin, GetSet.GetSet.DataGridViewColumnEnd, LinearGradientMode.Vertical))
+            {
+                ColorBlend cb = new ColorBlend(3);
+                cb.Colors = new Color[] { GetSet.GetSet.DataGridViewColumnBegin, GetSet.GetSet.DataGridViewColumnMiddle, GetSet.GetSet.DataGridViewColumnEnd };
+                cb.Positions = new float[] { 0f, 0.5f, 1f };
+                b.InterpolationColors = cb;
+                e.Graphics.FillRectangle(b, e.CellBounds);
+            }
+            e.Paint(e.CellBounds, DataGridViewPaintParts.All & ~DataGridViewPaintParts.Background);
+            e.Handled = true;
+        }
+
+        /// <summary>
+        /// 右键菜单按皮肤颜色绘制
+        /// </summary>
+        public static void SetMenuStrip(ContextMenuStrip NxMenu)
+        {
+            NxMenu.RenderMode = ToolStripRenderMode.Professional;
+            NxMenu.Renderer = new ToolStripProfessionalRenderer(new NxMenuColor());
+        }
+
+        class NxMenuColor : ProfessionalColorTable
+        {
+            public override Color ImageMarginGradientBegin { get { return GetSet.GetSet.DataGridViewColumnBegin; } }
+            public override Color ImageMarginGradientMiddle { get { return GetSet.GetSet.DataGridViewColumnMiddle; } }
+            public override Color ImageMarginGradientEnd { get { return GetSet.GetSet.DataGridViewColumnEnd; } }
+            public override Color MenuItemSelected { get { return GetSet.GetSet.DataGridViewColumnMiddle; } }
+            public override Color MenuItemBorder { get { return GetSet.GetSet.DataGridViewColumnEnd; } }
+            public override Color MenuBorder { get { return GetSet.GetSet.DataGridViewColumnEnd; } }
+        }
+
+        /// <summary>
+        /// 日期段条件，两个参数：起止日期（只取日期部分）
+        /// </summary>
+        static string NxDates(string column)
+        {
+            return "((" + column + ")>=?) and ((" + column + ")<=?)";
+        }
+
+        /// <summary>
+        /// 会员资料：卡号、姓名、拼音或电话含有 Text 的会员（空为全部）
+        /// </summary>
+        public static DataTable GetVipTable(string Text)
+        {
+            string t = "%" + Text + "%";
+            return DataBase.DataBase.SelectDataTable("select * from VipView where (CardNO like ?) or (VipName like ?) or (pinying like ?) or (VipTel like ?)", t, t, t, t);
+        }
+
+        /// <summary>
+        /// 删除会员（会员资料界面，按 XH）
+        /// </summary>
+        public static void DeleteT_T_kc_KCYD(string XH)
+        {
+            DataBase.DataBase.execnonsql("delete from T_JCZL_Vip where XH = ?", Convert.ToInt64(XH));
+        }
+
+        /// <summary>
+        /// 采购进货：日期范围内，i=1 按类别（Text 为类别 ID），i=3 按商品名称、编号或批次
+        /// </summary>
+        public static DataTable GetJinHuoView(DateTime frist, DateTime next, string Text, int i)
+        {
+            string sql = "SELECT * FROM JinHuoView WHERE " + NxDates("rq");
+            if (i == 1)
+            {
+                sql += " and ((SPLBID = ?) or (parentID = ?))";
+                return DataBase.DataBase.SelectDataTable(sql, frist.Date, next.Date, Convert.ToInt64(Text), Convert.ToInt64(Text));
+            }
+            else if (i == 3)
+            {
+                string t = "%" + Text + "%";
+                sql += " and ((GoodName like ?) or (GoodID like ?) or (PCBH like ?))";
+                return DataBase.DataBase.SelectDataTable(sql, frist.Date, next.Date, t, t, t);
+            }
+            return DataBase.DataBase.SelectDataTable(sql, frist.Date, next.Date);
+        }
+
+        /// <summary>
+        /// 采购退货单（FristTime 到 NextTime）
+        /// </summary>
+        public static DataTable GetGHS_M()
+        {
+            return DataBase.DataBase.SelectDataTable("SELECT * FROM GHS_M WHERE " + NxDates("rq"), FristTime.Date, NextTime.Date);
+        }
+
+        /// <summary>
+        /// 采购退货单明细
+        /// </summary>
+        public static DataTable GetGHS_D(string M_ID)
+        {
+            return DataBase.DataBase.SelectDataTable("SELECT * FROM GHS_D WHERE M_ID = ?", M_ID);
+        }
+
+        /// <summary>
+        /// 库存异动：日期范围内，商品名称、编号或条码含有 Text
+        /// </summary>
+        public static DataTable GetKunCunYD(DateTime frist, DateTime next, string Text)
+        {
+            string t = "%" + Text + "%";
+            return DataBase.DataBase.SelectDataTable("SELECT * FROM SelectKunYD WHERE " + NxDates("rq")
+                + " and ((GoodName like ?) or (GoodID like ?) or (GoodBarCode like ?))", frist.Date, next.Date, t, t, t);
+        }
+
+        /// <summary>
+        /// 删除一条库存异动，成功返回 true
+        /// </summary>
+        public static bool DeleteYD(DataGridViewRow dgvr)
+        {
+            try
+            {
+                DataBase.DataBase.execnonsql("delete from T_kc_KCYD where ID = ?", ((DataRowView)dgvr.DataBoundItem)["ID"].ToString());
+                return true;
+            }
+            catch (Exception ex)
+            {
+                journal.journal._journal(ex.Message, GetSet.GetSet.UserName);
+                return false;
+            }
+        }
+
+        /// <summary>
+        /// 结账：销售单写入 T_VIP_XiaoFei_M/D 和中间表 T_XiaoFei_M/D（列与挂单 GuaDan 相同，只是表名不同），
+        /// 扣减销售库存 XSSL；有会员时（tb.Tag 为会员 XH）按消费积分比例 _XFJF 累计积分、金额、次数，并按积分升级。
+        /// 取单（_QuDan）结账后删除原挂单。
+        /// </summary>
+        public static bool XiaoShouDan(DataTable dt, TextBox tb, string M_ID, DateTime OpDate)
+        {
+            try
+            {
+                DataTable vip = null;
+                if (tb.Tag != null && tb.Tag.ToString() != "")
+                {
+                    vip = DataBase.DataBase.SelectDataTable("select * from VipView where XH = ?", Convert.ToInt64(tb.Tag));
+                }
+                bool hy = vip != null && vip.Rows.Count > 0;
+                decimal tolMoney = 0;
+                decimal jfMoney = 0;
+                decimal tolCount = 0;
+                foreach (DataRow dr in dt.Rows)
+                {
+                    if (dr.RowState == DataRowState.Deleted)
+                    {
+                        continue;
+                    }
+                    decimal xj = Math.Round(Convert.ToDecimal(dr["售价小计"]), Convert.ToInt32(GetSet.GetSet._XSW));
+                    bool jf = hy && Convert.ToBoolean(dr["赠送积分"]);
+                    tolMoney += xj;
+                    tolCount += Convert.ToDecimal(dr["数量"]);
+                    if (jf)
+                    {
+                        jfMoney += xj;
+                    }
+                    string sql = "INSERT INTO T_VIP_XiaoFei_D (M_ID,GoodID,OutPrice,CostPrice,myPrice,Sl,GoodAigo,TolMoney,YWY,YJHJ,JFF,Remark) VALUES(?,?,?,?,?,?,?,?,?,?,?,?)";
+                    object[] values = { M_ID, Convert.ToString(dr["商品编号"]), Convert.ToDecimal(dr["售价"]), Convert.ToDecimal(dr["原价"]),
+                        xj, Convert.ToDecimal(dr["数量"]), Convert.ToDecimal(dr["折扣"]), xj, Convert.ToString(dr["销售人员"]), xj, jf, Convert.ToString(dr["赠品说明"]) };
+                    DataBase.DataBase.execnonsql(sql, values);
+                    //中间表
+                    DataBase.DataBase.execnonsql(sql.Replace("T_VIP_XiaoFei_D", "T_XiaoFei_D"), values);
+                    DataBase.DataBase.execnonsql("UPDATE T_JCZL_Goods set XSSL = XSSL - ? where GoodID = ?", Convert.ToDecimal(dr["数量"]), Convert.ToString(dr["商品编号"]));
+                }
+
+                string myPoint = "0";
+                if (hy)
+                {
+                    myPoint = GetNotXiaoShu((jfMoney / Convert.ToDecimal(GetSet.GetSet._XFJF)).ToString());
+                }
+                string m = "INSERT INTO T_VIP_XiaoFei_M (M_ID,CardNO,TolMoney,tolCount,TolPoint,OpWorker,OpDate) VALUES(?,?,?,?,?,?,?)";
+                object[] mValues = { M_ID, hy ? vip.Rows[0]["CardNO"].ToString() : "", tolMoney, tolCount, Convert.ToDecimal(myPoint), GetSet.GetSet.UserName ?? "", OpDate.Date };
+                DataBase.DataBase.execnonsql(m, mValues);
+                DataBase.DataBase.execnonsql(m.Replace("T_VIP_XiaoFei_M", "T_XiaoFei_M"), mValues);
+
+                if (hy)
+                {
+                    DataRow v = vip.Rows[0];
+                    int point = Convert.ToInt32(myPoint) + Convert.ToInt32(GetNotXiaoShu(v["CardPoint"].ToString()));
+                    DataBase.DataBase.execnonsql("update T_JCZL_Vip set CardPoint = ?,TolMoney = ?,TolCount = ? where XH = ?", point,
+                        Convert.ToDecimal(v["TolMoney"]) + tolMoney, Convert.ToDecimal(v["TolCount"]) + 1, Convert.ToInt64(tb.Tag));
+                    if (GetSet.GetSet._HuiYuanShengj)
+                    {
+                        string grade = "";
+                        foreach (DataRow dr in DataBase.DataBase.SelectDataTable("SELECT ID, MinPoint FROM T_JCZL_VipGrade ORDER BY MinPoint").Rows)
+                        {
+                            if (Convert.ToInt32(dr["MinPoint"]) <= point)
+                            {
+                                grade = dr["ID"].ToString();
+                            }
+                        }
+                        if (grade != "")
+                        {
+                            DataBase.DataBase.execnonsql("update T_JCZL_Vip set CardGrade = ? where XH = ?", Convert.ToInt64(grade), Convert.ToInt64(tb.Tag));
+                        }
+                    }
+                }
+
+                //取单结账后删除原挂单
+                if (!string.IsNullOrEmpty(GetSet.GetSet._QuDan))
+                {
+                    DataBase.DataBase.execnonsql("delete FROM Tmp_M where M_ID = ?", GetSet.GetSet._QuDan);
+                    DataBase.DataBase.execnonsql("delete FROM Tmp_D where M_ID = ?", GetSet.GetSet._QuDan);
+                    GetSet.GetSet._QuDan = "";
+                }
+                return true;
+            }
+            catch (Exception ex)
+            {
+                journal.journal._journal(ex.Message, GetSet.GetSet.UserName);
+                return false;
+            }
+        }
+
+        // The statistics table of the 日销售统计 screen.
+        /// <summary>
+        /// 日销售统计：dataGridView15 的数据源。列在绑定之前就有（绑定之后才加的列，Mono 的表格不显示）
+        /// </summary>
+        public static DataTable RiTJ = NxRiTJ();
+
+        static DataTable NxRiTJ()
+        {
+            DataTable dt = NxTable(new string[] { "销售数量:d", "销售金额:d", "成本金额:d", "毛利润:d" });
+            dt.Columns.Add("日期", typeof(DateTime)).SetOrdinal(0);
+            return dt;
+        }
     }
 }
