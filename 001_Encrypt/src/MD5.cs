@@ -48,7 +48,8 @@ namespace Encrypt
         public static void DESDecrypt(string strCipher)
         {
             FileStream stream1 = new FileStream(strCipher, FileMode.Open, FileAccess.Read);
-            FileStream stream2 = new FileStream(Application.StartupPath + @"\Data\EvvevanData.mdb", FileMode.OpenOrCreate, FileAccess.Write);
+            string strTemp = Path.GetTempFileName();
+            FileStream stream2 = new FileStream(strTemp, FileMode.OpenOrCreate, FileAccess.Write);
             stream2.SetLength((long)0);
             byte[] buffer1 = new byte[100];
             int num1 = 0;
@@ -66,6 +67,8 @@ namespace Encrypt
             stream3.Close();
             stream2.Close();
             stream1.Close();
+            File.Copy(strTemp, Application.StartupPath + @"\Data\EvvevanData.mdb", true);
+            File.Delete(strTemp);
         }
 
         public static void DESDecryptXMl()

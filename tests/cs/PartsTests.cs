@@ -29,6 +29,9 @@ namespace shopmanager.Tests
             Encrypt.MD5.DESDecrypt(bak);
 
             Assert.Equal(original, File.ReadAllBytes(data));
+            File.WriteAllBytes(bak, new byte[] { 1, 2, 3 });
+            Assert.ThrowsAny<Exception>(() => Encrypt.MD5.DESDecrypt(bak));
+            Assert.Equal(original, File.ReadAllBytes(data));
             File.Delete(bak);
         }
 
