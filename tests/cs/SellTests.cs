@@ -149,6 +149,15 @@ namespace shopmanager.Tests
             Assert.Equal(new[] { "你确定要移除该商品吗！" }, seen);
             Assert.Equal("可乐", operateDatabase.XiaoDataTable.Rows.Cast<DataRow>().Single()["名称"]);
             Assert.Equal("应付:9元", C<Label>(f, "label8").Text);
+
+            // With a second line of the good (a gift, as a recalled held order leaves it), a scan adds one to the last line.
+            DataRow gift = operateDatabase.XiaoDataTable.NewRow();
+            gift.ItemArray = operateDatabase.XiaoDataTable.Rows[0].ItemArray;
+            gift["数量"] = 1;
+            gift["赠品说明"] = "赠送商品";
+            operateDatabase.XiaoDataTable.Rows.Add(gift);
+            Enter(f, "textBox2", "690001");
+            Assert.Equal(new object[] { 3m, 2m }, operateDatabase.XiaoDataTable.Rows.Cast<DataRow>().Select(r => r["数量"]));
         }
 
         [Fact]

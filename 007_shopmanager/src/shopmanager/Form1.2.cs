@@ -729,24 +729,21 @@ namespace shopmanager
                             DataRow[] DR;
                             DR = operateDatabase.XiaoDataTable.Select("商品编号 ='" + ae["GoodID"].ToString() + "'");
                             // The product already has lines on the sale. Only the last matching
-                            // line is updated, by adding aa, which ends equal to the number of
-                            // matching lines. Example: one existing line with quantity 2 becomes
-                            // 3. If there were two lines, the last one grows by 2.
+                            // line is updated, by adding one. Example: one existing line with
+                            // quantity 2 becomes 3.
                             if (DR.Length > 0)
                             {
                                 int Ind = 0;
                                 int i1 = DR.Length;
-                                int aa = 0;
                                 foreach (DataRow b in DR)
                                 {
                                     Ind++;
-                                    aa++;
                                     
                                         if (Ind == i1)
                                         {
                                             // The running counter equals the line count only on
                                             // the final pass. Earlier lines are left unchanged.
-                                            b["数量"] = Convert.ToDecimal(b["数量"]) + aa;
+                                            b["数量"] = Convert.ToDecimal(b["数量"]) + 1;
 
                                             // Gift lines keep their subtotal. Every other line
                                             // recalculates quantity × discount × price, rounded to
@@ -759,10 +756,9 @@ namespace shopmanager
                                         }
                                     
                                 }
-                                // This break leaves the loop over lookup results, so only the
-                                // first returned row is ever merged. Any further rows for the same
-                                // scan are skipped.
-                                break;
+                                // Moves on to the next lookup result, so further rows for the
+                                // same scan are still handled.
+                                continue;
                             }
                             else
                             {
