@@ -101,6 +101,13 @@ namespace shopmanager.Tests
             Assert.Equal(12.0, Q("select XSSL from T_JCZL_Goods where GoodID='60000001'").Rows[0][0]);
             Assert.Empty(Q("select * from T_VIP_XiaoFei_D where M_ID='XS" + Today + "0001'").Rows);
             Assert.Equal("销售单删除", Q("select BDLX from SelectKunYD").Rows[0][0]);
+
+            // A line whose good is gone is reported, and the order's other lines still give their stock back.
+            X("DELETE FROM T_JCZL_Goods WHERE GoodID='60000002'");
+            X("INSERT INTO T_XiaoFei_D (M_ID,GoodID,OutPrice,CostPrice,myPrice,Sl,GoodAigo,TolMoney,JFF,YWY) VALUES('XS" + Today + "0002','60000001',5,2,5,1,1,5,False,'张三')");
+            Pick(orders, 0);
+            Assert.Equal(new[] { "一旦删除将不可恢复", "库存更新出错：60000002" }, Modal(C<ToolStripMenuItem>("删除销售单ToolStripMenuItem").PerformClick));
+            Assert.Equal(13.0, Q("select XSSL from T_JCZL_Goods where GoodID='60000001'").Rows[0][0]);
         }
 
         [Fact]

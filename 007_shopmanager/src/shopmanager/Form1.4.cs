@@ -275,6 +275,8 @@ namespace shopmanager
                         DataTable DataTable = DataBase.DataBase.SelectDataTable("select * from T_XiaoFei_D where M_ID ='" + dgvr.Cells["mIDDataGridViewTextBoxColumn"].Value.ToString().Replace("'", "''") + "'");
                         foreach (DataRow DataRow in DataTable.Rows)
                         {
+                          try
+                          {
 
                             decimal XSSP = new decimal(0);
 
@@ -286,8 +288,8 @@ namespace shopmanager
                             {
 
                                 // Rows[0] assumes the good still exists. If it has been removed,
-                                // the exception ends stock correction for the rest of this order,
-                                // and the catch below swallows it silently.
+                                // the exception skips stock correction for this line only, and
+                                // the catch below logs and reports it.
                                 XSSP = Convert.ToDecimal(DataBase.DataBase.SelectDataTable("select  * from T_JCZL_Goods where GoodID ='" + DataRow["GoodID"].ToString().Replace("'", "''") + "'").Rows[0]["KCSL"].ToString());
                                 Str = XSSP.ToString();
 
@@ -320,11 +322,19 @@ namespace shopmanager
                             // after it.
                             operateDatabase.InsertT_T_kc_KCYD("销售单删除", DataRow["GoodID"].ToString(), Str.ToString(), System.DateTime.Now, " 销售单删除 销售单：" + dgvr.Cells["mIDDataGridViewTextBoxColumn"].Value.ToString(), XSSP.ToString(), DataRow["CostPrice"].ToString(), DataRow["OutPrice"].ToString());
 
+                          }
+                          catch (Exception ex)
+                          {
+                              journal.journal._journal(ex.Message.ToString(), GetSet.GetSet.UserName);
+                              MessageBox.Show("库存更新出错：" + DataRow["GoodID"].ToString(), "提示", MessageBoxButtons.OK, MessageBoxIcon.Warning);
+                          }
                         }
 
                     }
-                    catch
+                    catch (Exception ex)
                     {
+                        journal.journal._journal(ex.Message.ToString(), GetSet.GetSet.UserName);
+                        MessageBox.Show("库存更新出错", "提示", MessageBoxButtons.OK, MessageBoxIcon.Warning);
                     }
 
                     // Member detail and master rows go first, then sales detail and master, for
