@@ -178,7 +178,7 @@ namespace shopmanager.Tests
             var goods = C<DataGridView>("dataGridView22");
             Assert.Equal(new object[] { "60000001", "60000002" }, Col(goods, "goodIDDataGridViewTextBoxColumn4").OrderBy(o => o).ToArray());
             Pick(goods, Col(goods, "goodIDDataGridViewTextBoxColumn4").ToList().IndexOf("60000001"));
-            Assert.Equal(2, C<DataGridView>("dataGridView24").Rows.Count);
+            Assert.Equal(new object[] { 4m, 6m }, Col(C<DataGridView>("dataGridView24"), "成本合计"));
 
             C<ComboBox>("comboBox8").SelectedItem = "显示当天";
             Assert.Equal(2, goods.Rows.Count);

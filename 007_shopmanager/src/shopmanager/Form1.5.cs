@@ -204,17 +204,15 @@ namespace shopmanager
 
                             int sl = 0;
                             int coun = d1.Length;
-                            int sltrue = 0;
                             foreach (DataRow item2 in d1)
                             {
                                 sl++;
-                                sltrue++;
                                 // Only the last row among those matching the product gets the
-                                // increase, and it is increased by the match count. Two matching
-                                // rows of quantity 1 and 1 become 1 and 3, not 2 and 2.
+                                // increase, and it is increased by one. Two matching rows of
+                                // quantity 1 and 1 become 1 and 2.
                                 if (sl == coun)
                                 {
-                                    item2["数量"] = Convert.ToDecimal(item2["数量"]) + sltrue;
+                                    item2["数量"] = Convert.ToDecimal(item2["数量"]) + 1;
                                     if (item2["赠品说明"].ToString() != "赠送商品")
                                     {
 
@@ -228,10 +226,9 @@ namespace shopmanager
                                 }
                             }
 
-                            // This break leaves the outer loop after the first scanned row that
-                            // already has a line in the cart, so later rows from the same lookup
-                            // are never added.
-                            break;
+                            // Moves on to the next row from the lookup, so later rows from the
+                            // same lookup are still handled.
+                            continue;
                         }
                         else
                         {
@@ -547,9 +544,9 @@ namespace shopmanager
                             row["销售数量"] = ite["Sl"];
                             row["售价"] = ite["OutPrice"];
                             row["折扣"] = ite["GoodAigo"];
-                            // This column is labelled cost total, but its value is OutPrice ×
-                            // GoodAigo. For example, 10 × 0.8 gives 8.
-                            row["成本合计"] = Convert.ToDecimal(ite["OutPrice"]) * Convert.ToDecimal(ite["GoodAigo"]);
+                            // This column is the cost total, taken from ChenBen, the same cost
+                            // that the gross margin below uses.
+                            row["成本合计"] = Convert.ToDecimal(ite["ChenBen"]);
                             row["销售合计"] = ite["myPrice"];
                             row["毛利润"] = ite["MaoLiRun"];
 
