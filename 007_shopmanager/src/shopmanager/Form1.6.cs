@@ -216,7 +216,11 @@ namespace shopmanager
             }
             else
             {
-                this.textBox74.Text = (Convert.ToDecimal(this.textBox75.Text) + Convert.ToDecimal(this.textBox21.Text)).ToString();
+                decimal nxA, nxB;
+                if (decimal.TryParse(this.textBox75.Text, out nxA) && decimal.TryParse(this.textBox21.Text, out nxB))
+                {
+                    this.textBox74.Text = (nxA + nxB).ToString();
+                }
             }
         }
 
