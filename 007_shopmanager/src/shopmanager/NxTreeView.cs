@@ -9,42 +9,48 @@ namespace shopmanager
 {
    public class NxTreeView
     {
-       static TreeComboBox.TreeComboBox Com;
-       static TreeNode NxTN;
-
        /// <summary>
        /// 加载树
        /// </summary>
        public static void NxGetTree(TreeComboBox.TreeComboBox Com)
        {
-           // Held in a static field, so a later call retargets the completion handler to the
-           // newest box.
-           NxTreeView.Com = Com;
-
            Com.Nodes.Clear();
            System.ComponentModel.BackgroundWorker NxTest = new System.ComponentModel.BackgroundWorker();  //创建一个后台调用
            NxTest.DoWork += new System.ComponentModel.DoWorkEventHandler(NxBW_DoWork);  //绑定调用
            NxTest.RunWorkerCompleted += new System.ComponentModel.RunWorkerCompletedEventHandler(NxBW_RunWorkerCompleted);
-           NxTest.RunWorkerAsync();
+           NxTest.RunWorkerAsync(Com);
        }
 
        private static void NxBW_RunWorkerCompleted(object sender, System.ComponentModel.RunWorkerCompletedEventArgs e)
        {
            if (e.Error != null)
+           {
                MessageBox.Show(e.Error.Message);
-           if (NxTN == null) return;
+               return;
+           }
+           object[] NxResult = (object[])e.Result;
+           TreeComboBox.TreeComboBox NxBox = (TreeComboBox.TreeComboBox)NxResult[0];
+           TreeNode NxRoot = (TreeNode)NxResult[1];
+           if (NxRoot == null) return;
            
            // Completed runs on the thread that started the worker, so nodes are attached to the
            // control here rather than in DoWork.
-           Com.NxTV.Nodes.Add(NxTN);
+           if (NxRoot.Tag == null && NxRoot.Nodes.Count > 1)
+           {
+               TreeNode[] NxRoots = new TreeNode[NxRoot.Nodes.Count];
+               NxRoot.Nodes.CopyTo(NxRoots, 0);
+               NxRoot.Nodes.Clear();
+               NxBox.NxTV.Nodes.AddRange(NxRoots);
+           }
+           else
+               NxBox.NxTV.Nodes.Add(NxRoot);
           
        }
        private static void NxBW_DoWork(object sender, System.ComponentModel.DoWorkEventArgs e)
        {
-           if (NxTN != null) NxTN.Nodes.Clear();
            // DoWork only builds a detached TreeNode and never touches the control from the
            // background thread.
-           NxTN = SetTreeNodeText();
+           e.Result = new object[] { e.Argument, SetTreeNodeText() };
        }
 
 
@@ -62,10 +68,18 @@ namespace shopmanager
 
            foreach (DataRow dr in drList)
            {
-               tv.Text = dr["MC"].ToString();
-               tv.Tag = dr["ID"].ToString();
-               tv.Expand();
-               LoadTreeNode(tv.Tag.ToString(), tv, dt);
+               TreeNode rootTN = new TreeNode();
+               rootTN.Text = dr["MC"].ToString();
+               rootTN.Tag = dr["ID"].ToString();
+               rootTN.Expand();
+               LoadTreeNode(rootTN.Tag.ToString(), rootTN, dt);
+               tv.Nodes.Add(rootTN);
+           }
+           if (tv.Nodes.Count == 1)
+           {
+               TreeNode single = tv.Nodes[0];
+               single.Remove();
+               return single;
            }
            return tv;
        }
