@@ -51,6 +51,12 @@ namespace shopmanager.Tests
 
             Assert.True(operateDatabase.insertJinhuo1(good["id"].ToString(), operateDatabase.JH_PC, "0", "60000001", "2.5", "5", DateTime.Now, "", "可乐", "1", "3", "690001"));
             Assert.Equal(15.0, Q("select XSSL from T_JCZL_Goods").Rows[0]["XSSL"]);
+            // Under a day-before-month, decimal-comma culture the date and the quantity are still written as given.
+            System.Globalization.CultureInfo was = System.Globalization.CultureInfo.CurrentCulture;
+            System.Globalization.CultureInfo.CurrentCulture = new System.Globalization.CultureInfo("de-DE");
+            try { Assert.True(operateDatabase.insertJinhuo1(good["id"].ToString(), "P3", "0", "60000001", "2.5", "0.5", new DateTime(2020, 2, 3), "", "可乐", "1", "3", "690001")); }
+            finally { System.Globalization.CultureInfo.CurrentCulture = was; }
+            Assert.Equal(new object[] { 15.5, new DateTime(2020, 2, 3) }, new[] { Q("select XSSL from T_JCZL_Goods").Rows[0]["XSSL"], Q("select rq from T_KC_jinHuo where PCBH='P3'").Rows[0]["rq"] });
             DataTable jh = operateDatabase.SetJinHuoView(SelectDate.today);
             Assert.Equal(new[] { Today + "0001", Today + "0002" }, new[] { jh.Rows[0]["PCBH"], jh.Rows[1]["PCBH"] });
             Assert.Equal("60000002", operateDatabase.AutoGoodID);

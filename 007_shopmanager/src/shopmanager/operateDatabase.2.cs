@@ -134,19 +134,23 @@ namespace shopmanager
                 {
                     try
                     {
-                        // Each row from the category is added once for every existing row in dt
-                        // whose Title differs. The added rows are not compared with each other, so
-                        // several can be added per category row.
+                        // A row from the category is added only when no existing row in dt has
+                        // the same Title.
+                        bool found = false;
                         foreach (DataRow dr1 in dt.Rows)
                         {
-                            if (dr["Title"].ToString() != dr1["Title"].ToString())
+                            if (dr["Title"].ToString() == dr1["Title"].ToString())
                             {
+                                found = true;
+                            }
+                        }
+                        if (!found && dt.Rows.Count > 0)
+                        {
                                 DataRow drnew = dt.NewRow();
                                 drnew["SPLB_ID"] = SPLB_ID.Tag.ToString();
                                 drnew["Title"] = dr["Title"];
                                 drnew["MC"] = dr["MC"];
                                 dt.Rows.Add(drnew);
-                            }
                         }
                     }
                     catch { }
@@ -347,8 +351,8 @@ namespace shopmanager
                 sb.Append(",");
                 sb.Append(SL);
                 sb.Append(",#");
-                // The date is written in the current culture's short date format inside #...#.
-                sb.Append(rq.ToShortDateString());
+                // The date is written as month/day/year inside #...#.
+                sb.Append(rq.Month + "/" + rq.Day + "/" + rq.Year);
                 sb.Append("#,'");
                 sb.Append(EscapeSql(MyRemark));
                 sb.Append("',");
@@ -390,7 +394,7 @@ namespace shopmanager
                     sb1.Append(",KCSL=");
                     // The new stock is the old count plus the purchased amount; for example, 10 +
                     // 5 writes 15.
-                    sb1.Append((Kucunliang + System.Convert.ToDecimal(SL)).ToString());
+                    sb1.Append((Kucunliang + decimal.Parse(SL, CultureInfo.InvariantCulture)).ToString(CultureInfo.InvariantCulture));
                     sb1.Append(",MyRemark = '");
                     sb1.Append(EscapeSql(MyRemark));
                     sb1.Append("' where id=");
@@ -419,7 +423,7 @@ namespace shopmanager
                     sb1.Append(",CostPrice=");
                     sb1.Append(DJ);
                     sb1.Append(",XSSL=");
-                    sb1.Append((Kucunliang + System.Convert.ToDecimal(SL)).ToString());
+                    sb1.Append((Kucunliang + decimal.Parse(SL, CultureInfo.InvariantCulture)).ToString(CultureInfo.InvariantCulture));
                     sb1.Append(",MyRemark = '");
                     sb1.Append(EscapeSql(MyRemark));
                     sb1.Append("' where id=");
@@ -489,7 +493,7 @@ namespace shopmanager
                 sb.Append(",");
                 sb.Append(SL);
                 sb.Append(",#");
-                sb.Append(rq.ToShortDateString());
+                sb.Append(rq.Month + "/" + rq.Day + "/" + rq.Year);
                 sb.Append("#,'");
                 sb.Append(EscapeSql(MyRemark));
                 sb.Append("',");
@@ -756,9 +760,8 @@ namespace shopmanager
                         return true;
                     }
                     // New stock = current - old quantity + new quantity; for example, 20 - 5 + 8 =
-                    // 23. SL is converted with the current culture here, before SqlNumber
-                    // validates it.
-                    Kucunliang2 = ((Kucunliang - System.Convert.ToDecimal(dvr.Cells["Column26"].Value.ToString())) + System.Convert.ToDecimal(SL)).ToString();
+                    // 23. SL is read in invariant form, as SqlNumber below reads it.
+                    Kucunliang2 = ((Kucunliang - System.Convert.ToDecimal(dvr.Cells["Column26"].Value.ToString())) + decimal.Parse(SL, CultureInfo.InvariantCulture)).ToString(CultureInfo.InvariantCulture);
                 Goodsid = SqlNumber(Goodsid);
                 GHSID = SqlNumber(GHSID);
                 DJ = SqlNumber(DJ);
@@ -792,7 +795,7 @@ namespace shopmanager
                     sb.Append(",SL = ");
                     sb.Append(SL);
                     sb.Append(",rq =#");
-                    sb.Append(rq.ToShortDateString());
+                    sb.Append(rq.Month + "/" + rq.Day + "/" + rq.Year);
                     sb.Append("#,MyRemark='");
                     sb.Append(EscapeSql(MyRemark));
                     sb.Append("' where id = ");
@@ -978,16 +981,16 @@ namespace shopmanager
             string SumStr = "";
             try
             {
-                // A message is added only when a row exists and its value converts to decimal.
+                // A message is added only when a row exists.
                 // When there is no row, Rows[0] throws and the check is skipped without a message.
-                System.Convert.ToDecimal(DataBase.DataBase.SelectDataTable("select top 1 GoodID from T_KC_jinHuo where GoodID= '" + EscapeSql(str) + "'").Rows[0]["GoodID"].ToString());
+                DataBase.DataBase.SelectDataTable("select top 1 GoodID from T_KC_jinHuo where GoodID= '" + EscapeSql(str) + "'").Rows[0]["GoodID"].ToString();
                 SumStr = SumStr + "   商品进货单有相关数据！\n";
             }
             catch
             { }
             try
             {
-                System.Convert.ToDecimal(DataBase.DataBase.SelectDataTable("select top 1 GoodID from T_VIP_XiaoFei_D where GoodID= '" + EscapeSql(str) + "'").Rows[0]["GoodID"].ToString());
+                DataBase.DataBase.SelectDataTable("select top 1 GoodID from T_VIP_XiaoFei_D where GoodID= '" + EscapeSql(str) + "'").Rows[0]["GoodID"].ToString();
                 SumStr = SumStr + "   商品存在消费记录！\n";
             }
             catch
