@@ -250,6 +250,13 @@ namespace shopmanager.Tests
             Assert.True(operateDatabase.DeleteVip("ZS1"));
             Assert.Equal(7.0, Q("select KCSL from T_JCZL_Goods").Rows[0]["KCSL"]);
             Assert.Empty(Q("select * from VipCostView").Rows);
+
+            // A gift naming a good that is gone is not deleted, and no stock is given back.
+            X("INSERT INTO T_vip_GiftToVip_M (M_ID,CardNO,TolPoint,OpDate,OpWorker) VALUES('ZS2','8001',100,#1/1/2020#,'管理员')");
+            X("INSERT INTO T_vip_GiftToVip_D (M_ID,GoodID,SL) VALUES('ZS2','60000001',1), ('ZS2','60000009',1)");
+            Assert.False(operateDatabase.DeleteVip("ZS2"));
+            Assert.Equal(7.0, Q("select KCSL from T_JCZL_Goods").Rows[0]["KCSL"]);
+            Assert.Single(Q("select * from T_vip_GiftToVip_M").Rows);
         }
     }
 }

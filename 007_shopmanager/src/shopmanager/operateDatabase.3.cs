@@ -3,6 +3,7 @@ using System.Windows.Forms;
 using System.Data;
 
 using System.Text;
+using System.Collections.Generic;
 using System.Globalization;
 using System.Data.OleDb;
 using DataBase;
@@ -121,23 +122,30 @@ namespace shopmanager
                 // Detail rows are read before anything is deleted, because their GoodID and SL
                 // values are what get put back into stock below.
                 dt = DataBase.DataBase.SelectDataTable("select * from T_vip_GiftToVip_D where M_ID = '" + SqlText(str) + "'");
-                DataBase.DataBase.execnonsql("delete FROM T_vip_GiftToVip_M where M_ID = '" + SqlText(str) + "'");
                 dt.Copy();
                 // Each gift detail row returns its quantity to stock. For example, SL 3 on a good
                 // with KCSL 10 writes KCSL 13.
+                Dictionary<int, int> newsl = new Dictionary<int, int>();
                 foreach (DataRow dr in dt.Rows)
                 {
                     //获得物品ID
                     int id = Convert.ToInt32(dr["GoodID"].ToString());
                     //获得数量
                     int sl = Convert.ToInt32(dr["SL"].ToString());
-                    //获得原有数量
-                    int oldsl = Convert.ToInt32(DataBase.DataBase.SelectDataTable("select top 1 KCSL from  T_JCZL_Goods where GoodID = '" + id + "'").Rows[0]["KCSL"].ToString());
+                    if (!newsl.ContainsKey(id))
+                    {
+                        //获得原有数量
+                        newsl[id] = Convert.ToInt32(DataBase.DataBase.SelectDataTable("select top 1 KCSL from  T_JCZL_Goods where GoodID = '" + id + "'").Rows[0]["KCSL"].ToString());
+                    }
                     //数量加上原有数量
-                    sl += oldsl;
-                    //更新数据
-                    DataBase.DataBase.execnonsql("update T_JCZL_Goods set KCSL=" + sl + " where GoodID ='" + id + "'");
+                    newsl[id] += sl;
                 }
+                foreach (KeyValuePair<int, int> kv in newsl)
+                {
+                    //更新数据
+                    DataBase.DataBase.execnonsql("update T_JCZL_Goods set KCSL=" + kv.Value + " where GoodID ='" + kv.Key + "'");
+                }
+                DataBase.DataBase.execnonsql("delete FROM T_vip_GiftToVip_M where M_ID = '" + SqlText(str) + "'");
                 // Detail rows are deleted only after every stock update has run, so a failure in
                 // the loop leaves them in place.
                 DataBase.DataBase.execnonsql("delete FROM T_vip_GiftToVip_D where M_ID = '" + SqlText(str) + "'");
