@@ -390,7 +390,7 @@ namespace shopmanager
             if (GetSet.GetSet._HuiYuanShengj && tb.Tag != null)
             {
                 //修改升级
-                String sql = "SELECT TOP 1 ID, MinPoint FROM T_JCZL_VipGrade WHERE (((MinPoint)>=" + (Convert.ToDecimal(myPoint) + Convert.ToDecimal(vip.Select("CardNO =" + tb.Tag.ToString())[0]["CardPoint"])) + ")) ORDER BY MinPoint";
+                String sql = "SELECT TOP 1 ID, MinPoint FROM T_JCZL_VipGrade WHERE (((MinPoint)<=" + (Convert.ToDecimal(vip.Select("CardNO =" + tb.Tag.ToString())[0]["CardPoint"]) - Convert.ToDecimal(myPoint)) + ")) ORDER BY MinPoint DESC";
                 DataTable dtSJ = DataBase.DataBase.SelectDataTable(sql);
                 if (dtSJ.Rows.Count > 0)
                 {
