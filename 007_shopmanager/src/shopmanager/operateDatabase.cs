@@ -135,15 +135,16 @@ namespace shopmanager
 
         static DateTime fristTime;
         static DateTime nextTime;
+        static ComboBox nxCom;
         public static ComboBox NxCom
         {
             set
             {
-                NxSetZheKou(value);
+                nxCom = NxSetZheKou(value);
             }
             get
             {
-                return NxSetZheKou(NxCom);
+                return nxCom;
             }
         }
 
@@ -744,6 +745,7 @@ namespace shopmanager
             DataRow[] Rows = dt1.Select("parentID=0");
             foreach (DataRow dr in Rows)
             {
+                tn1 = new TreeNode();
                 tn1.Text = dr["MC"].ToString();
                 tn1.Tag = dr["ID"].ToString();
                 LoadTreeNode(tn1.Tag.ToString(), tn1, dt1);
@@ -926,15 +928,15 @@ namespace shopmanager
                     data = setDate(Convert.ToDateTime(dt.AddDays(-1)), Convert.ToDateTime(dt.AddDays(-1)), 0);
                     break;
                 case SelectDate.thisweek:
-                    // The "d" format gives the weekday number with Sunday as 0, so one minus that
-                    // number steps back to Monday on other days.
-                    DateTime first = dt.AddDays(1 - Convert.ToInt32(dt.DayOfWeek.ToString("d")));
+                    // The "d" format gives the weekday number with Sunday as 0, so adding six
+                    // modulo seven gives the days since Monday, with Sunday as day six.
+                    DateTime first = dt.AddDays(-((Convert.ToInt32(dt.DayOfWeek.ToString("d")) + 6) % 7));
                     DateTime last = first.AddDays(6);
                     data = setDate(first, last, 2);
                     break;
                 case SelectDate.lastweek:
-                    DateTime first1 = dt.AddDays(7 - Convert.ToInt32(dt.DayOfWeek.ToString("d")));
-                    DateTime last2 = first1.AddDays(0);
+                    DateTime first1 = dt.AddDays(-((Convert.ToInt32(dt.DayOfWeek.ToString("d")) + 6) % 7) - 7);
+                    DateTime last2 = first1.AddDays(6);
                     data = setDate(first1, last2, 2);
                     break;
                 case SelectDate.thismonth:
@@ -1003,13 +1005,13 @@ namespace shopmanager
                     data = SetJinHuoDate(Convert.ToDateTime(dt.AddDays(-1)), Convert.ToDateTime(dt.AddDays(-1)), 0);
                     break;
                 case SelectDate.thisweek:
-                    DateTime first = dt.AddDays(1 - Convert.ToInt32(dt.DayOfWeek.ToString("d")));
+                    DateTime first = dt.AddDays(-((Convert.ToInt32(dt.DayOfWeek.ToString("d")) + 6) % 7));
                     DateTime last = first.AddDays(6);
                     data = SetJinHuoDate(first, last, 2);
                     break;
                 case SelectDate.lastweek:
-                    DateTime first1 = dt.AddDays(7 - Convert.ToInt32(dt.DayOfWeek.ToString("d")));
-                    DateTime last2 = first1.AddDays(0);
+                    DateTime first1 = dt.AddDays(-((Convert.ToInt32(dt.DayOfWeek.ToString("d")) + 6) % 7) - 7);
+                    DateTime last2 = first1.AddDays(6);
                     data = SetJinHuoDate(first1, last2, 2);
                     break;
                 case SelectDate.thismonth:
