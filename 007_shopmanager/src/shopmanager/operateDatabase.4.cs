@@ -241,7 +241,7 @@ namespace shopmanager
                 Main.Append(",'");
                 Main.Append(SqlText(SelectedValue));
                 Main.Append("',");
-                Main.Append("#" + DateTime.Now.ToShortDateString() + "#");
+                Main.Append("#" + DateTime.Now.ToString("M/d/yyyy", System.Globalization.CultureInfo.InvariantCulture) + "#");
                 Main.Append(")");
                 DataBase.DataBase.execnonsql(Main.ToString());
                 //中间表

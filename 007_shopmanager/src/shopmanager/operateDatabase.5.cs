@@ -359,7 +359,7 @@ namespace shopmanager
                 sb.Append(",'");
                 sb.Append(SqlText(OpWorker));
                 sb.Append("',");
-                sb.Append("#" + DateTime.Now.ToShortDateString() + "#");
+                sb.Append("#" + DateTime.Now.ToString("M/d/yyyy", System.Globalization.CultureInfo.InvariantCulture) + "#");
                 sb.Append(",");
                 sb.Append("-" + myPoint);
                 sb.Append(")");
@@ -639,7 +639,7 @@ namespace shopmanager
             sb1.Append(",'");
             sb1.Append(SqlText(Convert.ToString(_loadName)));
             sb1.Append("',");
-            sb1.Append("#" + DateTime.Now.ToShortDateString() + "#");
+            sb1.Append("#" + DateTime.Now.ToString("M/d/yyyy", System.Globalization.CultureInfo.InvariantCulture) + "#");
             sb1.Append(")");
             DataBase.DataBase.execnonsql(sb1.ToString());
             return true;

@@ -51,11 +51,11 @@ Namespace ShopManager.PririNia
         Public Shared Function GetAccessDateBetween(ByVal fieldName As String, ByVal date1 As Date, ByVal date2 As Date) As String
             Dim dateS, dateE As String
             If date1 > date2 Then
-                dateS = date2.ToShortDateString & " 00:00:00"
-                dateE = date1.ToShortDateString & " 23:59:59"
+                dateS = date2.ToString("M/d/yyyy", Globalization.CultureInfo.InvariantCulture) & " 00:00:00"
+                dateE = date1.ToString("M/d/yyyy", Globalization.CultureInfo.InvariantCulture) & " 23:59:59"
             Else
-                dateS = date1.ToShortDateString & " 00:00:00"
-                dateE = date2.ToShortDateString & " 23:59:59"
+                dateS = date1.ToString("M/d/yyyy", Globalization.CultureInfo.InvariantCulture) & " 00:00:00"
+                dateE = date2.ToString("M/d/yyyy", Globalization.CultureInfo.InvariantCulture) & " 23:59:59"
             End If
             Return " (" & fieldName & " >= #" & dateS & "# AND " & fieldName & "<= #" & dateE & "#) "
         End Function
