@@ -839,7 +839,7 @@ namespace shopmanager
 
         private void treeView1_NodeMouseClick(object sender, TreeNodeMouseClickEventArgs e)
         {
-            this.tnnn = e.Node;
+            this.selectedCategory = e.Node;
             // Selecting a category restarts the product list from its first page, id 0.
             this.shangpingziliaoid = 0;
             this.shangpingziliao(this.shangpingziliaoid);

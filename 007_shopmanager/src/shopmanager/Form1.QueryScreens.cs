@@ -257,13 +257,13 @@ namespace shopmanager
 			添加赠送礼品 form = new 添加赠送礼品();
 			form.ShowDialog();
 			form.Dispose();
-			this.zengsong(this.i);
+			this.zengsong(this.giftQueryMode);
 		}
 		private void comboBox4_SelectedIndexChanged(object sender, System.EventArgs e)
 		{
-			// 5 selects the comboBox4 preset path, and later refreshes in zengsong reuse this.i.
-			this.i = 5;
-			this.zengsong(this.i);
+			// 5 selects the comboBox4 preset path, and later refreshes in zengsong reuse this.giftQueryMode.
+			this.giftQueryMode = 5;
+			this.zengsong(this.giftQueryMode);
 		}
 		private void dataGridView6_CellClick(object sender, System.Windows.Forms.DataGridViewCellEventArgs e)
 		{
@@ -366,8 +366,8 @@ namespace shopmanager
 		}
 		private void button28_Click(object sender, System.EventArgs e)
 		{
-			this.i = 0;
-			this.zengsong(this.i);
+			this.giftQueryMode = 0;
+			this.zengsong(this.giftQueryMode);
 		}
 		private void button32_Click(object sender, System.EventArgs e)
 		{
@@ -376,7 +376,7 @@ namespace shopmanager
 				// deleteVip holds the last clicked row in dataGridView6. The detail grid is
 				// cleared afterwards, since it showed that row's details.
 				operateDatabase.DeleteVip(this.deleteVip);
-				this.zengsong(this.i);
+				this.zengsong(this.giftQueryMode);
 				this.dataGridView5.DataSource = null;
 				journal.journal._journal("删除了商品赠送", GetSet.UserName);
 			}
@@ -412,7 +412,7 @@ namespace shopmanager
 					break;
 			}
 			this.NxXiaoPDt = operateDatabase.GetXiaoFeiPaiHang("", 2, this.treeComboBox1.NxTV);
-			this.dataGridView22.DataSource = this.dt(this.NxXiaoPDt);
+			this.dataGridView22.DataSource = this.SumByGood(this.NxXiaoPDt);
 		}
 		/// <summary>
 		/// This folds the sales-ranking rows into one row per GoodID, summing quantity and myPrice,
@@ -420,7 +420,7 @@ namespace shopmanager
 		/// fields such as YWY and OpDate keep the values from the last matching row. It reuses the
 		/// newdt field, so the previous result is cleared first.
 		/// </summary>
-		private System.Data.DataTable dt( System.Data.DataTable dt)
+		private System.Data.DataTable SumByGood( System.Data.DataTable dt)
 		{
 			this.newdt.Rows.Clear();
 			ArrayList list = new ArrayList();

@@ -465,7 +465,7 @@ namespace shopmanager
 
                 return;
             }
-            dataGridView22.DataSource = dt(NxXiaoPDt);
+            dataGridView22.DataSource = SumByGood(NxXiaoPDt);
         }
 
         private void treeComboBox1_NxKeyUp(object sender, System.Windows.Forms.KeyEventArgs e)
@@ -481,7 +481,7 @@ namespace shopmanager
 
                     return;
                 }
-                dataGridView22.DataSource = dt(NxXiaoPDt);
+                dataGridView22.DataSource = SumByGood(NxXiaoPDt);
             }
 
         }
@@ -496,7 +496,7 @@ namespace shopmanager
 
                 return;
             }
-            dataGridView22.DataSource = dt(NxXiaoPDt);
+            dataGridView22.DataSource = SumByGood(NxXiaoPDt);
 
 
         }
@@ -769,22 +769,22 @@ namespace shopmanager
                     }
                 }
             }
-            // The received-message popup opens at most once, because boooo is set to false after
-            // the first time. It needs both LoadRadom and RecMsg to be non-null and non-empty.
+            // The received-message popup opens at most once, because messagePending is set to false
+            // after the first time. It needs both LoadRadom and RecMsg to be non-null and non-empty.
             if (GetSet.GetSet.LoadRadom != null)
             {
-                if (boooo)
+                if (messagePending)
                 {
                     if(GetSet.GetSet.LoadRadom != "")
                     {
-                        if(boooo)
+                        if(messagePending)
                         {
                             if (GetSet.GetSet.RecMsg != null)
                             {
                                 if (GetSet.GetSet.RecMsg != "")
                                 {
                                     this.StarMessageRec();
-                                    boooo = false;
+                                    messagePending = false;
                                 }
                             }
                         }

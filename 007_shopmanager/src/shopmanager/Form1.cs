@@ -126,7 +126,7 @@ namespace shopmanager
                         GetSet.GetSet.bgW1 = backgroundWorker1;
                         GetSet.GetSet.StarbgW1();
                         SetTable(SelectDate.today);
-                        dataGridView3.DataSource = (dt123 = operateDatabase.SetSHuJU(str123));
+                        dataGridView3.DataSource = (selectedOrderLines = operateDatabase.SetSHuJU(selectedOrder));
                     }
                     catch
                     {
@@ -484,8 +484,8 @@ namespace shopmanager
             label9.Text = "数量:" + quantity.ToString();
             label8.Text = "合计:" + total + "元";
             label10.Text = "原价合计:" + originalTotal.ToString() + "元";
-            // nnnnn keeps the payable total as text for use outside this method.
-            nnnnn = total.ToString();
+            // payableTotal keeps the payable total as text for use outside this method.
+            payableTotal = total.ToString();
         }
 
         /// <summary>
@@ -511,7 +511,7 @@ namespace shopmanager
             label9.Text = "数量:" + quantity.ToString();
             label8.Text = "应付:" + total + "元";
             label10.Text = "原价合计:" + originalTotal.ToString() + "元";
-            nnnnn = total.ToString();
+            payableTotal = total.ToString();
         }
 
         private void pictureBox4_MouseDown(object sender, MouseEventArgs e)
@@ -797,16 +797,16 @@ namespace shopmanager
         IntPtr Chuxiao = IntPtr.Zero;           // 促销短信窗口（消息 9988 送来）
         IntPtr intptr;                          // 本窗口，交给升级程序
         bool moveor;                            // 消息 9966 后可以拖动边框改变大小
-        bool boooo = true;                      // 收到的消息只弹出一次
+        bool messagePending = true;             // 收到的消息只弹出一次
         string VerSion = "";                    // 版本（backgroundWorker3）
         string quanxian;                        // 当前职员 ID
         string vipID;                           // 当前会员 XH
-        string nnnnn;                           // 应付合计
+        string payableTotal;                    // 应付合计
         string GoodId;                          // 库存异动选中的商品
         string deleteVip;                       // 礼品赠送选中的单号
-        string str123;                          // 每日明细选中的销售单
+        string selectedOrder;                   // 每日明细选中的销售单
         DataTable dd;                           // 条码查到的商品
-        DataTable dt123;                        // 每日明细的销售单明细
+        DataTable selectedOrderLines;           // 每日明细的销售单明细
         DataTable JinHuotable;                  // 采购进货
         DataTable NxXiaoPDt;                    // 商品销售排行（明细）
         DataTable NxMinXI = new DataTable();    // 商品销售排行的副表
@@ -818,9 +818,9 @@ namespace shopmanager
         DataTable T_XiaoFei_MDt;                // 会员消费（销售单）
         DataRow[] T_XiaoFei_MVip;               // 一个会员的销售单
         ArrayList Vipal = new ArrayList();      // 会员消费排行的销售单号
-        TreeNode tnnn;                          // 商品资料选中的类别
+        TreeNode selectedCategory;              // 商品资料选中的类别
         XPanderPanel XPanderPanelindex;         // 最后点击的菜单组
-        int i;                                  // 礼品赠送的查询方式
+        int giftQueryMode;                      // 礼品赠送的查询方式
         int kuncunyidongid;                     // 库存异动的查询方式
         int shangpingziliaoid;                  // 商品资料的查询方式
         int selectVIPIndex = -1;                // 会员资料选中的行
@@ -913,7 +913,7 @@ namespace shopmanager
             label9.Text = "数量:" + quantity.ToString();
             label8.Text = "应付:" + total + "元";
             label10.Text = "原价合计:" + originalTotal.ToString() + "元";
-            nnnnn = total.ToString();
+            payableTotal = total.ToString();
         }
 
         /// <summary>
@@ -937,7 +937,7 @@ namespace shopmanager
         /// </summary>
         private void shangpingziliao(int id)
         {
-            dataGridView4.DataSource = operateDatabase.SetXiaoShouDataGridView(tnnn);
+            dataGridView4.DataSource = operateDatabase.SetXiaoShouDataGridView(selectedCategory);
         }
 
         /// <summary>
@@ -998,8 +998,8 @@ namespace shopmanager
         {
             if (dataGridView2.SelectedRows.Count > 0)
             {
-                str123 = dataGridView2.SelectedRows[0].Cells["mIDDataGridViewTextBoxColumn"].Value.ToString();
-                dataGridView3.DataSource = (dt123 = operateDatabase.SetSHuJU(str123));
+                selectedOrder = dataGridView2.SelectedRows[0].Cells["mIDDataGridViewTextBoxColumn"].Value.ToString();
+                dataGridView3.DataSource = (selectedOrderLines = operateDatabase.SetSHuJU(selectedOrder));
             }
         }
 

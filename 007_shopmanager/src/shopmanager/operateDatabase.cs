@@ -708,16 +708,16 @@ namespace shopmanager
             return DataBase.DataBase.SelectDataTable(str.ToString());
         }
 
-        delegate void aa(TreeNode tn);
+        delegate void AddNodeCallback(TreeNode tn);
 
 
-        private static void pri(TreeNode tn)
+        private static void AddRootNode(TreeNode tn)
         {
             // The tree belongs to the UI thread, so a call from another thread is marshalled
             // through Invoke before any node is added.
             if (GetSet.GetSet._Tv.InvokeRequired)
             {
-                aa p = new aa(pri);
+                AddNodeCallback p = new AddNodeCallback(AddRootNode);
                 GetSet.GetSet._Tv.Invoke(p, new object[] { tn});
             }
             else
@@ -750,7 +750,7 @@ namespace shopmanager
                 tn1.Tag = dr["ID"].ToString();
                 LoadTreeNode(tn1.Tag.ToString(), tn1, dt1);
                 tn1.Expand();
-                pri(tn1);
+                AddRootNode(tn1);
             }
         }
 
