@@ -48,7 +48,7 @@ namespace shopmanager
                     pr.Dispose();
                     NxXiaoShu();
                 }
-                catch (Exception ove) { journal.journal._journal(ove.Message.ToString(), GetSet.GetSet.UserName); }
+                catch (Exception ove) { journal.journal._journal(ove.Message, GetSet.GetSet.UserName); }
             }
         }
 

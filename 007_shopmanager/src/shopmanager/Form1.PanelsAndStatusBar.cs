@@ -101,7 +101,7 @@ namespace shopmanager
             catch (Exception ex)
             {
 
-               journal.journal._journal(ex.Message.ToString(),GetSet.GetSet.UserName);
+               journal.journal._journal(ex.Message,GetSet.GetSet.UserName);
             }
         }
 
@@ -116,7 +116,7 @@ namespace shopmanager
             catch (Exception ex)
             {
 
-               journal.journal._journal(ex.Message.ToString(),GetSet.GetSet.UserName);
+               journal.journal._journal(ex.Message,GetSet.GetSet.UserName);
 
             }
 
@@ -145,7 +145,7 @@ namespace shopmanager
             catch (Exception ex)
             {
 
-              journal.journal._journal(ex.Message.ToString(),GetSet.GetSet.UserName);
+              journal.journal._journal(ex.Message,GetSet.GetSet.UserName);
               MessageBox.Show("非法操作", "提示", MessageBoxButtons.OK, MessageBoxIcon.Warning);
             }
         }
@@ -191,7 +191,7 @@ namespace shopmanager
             }
             catch (Exception ex)
             {
-                journal.journal._journal(ex.Message.ToString(),GetSet.GetSet.UserName);
+                journal.journal._journal(ex.Message,GetSet.GetSet.UserName);
                 MessageBox.Show("非法操作", "提示", MessageBoxButtons.OK, MessageBoxIcon.Warning);
             }
         }
@@ -320,12 +320,12 @@ namespace shopmanager
                             // Logged once per detail line, after its stock update. The third
                             // argument is the figure before the return and the sixth is the figure
                             // after it.
-                            operateDatabase.InsertT_T_kc_KCYD("销售单删除", DataRow["GoodID"].ToString(), Str.ToString(), System.DateTime.Now, " 销售单删除 销售单：" + dgvr.Cells["mIDDataGridViewTextBoxColumn"].Value.ToString(), XSSP.ToString(), DataRow["CostPrice"].ToString(), DataRow["OutPrice"].ToString());
+                            operateDatabase.InsertT_T_kc_KCYD("销售单删除", DataRow["GoodID"].ToString(), Str, System.DateTime.Now, " 销售单删除 销售单：" + dgvr.Cells["mIDDataGridViewTextBoxColumn"].Value.ToString(), XSSP.ToString(), DataRow["CostPrice"].ToString(), DataRow["OutPrice"].ToString());
 
                           }
                           catch (Exception ex)
                           {
-                              journal.journal._journal(ex.Message.ToString(), GetSet.GetSet.UserName);
+                              journal.journal._journal(ex.Message, GetSet.GetSet.UserName);
                               MessageBox.Show("库存更新出错：" + DataRow["GoodID"].ToString(), "提示", MessageBoxButtons.OK, MessageBoxIcon.Warning);
                           }
                         }
@@ -333,7 +333,7 @@ namespace shopmanager
                     }
                     catch (Exception ex)
                     {
-                        journal.journal._journal(ex.Message.ToString(), GetSet.GetSet.UserName);
+                        journal.journal._journal(ex.Message, GetSet.GetSet.UserName);
                         MessageBox.Show("库存更新出错", "提示", MessageBoxButtons.OK, MessageBoxIcon.Warning);
                     }
 
@@ -395,7 +395,7 @@ namespace shopmanager
                 }
                 catch (Exception ex)
                 {
-                    journal.journal._journal(ex.Message.ToString(),GetSet.GetSet.UserName);
+                    journal.journal._journal(ex.Message,GetSet.GetSet.UserName);
                     MessageBox.Show("对不起访问路径有误！数据库备份失败", "错误", MessageBoxButtons.OK, MessageBoxIcon.Warning);
 
 

@@ -61,7 +61,7 @@ namespace shopmanager
 			}
 			catch ( System.Exception ex )
 			{
-				journal.journal._journal( ex.Message.ToString(), GetSet.UserName );
+				journal.journal._journal( ex.Message, GetSet.UserName );
 			}
 		}
 
@@ -218,7 +218,7 @@ namespace shopmanager
 			}
 			catch (System.Exception _Exception)
 			{
-				journal.journal._journal(_Exception.Message.ToString(), GetSet.UserName);
+				journal.journal._journal(_Exception.Message, GetSet.UserName);
 				// -5 marks "no valid row", which makes button19_Click skip the delete.
 				this.selectVIPIndex = -5;
 			}
@@ -291,7 +291,7 @@ namespace shopmanager
 			}
 			catch ( System.Exception ex )
 			{
-				journal.journal._journal(ex.Message.ToString(), GetSet.UserName);
+				journal.journal._journal(ex.Message, GetSet.UserName);
 			}
 		}
 
@@ -964,7 +964,7 @@ namespace shopmanager
 				}
 				catch (System.Exception _Exception)
 				{
-					journal.journal._journal(_Exception.Message.ToString(), GetSet.UserName);
+					journal.journal._journal(_Exception.Message, GetSet.UserName);
 				}
 			}
 			this.textBox37.Text = num.ToString();
@@ -998,7 +998,7 @@ namespace shopmanager
 				}
 				catch (System.Exception _Exception)
 				{
-					journal.journal._journal(_Exception.Message.ToString(), GetSet.UserName);
+					journal.journal._journal(_Exception.Message, GetSet.UserName);
 				}
 			}
 			if (tb.Length > 0)

@@ -820,7 +820,7 @@ namespace shopmanager
             }
             catch (Exception ee)
             {
-                journal.journal._journal(ee.Message.ToString(), GetSet.GetSet.UserName);
+                journal.journal._journal(ee.Message, GetSet.GetSet.UserName);
             }
         }
     }

@@ -463,7 +463,7 @@ namespace shopmanager
                 }
                 catch (Exception ex)
                 {
-                    journal.journal._journal(ex.Message.ToString(), GetSet.GetSet.UserName);
+                    journal.journal._journal(ex.Message, GetSet.GetSet.UserName);
 
                     now += "0001";
                 }

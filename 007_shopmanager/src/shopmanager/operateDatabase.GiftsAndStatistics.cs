@@ -33,10 +33,10 @@ namespace shopmanager
             {
                 case SelectDate.today:
                     // Today's range starts and ends on the same midnight date.
-                    nxsql = GetVipCosd(nxFristTime, Convert.ToDateTime(nxFristTime), 0);
+                    nxsql = GetVipCosd(nxFristTime, nxFristTime, 0);
                     break;
                 case SelectDate.yesterday:
-                    nxsql = GetVipCosd(Convert.ToDateTime(nxFristTime.AddDays(-1)), Convert.ToDateTime(nxFristTime.AddDays(-1)), 0);
+                    nxsql = GetVipCosd(nxFristTime.AddDays(-1), nxFristTime.AddDays(-1), 0);
                     break;
                 case SelectDate.thismonth:
                     // AddDays(1 - Day) moves to the 1st of the month. For example, the 15th minus
@@ -155,7 +155,7 @@ namespace shopmanager
             {
                 // Any failure is written to the journal under the current user name and reported
                 // as false rather than thrown.
-                journal.journal._journal(ex.Message.ToString(), GetSet.GetSet.UserName);
+                journal.journal._journal(ex.Message, GetSet.GetSet.UserName);
                 return false;
             }
         }
@@ -239,11 +239,11 @@ namespace shopmanager
                     // Both ends are the same midnight date, and the queries compare only the date
                     // part.
                     NextTime = nxFristTime;
-                    FristTime = Convert.ToDateTime(nxFristTime);
+                    FristTime = nxFristTime;
                     break;
                 case SelectDate.yesterday:
-                    NextTime = Convert.ToDateTime(nxFristTime.AddDays(-1));
-                    FristTime = Convert.ToDateTime(nxFristTime.AddDays(-1));
+                    NextTime = nxFristTime.AddDays(-1);
+                    FristTime = nxFristTime.AddDays(-1);
                     break;
                 case SelectDate.thismonth:
                     FristTime = nxFristTime.AddDays(1 - nxFristTime.Day);

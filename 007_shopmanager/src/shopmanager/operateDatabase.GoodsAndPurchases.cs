@@ -459,7 +459,7 @@ namespace shopmanager
             {
                 // Any failure is logged with the current user, and the method returns false.
                 // Statements that ran before the failure stay written.
-                journal.journal._journal(ex.Message.ToString(), GetSet.GetSet.UserName);
+                journal.journal._journal(ex.Message, GetSet.GetSet.UserName);
                 return false;
             }
 
@@ -601,7 +601,7 @@ namespace shopmanager
             }
             catch (Exception ex)
             {
-                journal.journal._journal(ex.Message.ToString(), GetSet.GetSet.UserName);
+                journal.journal._journal(ex.Message, GetSet.GetSet.UserName);
                 return false;
             }
 
@@ -716,7 +716,7 @@ namespace shopmanager
             }
             catch (Exception ex)
             {
-                journal.journal._journal(ex.Message.ToString(), GetSet.GetSet.UserName);
+                journal.journal._journal(ex.Message, GetSet.GetSet.UserName);
                 return false;
             }
         }
@@ -889,7 +889,7 @@ namespace shopmanager
             }
             catch (Exception ex)
             {
-                journal.journal._journal(ex.Message.ToString(), GetSet.GetSet.UserName);
+                journal.journal._journal(ex.Message, GetSet.GetSet.UserName);
                 return false;
             }
 
@@ -964,7 +964,7 @@ namespace shopmanager
             }
             catch (Exception ex)
             {
-                journal.journal._journal(ex.Message.ToString(), GetSet.GetSet.UserName);
+                journal.journal._journal(ex.Message, GetSet.GetSet.UserName);
                 return false;
             }
 
@@ -1027,7 +1027,7 @@ namespace shopmanager
             }
             catch (Exception ex)
             {
-                journal.journal._journal(ex.Message.ToString(), GetSet.GetSet.UserName);
+                journal.journal._journal(ex.Message, GetSet.GetSet.UserName);
                 return false;
             }
         }
@@ -1048,7 +1048,7 @@ namespace shopmanager
             }
             catch (Exception ex)
             {
-                journal.journal._journal(ex.Message.ToString(), GetSet.GetSet.UserName);
+                journal.journal._journal(ex.Message, GetSet.GetSet.UserName);
                 return false;
             }
         }

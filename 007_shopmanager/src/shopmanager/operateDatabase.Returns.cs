@@ -251,7 +251,7 @@ namespace shopmanager
             }
             catch (Exception ex)
             {
-                journal.journal._journal(ex.Message.ToString(), GetSet.GetSet.UserName);
+                journal.journal._journal(ex.Message, GetSet.GetSet.UserName);
                 return false;
             }
         }

@@ -922,10 +922,10 @@ namespace shopmanager
                 case SelectDate.today:
                     // Mode 0 queries a single day. Mode 2 queries an inclusive range from the
                     // first date to the last.
-                    data = setDate(dt, Convert.ToDateTime(dt), 0);
+                    data = setDate(dt, dt, 0);
                     break;
                 case SelectDate.yesterday:
-                    data = setDate(Convert.ToDateTime(dt.AddDays(-1)), Convert.ToDateTime(dt.AddDays(-1)), 0);
+                    data = setDate(dt.AddDays(-1), dt.AddDays(-1), 0);
                     break;
                 case SelectDate.thisweek:
                     // The "d" format gives the weekday number with Sunday as 0, so adding six
@@ -999,10 +999,10 @@ namespace shopmanager
             switch (Date)
             {
                 case SelectDate.today:
-                    data = SetJinHuoDate(dt, Convert.ToDateTime(dt), 0);
+                    data = SetJinHuoDate(dt, dt, 0);
                     break;
                 case SelectDate.yesterday:
-                    data = SetJinHuoDate(Convert.ToDateTime(dt.AddDays(-1)), Convert.ToDateTime(dt.AddDays(-1)), 0);
+                    data = SetJinHuoDate(dt.AddDays(-1), dt.AddDays(-1), 0);
                     break;
                 case SelectDate.thisweek:
                     DateTime first = dt.AddDays(-((Convert.ToInt32(dt.DayOfWeek.ToString("d")) + 6) % 7));
@@ -1072,10 +1072,10 @@ namespace shopmanager
             switch (Date)
             {
                 case SelectDate.today:
-                    data = SetKuCunYD(dt, Convert.ToDateTime(dt), 0);
+                    data = SetKuCunYD(dt, dt, 0);
                     break;
                 case SelectDate.yesterday:
-                    data = SetKuCunYD(Convert.ToDateTime(dt.AddDays(-1)), Convert.ToDateTime(dt.AddDays(-1)), 0);
+                    data = SetKuCunYD(dt.AddDays(-1), dt.AddDays(-1), 0);
                     break;
                 case SelectDate.thismonth:
                     DateTime last1 = dt.AddDays(1 - dt.Day);//获得该月的第一天
