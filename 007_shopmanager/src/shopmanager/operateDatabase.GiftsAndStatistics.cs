@@ -122,7 +122,6 @@ namespace shopmanager
                 // Detail rows are read before anything is deleted, because their GoodID and SL
                 // values are what get put back into stock below.
                 dt = DataBase.DataBase.SelectDataTable("select * from T_vip_GiftToVip_D where M_ID = '" + SqlText(str) + "'");
-                dt.Copy();
                 // Each gift detail row returns its quantity to stock. For example, SL 3 on a good
                 // with KCSL 10 writes KCSL 13.
                 Dictionary<int, int> newsl = new Dictionary<int, int>();
