@@ -121,9 +121,13 @@ Namespace ShopManager.PririNia.DataX
                             If TypeOf ctl(0) Is TextBox Then
                                 CType(ctl(0), TextBox).Text = Me.valuesHash.Item(k).ToString
                             ElseIf TypeOf ctl(0) Is ComboBox Then
-                                CType(ctl(0), ComboBox).SelectedValue = CType(Me.valuesHash.Item(k), Integer)
+                                If Not IsDBNull(Me.valuesHash.Item(k)) Then
+                                    CType(ctl(0), ComboBox).SelectedValue = CType(Me.valuesHash.Item(k), Integer)
+                                End If
                             ElseIf TypeOf ctl(0) Is DateTimePicker Then
-                                CType(ctl(0), DateTimePicker).Value = CType(Me.valuesHash.Item(k), Date)
+                                If Not IsDBNull(Me.valuesHash.Item(k)) Then
+                                    CType(ctl(0), DateTimePicker).Value = CType(Me.valuesHash.Item(k), Date)
+                                End If
                             End If
                         End If
                     Next
@@ -138,21 +142,27 @@ Namespace ShopManager.PririNia.DataX
                 f = CType(frm, Form)
 
                 Me.valuesHash = New Hashtable
-                Dim ctl As Control
-                For Each ctl In f.Controls
-                    If TypeOf ctl Is TextBox Then
-                        Me.valuesHash.Item(ctl.Name) = CType(ctl, TextBox).Text
-                    ElseIf TypeOf ctl Is ComboBox Then
-                        Me.valuesHash.Item(ctl.Name) = CType(ctl, ComboBox).SelectedValue
-                    ElseIf TypeOf ctl Is DateTimePicker Then
-                        Me.valuesHash.Item(ctl.Name) = CType(ctl, DateTimePicker).Value.ToString
-                    End If
-                Next
+                Me.ReadControls(f)
             End If
 
             Return True
 
         End Function
+
+        Private Sub ReadControls(ByVal parent As Control)
+            Dim ctl As Control
+            For Each ctl In parent.Controls
+                If TypeOf ctl Is TextBox Then
+                    Me.valuesHash.Item(ctl.Name) = CType(ctl, TextBox).Text
+                ElseIf TypeOf ctl Is ComboBox Then
+                    Me.valuesHash.Item(ctl.Name) = CType(ctl, ComboBox).SelectedValue
+                ElseIf TypeOf ctl Is DateTimePicker Then
+                    Me.valuesHash.Item(ctl.Name) = CType(ctl, DateTimePicker).Value.ToString
+                ElseIf ctl.HasChildren Then
+                    Me.ReadControls(ctl)
+                End If
+            Next
+        End Sub
 
         Public Function PkExists(ByVal pkValue As Object) As Boolean Implements IRecord.PkExists
             Try
