@@ -25,9 +25,9 @@ Namespace ShopManager.PririNia
         End Function
 
         ''' <summary>
-        ''' Blanks the text boxes (and combo boxes and date pickers) of a reused form. ReadOnly is left to the caller.
+        ''' Blanks the text boxes (and combo boxes and date pickers) of a reused form, also inside its group boxes and panels. ReadOnly is left to the caller.
         ''' </summary>
-        Public Shared Sub FormClear(ByVal f As Form)
+        Public Shared Sub FormClear(ByVal f As Control)
             For Each c As Control In f.Controls
                 If TypeOf c Is TextBox Then
                     c.Text = ""
@@ -36,6 +36,8 @@ Namespace ShopManager.PririNia
                     c.Text = ""
                 ElseIf TypeOf c Is DateTimePicker Then
                     CType(c, DateTimePicker).Value = Now
+                ElseIf c.HasChildren Then
+                    FormClear(c)
                 End If
             Next
         End Sub
