@@ -109,8 +109,7 @@ Namespace ShopManager.PririNia.DataX
         Public Function WriteForm(ByVal frm As Object) As Boolean Implements IRecord.WriteForm
             If TypeOf frm Is Form Then
 
-                Dim f As New Form
-                f = CType(frm, Form)
+                Dim f As Form = CType(frm, Form)
 
                 If Not IsNothing(Me.valuesHash) Then
                     Dim k As Object
@@ -138,8 +137,7 @@ Namespace ShopManager.PririNia.DataX
 
         Public Function ReadForm(ByVal frm As Object) As Boolean Implements IRecord.ReadForm
             If TypeOf frm Is Form Then
-                Dim f As New Form
-                f = CType(frm, Form)
+                Dim f As Form = CType(frm, Form)
 
                 Me.valuesHash = New Hashtable
                 Me.ReadControls(f)
