@@ -111,6 +111,18 @@ namespace shopmanager.Tests
             DataRow v = Q("select * from VipView").Rows[0];
             Assert.Equal(new object[] { "李四", "LS", "13900000000", "金卡会员" }, new[] { "VipName", "pinying", "VipTel", "MC" }.Select(c => v[c]));
             Assert.Equal(new object[] { "李四", "金卡会员" }, new[] { "VipName", "MC" }.Select(c => r.Cells[c].Value));
+
+            // The row selected after the last click (as the arrow keys move it) is the one edited, start date included.
+            AddMember("8002", "王五");
+            DataBase.DataBase.execnonsql("update T_JCZL_Vip set StartDate = ? where CardNO = '8002'", new DateTime(2026, 1, 5));
+            Search("");
+            Grid("vipViewDataGridView").CurrentCell = Grid("vipViewDataGridView").Rows[1].Cells["CardNO"];
+            Assert.Equal(new[] { "会员修改" }, Modal(() => Click("button2"), d =>
+            {
+                Assert.Equal("8002", C(d, "textBox1").Text);
+                Assert.Equal(new DateTime(2026, 1, 5), ((DateTimePicker)C(d, "dateTimePicker1")).Value.Date);
+                d.Close();
+            }));
         }
 
         [Fact]
@@ -200,10 +212,17 @@ namespace shopmanager.Tests
             Assert.Empty(Modal(() => Click("button19")));
             Assert.Equal(1, Q("select * from T_JCZL_Vip").Rows.Count);
 
+            AddMember("8002", "李四");
+            Search("");
+            Grid("vipViewDataGridView").CurrentCell = Grid("vipViewDataGridView").Rows[1].Cells["CardNO"];
+            Assert.Equal(new[] { "一旦删除不可恢复" }, Modal(() => Click("button19")));
+            Assert.Equal(new object[] { "8001" }, Q("select CardNO from T_JCZL_Vip").Rows.Cast<DataRow>().Select(v => v[0]));
+
             Search("8001");
             Assert.Equal(new[] { "一旦删除不可恢复" }, Modal(() => Click("button19")));
             Assert.Equal(0, Q("select * from T_JCZL_Vip").Rows.Count);
             Assert.Empty(Grid("vipViewDataGridView").Rows.Cast<DataGridViewRow>());
+            Assert.Empty(Modal(() => Click("button19")));
         }
     }
 }

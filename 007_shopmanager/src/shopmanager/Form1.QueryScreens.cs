@@ -198,10 +198,7 @@ namespace shopmanager
 				if (this.vipViewDataGridView.SelectedRows.Count > 0)
 				{
 					operateDatabase._VipXH = this.vipViewDataGridView.SelectedRows[0].Cells[this.Column4.Index].Value.ToString();
-					// StartDate is read from the row stored by selectVIPIndex, while every other
-					// field comes from the first selected row. These can differ if the selection
-					// changed without a cell click.
-					会员修改 form = new 会员修改(this.vipViewDataGridView.SelectedRows[0].Cells["CardNO"].Value.ToString(), this.vipViewDataGridView.SelectedRows[0].Cells["VipName"].Value.ToString(), this.vipViewDataGridView.SelectedRows[0].Cells["MC"].Value.ToString(), this.vipViewDataGridView.SelectedRows[0].Cells["CardPoint"].Value.ToString(), Convert.ToDateTime(this.vipViewDataGridView.Rows[this.selectVIPIndex].Cells["StartDate"].Value.ToString()), this.vipViewDataGridView.SelectedRows[0].Cells["TolMoney"].Value.ToString(), this.vipViewDataGridView.SelectedRows[0].Cells["TolCount"].Value.ToString(), this.vipViewDataGridView.SelectedRows[0].Cells["VipSex"].Value.ToString(), this.vipViewDataGridView.SelectedRows[0].Cells["VipTel"].Value.ToString(), this.vipViewDataGridView.SelectedRows[0].Cells["VipAddress"].Value.ToString(), this.vipViewDataGridView.SelectedRows[0].Cells["MyRemark"].Value.ToString(), Convert.ToDateTime(this.vipViewDataGridView.SelectedRows[0].Cells["brithday"].Value), this.vipViewDataGridView.SelectedRows[0]);
+					会员修改 form = new 会员修改(this.vipViewDataGridView.SelectedRows[0].Cells["CardNO"].Value.ToString(), this.vipViewDataGridView.SelectedRows[0].Cells["VipName"].Value.ToString(), this.vipViewDataGridView.SelectedRows[0].Cells["MC"].Value.ToString(), this.vipViewDataGridView.SelectedRows[0].Cells["CardPoint"].Value.ToString(), Convert.ToDateTime(this.vipViewDataGridView.SelectedRows[0].Cells["StartDate"].Value.ToString()), this.vipViewDataGridView.SelectedRows[0].Cells["TolMoney"].Value.ToString(), this.vipViewDataGridView.SelectedRows[0].Cells["TolCount"].Value.ToString(), this.vipViewDataGridView.SelectedRows[0].Cells["VipSex"].Value.ToString(), this.vipViewDataGridView.SelectedRows[0].Cells["VipTel"].Value.ToString(), this.vipViewDataGridView.SelectedRows[0].Cells["VipAddress"].Value.ToString(), this.vipViewDataGridView.SelectedRows[0].Cells["MyRemark"].Value.ToString(), Convert.ToDateTime(this.vipViewDataGridView.SelectedRows[0].Cells["brithday"].Value), this.vipViewDataGridView.SelectedRows[0]);
 					form.ShowDialog();
 					form.Dispose();
 				}
@@ -226,11 +223,12 @@ namespace shopmanager
 		private void button19_Click(object sender, System.EventArgs e)
 		{
 		    // Only a non-negative index is used. A header click gives -1 and is ignored.
-		    if (this.selectVIPIndex >= 0)
+		    // The selected row is deleted, and nothing once the list holds none.
+		    if (this.selectVIPIndex >= 0 && this.vipViewDataGridView.SelectedRows.Count > 0)
 		    {
 		        if (System.Windows.Forms.MessageBox.Show("一旦删除不可恢复", "提示", MessageBoxButtons.OKCancel, MessageBoxIcon.Asterisk) == DialogResult.OK)
 		        {
-		            operateDatabase.DeleteT_T_kc_KCYD(this.vipViewDataGridView.Rows[this.selectVIPIndex].Cells["Column4"].Value.ToString());
+		            operateDatabase.DeleteT_T_kc_KCYD(this.vipViewDataGridView.SelectedRows[0].Cells["Column4"].Value.ToString());
 		            this.vipViewDataGridView.DataSource = operateDatabase.GetVipTable(this.textBox18.Text.Trim());
 		            journal.journal._journal("删除了会员资料", GetSet.UserName);
 		            this.vipSet();
