@@ -215,6 +215,15 @@ namespace shopmanager.Tests
             moved.Selected = true;
             Assert.Equal(new[] { "你确定要删除吗？\n一旦删除不可恢复数据！", "删除成功" }, Modal(() => Get<Button>("button56").PerformClick()));
             Assert.Equal(0, Q("select * from T_kc_KCYD").Rows.Count);
+
+            // A selection that also holds a movement of goods still on file is refused whole.
+            operateDatabase.insertJinhuo(operateDatabase.JH_PC, "0", "60000002", "2", "5", DateTime.Now, "", "雪碧", "1", "3", "690002");
+            operateDatabase.InsertT_T_kc_KCYD("销售单删除", "60000002", "1", DateTime.Now, "", "6", "2", "3");
+            operateDatabase.InsertT_T_kc_KCYD("商品资料删除", "60000001", "-5", DateTime.Now, "商品资料删除", "0", "2", "3");
+            Get<Button>("button51").PerformClick();
+            foreach (DataGridViewRow row in Get<DataGridView>("dataGridView9").Rows) row.Selected = true;
+            Assert.Equal(new[] { "你确定要删除吗？\n一旦删除不可恢复数据！", "请先删除商品资料" }, Modal(() => Get<Button>("button56").PerformClick()));
+            Assert.Equal(2, Q("select * from T_kc_KCYD").Rows.Count);
         }
 
         [Fact]

@@ -16,18 +16,19 @@ namespace shopmanager
 			{
 				if (this.dataGridView9.SelectedRows.Count > 0)
 				{
-					// Deleting is refused while a goods record with this GoodID still exists, so
-					// the goods record must be removed first. Quotes are doubled to keep the SQL
-					// literal intact.
-					if (DataBase.SelectDataTable(String.Concat(new string[] {
-						"select top 1 * from T_JCZL_Goods where GoodID='",
-						this.dataGridView9.SelectedRows[0].Cells[this.dataGridViewTextBoxColumn54.Index].Value.ToString().Replace("'", "''"),
-						"'"
-					})).Rows.Count > 0)
-					{
-						System.Windows.Forms.MessageBox.Show("请先删除商品资料","提示",MessageBoxButtons.OK,MessageBoxIcon.Warning);
-						return;
-					}
+					// Deleting is refused while a goods record with the GoodID of any selected row
+					// still exists, so the goods record must be removed first. Quotes are doubled
+					// to keep the SQL literal intact.
+					foreach (System.Windows.Forms.DataGridViewRow selected in this.dataGridView9.SelectedRows)
+						if (DataBase.SelectDataTable(String.Concat(new string[] {
+							"select top 1 * from T_JCZL_Goods where GoodID='",
+							selected.Cells[this.dataGridViewTextBoxColumn54.Index].Value.ToString().Replace("'", "''"),
+							"'"
+						})).Rows.Count > 0)
+						{
+							System.Windows.Forms.MessageBox.Show("请先删除商品资料","提示",MessageBoxButtons.OK,MessageBoxIcon.Warning);
+							return;
+						}
 					int i = 0;
 					foreach (System.Windows.Forms.DataGridViewRow row in this.dataGridView9.SelectedRows)
 					{
